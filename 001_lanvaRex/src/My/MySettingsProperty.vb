@@ -1,0 +1,21 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.lanvaRex.My.MySettings
+            Get
+                ' Always the one synchronized shared instance, so every caller reads and writes
+                ' the same settings.
+                Return Global.lanvaRex.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

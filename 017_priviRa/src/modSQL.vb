@@ -1,0 +1,102 @@
+Imports System.Data.SQLite
+Module modSQL
+
+    ''' <summary>
+    ''' Runs an SQL statment and returns the outcome in a DataTable
+    ''' </summary>
+    Public Function GetDataTable(ByVal sql As String, ByVal dbPath As String) As DataTable
+        Dim mConnection As SQLiteConnection
+        Dim dt As New DataTable
+        ' The database is always the file mygxdb.s3db inside dbPath; a dbPath of "db" gives "Data
+        ' Source=db\mygxdb.s3db".
+        Dim ConString As String = "Data Source=" & dbPath & "\mygxdb.s3db"
+
+        mConnection = New SQLiteConnection(ConString)
+        Try
+            mConnection.Open()
+            Dim mCommand As New SQLiteCommand(mConnection)
+            mCommand.CommandText = sql
+            Dim reader As SQLiteDataReader = mCommand.ExecuteReader()
+            dt.Load(reader)
+            reader.Close()
+            mConnection.Close()
+        Catch
+            ' Any error returns the table as loaded so far, often empty, so a failed query looks
+            ' like one with no rows.
+            If mConnection.State = ConnectionState.Open Then
+                mConnection.Close()
+            End If
+        End Try
+        Return dt
+    End Function
+    ''' <summary>
+    ''' Runs a command on the DB
+    ''' </summary>
+    ''' <param name="sql">SQL command to be run</param>
+    ''' <returns>Returns the numbers of rows affected</returns>
+    Function ExecuteNonQuery(ByVal sql As String, ByVal dbPath As String) As Integer
+
+        Dim mConnection As SQLiteConnection
+        Dim ConString As String = "Data Source=" & dbPath & "\mygxdb.s3db"
+        mConnection = New SQLiteConnection(ConString)
+        ' Nothing here is caught; open and SQL errors reach the caller.
+        mConnection.Open()
+        Dim mCommand As New SQLiteCommand(mConnection)
+        mCommand.CommandText = sql
+        Dim RowsAffected As Integer = mCommand.ExecuteNonQuery()
+        mConnection.Close()
+        Return RowsAffected
+    End Function
+    ''' <summary>
+    ''' Runs a query on the DB
+    ''' </summary>
+    Function ExecuteScalar(ByVal sql As String, ByVal dbPath As String) As String
+        Dim mConnection As New SQLiteConnection("Data Source=" & dbPath & "\myGXDB.s3db")
+        ' Open is outside the Try, so a failure to open throws; only command errors are caught.
+        mConnection.Open()
+        Try
+            Dim mCommand As New SQLiteCommand(mConnection)
+            mCommand.CommandText = sql
+            Dim returnValue As Object = mCommand.ExecuteScalar()
+            mConnection.Close()
+
+            ' A NULL value comes back as DBNull, not Nothing, and gives an empty string; Nothing
+            ' means no row or an error.
+            If Not returnValue Is Nothing Then
+                'executes fine
+                Return returnValue.ToString
+            Else
+                Return Nothing
+            End If
+        Catch ex As Exception
+            'bad SQL
+            If mConnection.State = ConnectionState.Open Then
+                mConnection.Close()
+            End If
+            Return Nothing
+        End Try
+
+    End Function
+
+    Public sFileName As String
+    Public sArtist As String
+    Public sAlbum As String
+    Public sTitle As String
+    Public mF() As mFields
+    Public Structure mFields
+        Dim Filename As String
+        Dim ShortName As String
+        Dim Path As String
+        Dim Size As Long
+        Dim Title As String
+        Dim Artist As String
+        Dim Album As String
+        Dim Track As String
+        Dim Genre As String
+        Dim Comment As String
+        Dim Rating As Long
+        Dim Mood As Long
+        Dim Playcount As Long
+    End Structure
+
+End Module

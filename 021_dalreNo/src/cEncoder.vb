@@ -1,0 +1,7 @@
+Imports Microsoft.VisualBasic
+''' <summary>
+''' Has no members; this class does no encoding.
+''' </summary>
+Public Class cEncoder
+
+End Class

@@ -1,0 +1,26 @@
+''' <summary>
+''' Numbers match the ID3v2 picture type codes 0 to 20; keep them fixed.
+''' </summary>
+Public Enum PictureType2
+    Other = 0
+    FileIcon = 1
+    OtherFileIcon = 2
+    FrontCover = 3
+    BackCover = 4
+    LeafletPage = 5
+    Media = 6
+    LeadArtist = 7
+    Artist = 8
+    Conductor = 9
+    Band = 10
+    Composer = 11
+    Lyricist = 12
+    RecordingLocation = 13
+    DuringRecording = 14
+    DuringPerformance = 15
+    MovieScreenCapture = 16
+    ColoredFish = 17
+    Illustration = 18
+    BandLogo = 19
+    PublisherLogo = 20
+End Enum
