@@ -53,7 +53,7 @@ Public Class IAddin_Collection
 	End Sub
 
 	Public Function toArray() As gallera.interface2.IPlugin2
-		Return CType(Me.InnerList.ToArray, gallera.interface2.IPlugin2)
+		Return CType(CObj(Me.InnerList.ToArray), gallera.interface2.IPlugin2)
 	End Function
 
 End Class
