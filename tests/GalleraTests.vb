@@ -22,4 +22,79 @@ Public Class GalleraTests
         Assert.Equal(f.lstPlugins.Items.Count, f.mnuFunction.DropDownItems.Count)
     End Sub
 
+
+    Private Shared Sub Raise(target As Control, handler As String, e As EventArgs)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    <Fact>
+    Public Sub SettingsListLanguagesAndApplyOneOnDoubleClick()
+        Dim f = MainWindow()
+        Dim dir = Path.Combine(gallera.My.MyProject.Application.Info.DirectoryPath, "Language")
+        Dim english = File.ReadAllText(Path.Combine(dir, "English.lng"))
+        File.WriteAllText(Path.Combine(dir, "Testish.lng"), english.Replace("mnuFile=File", "mnuFile=Fichier").Replace("tabLan=Language", "tabLan=Langue"))
+        File.Copy(Path.Combine(dir, "English.png"), Path.Combine(dir, "Testish.png"), True)
+        Try
+            Using s As New gallera.host.settings
+                s.Show()
+                Dim names = s.lvLan.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
+                Assert.Contains("English", names)
+                Assert.Contains("Testish", names)
+                Assert.Equal("Language Natural", s.lvLan.Columns(1).Text)
+                s.lvLan.Items(names.IndexOf("Testish")).Selected = True
+                Raise(s.lvLan, "OnDoubleClick", EventArgs.Empty)
+                Assert.Equal("Fichier", f.mnuFile.Text)
+                Assert.Equal("Langue", s.tabSettings.TabPages(0).Text)
+                Assert.Equal("Testish", gallera.My.Settings.Language)
+                s.lvLan.Items(names.IndexOf("Testish")).Selected = False
+                s.lvLan.Items(names.IndexOf("English")).Selected = True
+                Raise(s.lvLan, "OnDoubleClick", EventArgs.Empty)
+                Assert.Equal("File", f.mnuFile.Text)
+            End Using
+        Finally
+            File.Delete(Path.Combine(dir, "Testish.lng"))
+            File.Delete(Path.Combine(dir, "Testish.png"))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SettingsSaveToolbarAndFrameTypeAndListPlugins()
+        Dim f = MainWindow()
+        Using s As New gallera.host.settings
+            s.Show()
+            Assert.Equal(f.lstPlugins.Items.Count, s.lvPlugins.Items.Count)
+            Assert.Equal(f.lstAddIns.Items.Count, s.lvAddins.Items.Count)
+            s.tabSettings.SelectedIndex = 3
+            s.optToolbar1.Checked = True
+            s.optTabbedFrame.Checked = True
+            s.btnSave.PerformClick()
+        End Using
+        gallera.My.Settings.Reload()
+        Assert.Equal(1, gallera.My.Settings.Toolbar)
+        Assert.Equal(1, gallera.My.Settings.FrameType)
+        Assert.Equal(ToolStripItemDisplayStyle.Image, f.mToolbar.Items("tbAbout").DisplayStyle)
+        Using s As New gallera.host.settings
+            s.Show()
+            Assert.True(s.optToolbar1.Checked And s.optTabbedFrame.Checked)
+            s.tabSettings.SelectedIndex = 3
+            s.optToolbar0.Checked = True
+            s.optSingleFrame.Checked = True
+            s.btnSave.PerformClick()
+        End Using
+        Assert.Equal(ToolStripItemDisplayStyle.ImageAndText, f.mToolbar.Items("tbAbout").DisplayStyle)
+        Assert.Equal(0, gallera.My.Settings.FrameType)
+    End Sub
+
+    <Fact>
+    Public Sub WindowSizeAndPlaceAreKeptForTheNextRun()
+        Dim f = MainWindow()
+        f.SetBounds(40, 30, 900, 600)
+        Raise(f, "OnResizeEnd", EventArgs.Empty)
+        gallera.My.Settings.Reload()
+        Using nextRun As New gallera.host.gxATB
+            nextRun.Show()
+            Assert.Equal(New Rectangle(40, 30, 900, 600), nextRun.Bounds)
+        End Using
+    End Sub
+
 End Class

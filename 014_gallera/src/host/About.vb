@@ -152,7 +152,7 @@ Public Class About
         Dim mLastFmLib As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\LastFmLibNet.dll")
         lstLibs.Items.Add("Last.fm Lib : " & mLastFmLib.FileVersion.ToString)
 
-        Dim mTagLibsharp As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\taglib-sharp.dll")
+        Dim mTagLibsharp As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\TagLibSharp.dll")
         lstLibs.Items.Add("TagLib# Lib : " & mTagLibsharp.FileVersion.ToString)
 
 

@@ -180,16 +180,17 @@ Public Class gxATB
         btnExit.ToolTipText = "Exit"
         mToolbar.Items.Add(btnExit)
         ChangeToolbar(My.Settings.Toolbar)
+        'change Font
+        SetupFontsForOs(Me)
         ' A saved height of zero means no size was ever stored, and the designer's centered
         ' default is kept.
         If My.Settings.Hight > 0 Then
+            Me.StartPosition = FormStartPosition.Manual
             Me.Top = My.Settings.X
             Me.Left = My.Settings.Y
             Me.Height = My.Settings.Hight
             Me.Width = My.Settings.Width
         End If
-        'change Font
-        SetupFontsForOs(Me)
 
     End Sub
 
