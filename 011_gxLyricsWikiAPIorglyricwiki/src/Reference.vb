@@ -10,6 +10,28 @@ Imports System.Xml.Serialization
 
 
 ''' <summary>
+''' Client of the LyricWiki SOAP service (RPC/encoded, namespace urn:LyricWiki); its address is
+''' the setting ServiceUrl.
+''' </summary>
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ System.Web.Services.WebServiceBindingAttribute(Name:="LyricWikiBinding", [Namespace]:="urn:LyricWiki")>  _
+Partial Public Class LyricWiki
+    Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+    
+    Public Sub New()
+        MyBase.New
+        Me.Url = My.Settings.ServiceUrl
+    End Sub
+    
+    <System.Web.Services.Protocols.SoapRpcMethodAttribute("urn:LyricWiki#getSong", RequestNamespace:="urn:LyricWiki", ResponseNamespace:="urn:LyricWiki")>  _
+    Public Function getSong(ByVal artist As String, ByVal song As String) As <System.Xml.Serialization.SoapElementAttribute("return")> LyricsResult
+        Dim results() As Object = Me.Invoke("getSong", New Object() {artist, song})
+        Return CType(results(0),LyricsResult)
+    End Function
+End Class
+
+''' <summary>
 ''' Holds one song match from the service as an artist and song pair. XmlSerializer maps this
 ''' type under the SOAP namespace urn:LyricWiki, so changing that namespace stops responses from
 ''' binding to it. The serializer also needs a public parameterless constructor, which this
