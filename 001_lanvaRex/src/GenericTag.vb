@@ -648,6 +648,7 @@ Public Class GenericTag
             .Track = CUInt(_Track)
             .TrackCount = CUInt(_TrackCount)
             .Year = CUInt(_Year)
+            .Pictures = PictureListToArray()
         End With
 
         ' Boolean.ToString writes "True" or "False". This runs for every tag type, before the
@@ -668,6 +669,7 @@ Public Class GenericTag
             TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz DiscID", _MusicBrainzDiscID)
             TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz TRM Id", _MusicBrainzTrmID)
             TagLibHelper.SetId3V2UserFrameText(f, "MusicIP PUID", _MusicIPPuid)
+            TagLibHelper.SetId3V2Popularimeter(f, _Popularimeter)
         ElseIf Me.IsTag(f, TagTypes.Ape) Then
             TagLibHelper.SetApeFrameText(f, "Subtitle", _SubTitle)
             TagLibHelper.SetApeFrameText(f, "Mood", _Mood)
@@ -729,6 +731,90 @@ Public Class GenericTag
         Catch ex As Exception
             'couldn't save... ignore
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Reads back every field SaveToTag writes, with the pictures, Properties and TagTypes. A file
+    ''' TagLib can't open leaves the fields as they are, Properties Nothing and IsEmpty True.
+    ''' </summary>
+    Public Overridable Sub ReadFromTag()
+        Dim f As TagLib.File
+        Try
+            f = TagLib.File.Create(_Filename)
+        Catch ex As Exception
+            _IsEmpty = True
+            Return
+        End Try
+
+        With f.Tag
+            _Album = If(.Album, "")
+            _AlbumArtists = ArrayToList(.AlbumArtists)
+            _BeatsPerMinute = CInt(.BeatsPerMinute)
+            _Comment = If(.Comment, "")
+            _Composers = ArrayToList(.Composers)
+            _Conductor = If(.Conductor, "")
+            _Copyright = If(.Copyright, "")
+            _Disc = CInt(.Disc)
+            _DiscCount = CInt(.DiscCount)
+            _Genres = ArrayToList(.Genres)
+            _Grouping = If(.Grouping, "")
+            _Lyrics = If(.Lyrics, "")
+            _Performers = ArrayToList(.Performers)
+            _Title = If(.Title, "")
+            _Track = CInt(.Track)
+            _TrackCount = CInt(.TrackCount)
+            _Year = CInt(.Year)
+            _IsEmpty = .IsEmpty
+            _Pictures = .Pictures.Select(Function(p) New TagPicture(p.Description, TagLibHelper.PictureToImage(p), p.MimeType, CType(p.Type, PictureType))).ToList
+        End With
+
+        _isCompilation = (TagLibHelper.GetTagText(f, "TCMP") = True.ToString)
+        _Popularimeter = New List(Of Popularimeter)
+
+        ' The same names SaveToTag writes under, for the first tag type it finds.
+        Dim mb() As String = {"MusicBrainz Album Artist Id", "MusicBrainz Album Id", "MusicBrainz Artist Id", "MusicBrainz DiscID", "MusicBrainz TRM Id", "MusicIP PUID"}
+        Dim text As Func(Of String, String) = Nothing
+        If Me.IsTag(f, TagTypes.Id3v2) Then
+            _SubTitle = TagLibHelper.GetId3V2TextFrameText(f, "TIT3")
+            _Mood = TagLibHelper.GetId3V2TextFrameText(f, "TMOO")
+            _MusicCdIdentifier = TagLibHelper.GetId3V2TextFrameText(f, "TSRC")
+            _Popularimeter = TagLibHelper.GetId3V2Popularimeter(f)
+            text = Function(k) TagLibHelper.GetId3V2UserFrameText(f, k)
+        ElseIf Me.IsTag(f, TagTypes.Ape) Then
+            text = Function(k) TagLibHelper.GetApeFrameText(f, k)
+            _SubTitle = text("Subtitle") : _Mood = text("Mood") : _MusicCdIdentifier = text("ISRC")
+        ElseIf Me.IsTag(f, TagTypes.Apple) Then
+            text = Function(k) TagLibHelper.GetAppleFrameText(f, k)
+            _SubTitle = text("SUBTITLE") : _Mood = text("MOOD") : _MusicCdIdentifier = text("ISRC")
+        ElseIf Me.IsTag(f, TagTypes.Asf) Then
+            text = Function(k) TagLibHelper.GetAsfFrameText(f, k)
+            _SubTitle = text("WM/SubTitle") : _Mood = text("WM/Mood") : _MusicCdIdentifier = text("WM/MCDI")
+        ElseIf Me.IsTag(f, TagTypes.Xiph) Then
+            text = Function(k) TagLibHelper.GetOggFrameText(f, k)
+            _SubTitle = text("SUBTITLE") : _Mood = text("MOOD") : _MusicCdIdentifier = text("ISRC")
+            mb = {"MUSICBRAINZ_ALBUMARTISTID", "MUSICBRAINZ_ALBUMID", "MUSICBRAINZ_ARTISTID", "MUSICBRAINZ_DISCID", "MUSICBRAINZ_TRMID", "MUSICIP_PUID"}
+        End If
+        If text IsNot Nothing Then
+            _MusicBrainzAlbumArtistID = text(mb(0))
+            _MusicBrainzAlbumID = text(mb(1))
+            _MusicBrainzArtistID = text(mb(2))
+            _MusicBrainzDiscID = text(mb(3))
+            _MusicBrainzTrmID = text(mb(4))
+            _MusicIPPuid = text(mb(5))
+        End If
+
+        _AlbumReview = TagLibHelper.GetTagText(f, "AlbumReview")
+        _ArtistBio = TagLibHelper.GetTagText(f, "ArtistBio")
+        _AmgAlbumID = TagLibHelper.GetTagText(f, "AmgAlbumID")
+        _AmgArtistID = TagLibHelper.GetTagText(f, "AmgArtistID")
+        _ZuneAlbumID = TagLibHelper.GetTagText(f, "ZuneAlbumID")
+        _ZuneArtistID = TagLibHelper.GetTagText(f, "ZuneArtistID")
+        _ZuneTitleID = TagLibHelper.GetTagText(f, "ZuneTitleID")
+
+        With f.Properties
+            _Properties = New TagProperties(.AudioBitrate, .AudioChannels, .AudioSampleRate, .Description, .Duration, CType(.MediaTypes, MediaTypes), .VideoWidth, .VideoHeight)
+        End With
+        _TagTypes = f.TagTypes
     End Sub
 
     ''' <summary>

@@ -31,7 +31,7 @@ Public Class tagPic
         ''' Arguments are kept without checks, so Nothing for description or mimetype replaces the
         ''' empty-string defaults.
         ''' </summary>
-        Public Sub New(ByVal description As String, ByVal image As Image, ByVal mimetype As String, ByVal picType As PictureType)
+        Public Sub New(ByVal description As String, ByVal image As System.Drawing.Image, ByVal mimetype As String, ByVal picType As PictureType)
             _Description = description
             _Image = image
             _MimeType = mimetype
@@ -48,12 +48,12 @@ Public Class tagPic
             End Set
         End Property
 
-        Private _Image As Image = Nothing
-        Public Property Image() As Image
+        Private _Image As System.Drawing.Image = Nothing
+        Public Property Image() As System.Drawing.Image
             Get
                 Return Me._Image
             End Get
-            Set(ByVal Value As Image)
+            Set(ByVal Value As System.Drawing.Image)
                 Me._Image = Value
             End Set
         End Property
