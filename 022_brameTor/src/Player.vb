@@ -3338,7 +3338,7 @@ Partial Public Class Player
         Me.mBtnRatePoor.Text = lstTrans(17)
         Me.mBtnRateOK.Text = lstTrans(18)
         Me.mBtnRateGood.Text = lstTrans(19)
-        Me.mBtnRateBad.Text = lstTrans(20)
+        Me.mBtnRateExcellent.Text = lstTrans(20)
     End Sub
 
     Sub ScanControls(ByVal Container As System.Windows.Forms.Control, ByVal mName As String, ByVal mText As String)
