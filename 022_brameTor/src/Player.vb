@@ -4297,6 +4297,15 @@ Partial Public Class Player
         ShowContext(e.Button.ToString)
     End Sub
 
+    ''' <summary>
+    ''' A right click on a track opens the track menu at the cursor.
+    ''' </summary>
+    Public Sub ShowContext(ByVal strButton As String)
+        If strButton = "Right" Then
+            cMenu.Show(MousePosition)
+        End If
+    End Sub
+
     Public Function LoadFileToList(strFileName As String) As Boolean
 
         Dim f As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(strFileName)
@@ -4417,6 +4426,13 @@ Partial Public Class Player
             Dim thrProcess As New System.Threading.Thread(AddressOf ShowArtistInfo)
             thrProcess.Start()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs on its own thread when a track is clicked: its tags go to the ID tag page.
+    ''' </summary>
+    Private Sub LoadFileDetails(ByVal strFile As Object)
+        ReadIDTagToTab(CStr(strFile))
     End Sub
 
 #End Region
@@ -4711,6 +4727,88 @@ Partial Public Class Player
 
     End Sub
 
+    ''' <summary>
+    ''' Stops the stream and the position timer and frees the stream and the device, so that
+    ''' StartPlay can init the device again.
+    ''' </summary>
+    Public Sub StopPlayer()
+        If _updateTimer IsNot Nothing Then _updateTimer.Stop()
+        Bass.BASS_ChannelStop(_stream)
+        Bass.BASS_StreamFree(_stream)
+        Bass.BASS_Free()
+        _stream = 0
+    End Sub
+
+    ''' <summary>
+    ''' Selects the track that plays next; StartPlay reads the selected node.
+    ''' </summary>
+    Private Sub MarkCurrPlayTrack(ByVal iTrack As Integer)
+        If iTrack >= lView.Nodes.Count Then Exit Sub
+        lView.SelectedNode = lView.Nodes(iTrack)
+        lView.SelectedNode.EnsureVisible()
+    End Sub
+
+    ''' <summary>
+    ''' Shows title, artist and album of the playing file, and its cover with CoverArtTrackInfo.
+    ''' </summary>
+    Public Sub ViewTrackinfo(ByVal strFile As String)
+        Dim f As TagLib.File = TagLib.File.Create(strFile)
+        lblTrackInfo.Text = f.Tag.Title & vbLf & f.Tag.FirstPerformer & vbLf & f.Tag.Album
+        fileInfoPIC.Image = Nothing
+        If My.Settings.CoverArtTrackInfo And f.Tag.Pictures.Length > 0 Then
+            fileInfoPIC.Image = Image.FromStream(New MemoryStream(f.Tag.Pictures(0).Data.Data))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs on its own thread when a track starts: its tags go to the ID tag page.
+    ''' </summary>
+    Private Sub LoadTrackDetails(ByVal strFile As Object)
+        ReadIDTagToTab(CStr(strFile))
+    End Sub
+
+    ''' <summary>
+    ''' Runs on its own thread: the last.fm top tags of the playing track fill the last.fm list.
+    ''' </summary>
+    Private Sub lfn_GetTrackTags()
+        Dim t As New LastFmLib.API20.Types.Track
+        t.Artist.Name = txtIDArtist.Text
+        t.Title = txtIDTitle.Text
+        Dim m_Request As New LastFmLib.API20.Tracks.TrackGetTopTags(t)
+        m_Request.RequestMode = API20.modEnums.RequestMode.Sync
+        m_Request.Start()
+        If m_Request.succeeded Then Me.Invoke(New Action(Of Dictionary(Of String, Uri))(AddressOf ShowTags), m_Request.Result)
+    End Sub
+
+    Private Sub ShowTags(ByVal tags As Dictionary(Of String, Uri))
+        lfInfo.Nodes.Clear()
+        lfInfo.SelectedNodes.Clear()
+        colLFMInfo.Text = "Top Tags :: " & txtIDArtist.Text & " / " & txtIDTitle.Text
+        For Each x As KeyValuePair(Of String, Uri) In tags
+            Dim m_Node As New Node(x.Key)
+            m_Node.Tag = x.Value.ToString
+            lfInfo.Nodes.Add(m_Node)
+        Next
+        lfInfo.Tag = "tag"
+    End Sub
+
+    ''' <summary>
+    ''' Runs on its own thread: the last.fm text and picture of the track's artist fill the artist
+    ''' pages.
+    ''' </summary>
+    Private Sub ShowArtistInfo()
+        Dim m_Request As New LastFmLib.API20.Artist.ArtistGetInfo(txtIDArtist.Text)
+        m_Request.RequestMode = API20.modEnums.RequestMode.Sync
+        m_Request.Start()
+        If m_Request.succeeded Then Me.Invoke(New Action(Of LastFmLib.API20.Types.ArtistInfo)(AddressOf ShowArtist), m_Request.Result)
+    End Sub
+
+    Private Sub ShowArtist(ByVal artist As LastFmLib.API20.Types.ArtistInfo)
+        txtArtistInfo.Text = artist.Summary
+        If artist.GetLargestImageUrl IsNot Nothing And Not My.Settings.NoImageLastFM Then
+            LoadWebImageToPictureBox(picArtistInfo, artist.GetLargestImageUrl.ToString)
+        End If
+    End Sub
     Public Sub PlayNext()
 
 
@@ -5079,6 +5177,20 @@ Partial Public Class Player
 
         AddRoots()
         FillDBToTree()
+    End Sub
+
+    ''' <summary>
+    ''' The dynamic playlists of the database go under their root; the other roots fill when
+    ''' they are clicked.
+    ''' </summary>
+    Sub FillDBToTree()
+        Dim mTable As DataTable = GetDataTable("Select Name from CustomPlaylist order by Name", dbPath)
+        For Each row As DataRow In mTable.Rows
+            Dim mNode As New Node(row.Item(0).ToString)
+            mNode.Tag = "mCPlaylist"
+            mNode.Image = imgDBTree.Images("mCPlaylist")
+            tvDB.Nodes(6).Nodes.Add(mNode)
+        Next
     End Sub
     Sub AddGenreToTree()
         ' Grouping returns one row per distinct Genre, so each value gets exactly one node.
@@ -5525,6 +5637,24 @@ Partial Public Class Player
         End If
         Me.Cursor = Cursors.Default
     End Sub
+    ''' <summary>
+    ''' Loads the picture at the address into the box; one that can't be had leaves it empty.
+    ''' </summary>
+    Public Sub LoadWebImageToPictureBox(ByVal pic As PictureBox, ByVal strUrl As String)
+        Try
+            pic.Load(strUrl)
+        Catch ex As Exception
+            pic.Image = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The small picture of a list entry.
+    ''' </summary>
+    Public Function ResizeImage(ByVal img As Image) As Image
+        If img Is Nothing Then Return Nothing
+        Return New Bitmap(img, 32, 32)
+    End Function
     ''' <summary>
     ''' Synchronous artist lookup. It returns True only when the service reports a largest image
     ''' URL, and as a side effect it loads that image into picTempCover.
@@ -7630,6 +7760,42 @@ Partial Public Class Player
         End If
     End Sub
 
+    Private Delegate Sub _readIDTagToTab(ByVal strFile As String)
+
+    ''' <summary>
+    ''' Sets a text box of the ID tag page from any thread.
+    ''' </summary>
+    Private Sub SetIDText(ByVal ctl As Control, ByVal strText As String)
+        If ctl.InvokeRequired Then
+            ctl.Invoke(New Action(Of Control, String)(AddressOf SetIDText), ctl, strText)
+        Else
+            ctl.Text = strText
+        End If
+    End Sub
+
+    Private Sub SetTitleText(ByVal strText As String)
+        SetIDText(txtIDTitle, strText)
+    End Sub
+
+    Private Sub SetArtistText(ByVal strText As String)
+        SetIDText(txtIDArtist, strText)
+    End Sub
+
+    Private Sub SetAlbumText(ByVal strText As String)
+        SetIDText(txtIDAlbum, strText)
+    End Sub
+
+    Private Sub SetTrackText(ByVal strText As String)
+        SetIDText(txtIDTrack, strText)
+    End Sub
+
+    Private Sub SetyearText(ByVal strText As String)
+        SetIDText(txtIDYear, strText)
+    End Sub
+
+    Private Sub SetGenreText(ByVal strText As String)
+        SetIDText(txtIDGenre, strText)
+    End Sub
     ''' <summary>
     ''' btnIDSave.Tag is cleared first and set to strFile only after the tag was read. If
     ''' ReadFromTag throws, Tag stays "" and btnIDSave_Click does nothing.
@@ -7682,6 +7848,12 @@ Partial Public Class Player
 
     End Sub
 
+    ''' <summary>
+    ''' Only a file on this machine gets tags; web streams and iTunes tracks are left alone.
+    ''' </summary>
+    Private Function CheckFilename(ByVal strFile As String) As Boolean
+        Return File.Exists(strFile)
+    End Function
     ''' <summary>
     ''' With one row selected, every box is written to the file named in btnIDSave.Tag. With several
     ''' rows, artist, album, year and genre from the boxes go to each selected file, while title and
@@ -8370,6 +8542,22 @@ Partial Public Class Player
             dev = New DevComponents.DotNetBar.ComboBoxItem
             dev.Text = info.name
             cmbDevice.Items.Add(dev)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lists the BASS add-ons of the Addons folder with their description and version.
+    ''' </summary>
+    Public Sub ShowPlugins()
+        Dim plugins As Hashtable = Bass.BASS_PluginLoadDirectory(My.Application.Info.DirectoryPath + "\Addons")
+        lvPlugins.Nodes.Clear()
+        If plugins Is Nothing Then Exit Sub
+        For Each sFile As String In plugins.Values
+            Dim v As FileVersionInfo = FileVersionInfo.GetVersionInfo(sFile)
+            Dim n As New Node(Path.GetFileName(sFile))
+            n.Cells.Add(New Cell(v.FileDescription))
+            n.Cells.Add(New Cell(v.FileVersion))
+            lvPlugins.Nodes.Add(n)
         Next
     End Sub
 
@@ -9322,6 +9510,10 @@ Partial Public Class Player
 
 #Region "Safe_Threads"
 
+    Private Delegate Sub SetTextCallback(ByVal cValue As Long)
+    Private Delegate Sub textDelegate(ByVal itemText As String)
+    Private Delegate Sub addItemToSongsDelegate(ByVal item As DevComponents.AdvTree.Node)
+    Private Delegate Sub clearListDelegate()
     Private Sub SetText(ByVal cValue As Long)
         ' Progress events can arrive off the form's thread. Invoke re-enters this method on the
         ' form's thread.

@@ -59,6 +59,7 @@ Namespace LastFmLib.API20.Types
 
     Public Class ArtistInfo
         Inherits Entry
+        Public Property Summary As String = ""
     End Class
 
     Public Class AlbumInfo
@@ -131,6 +132,14 @@ End Namespace
 Namespace LastFmLib.API20.Tracks
     Public Class TrackGetSimilar
         Inherits Request(Of List(Of Types.Track))
+        Public Property Track As Types.Track
+        Public Sub New(ByVal track As Types.Track)
+            Me.Track = track
+        End Sub
+    End Class
+
+    Public Class TrackGetTopTags
+        Inherits Request(Of Dictionary(Of String, Uri))
         Public Property Track As Types.Track
         Public Sub New(ByVal track As Types.Track)
             Me.Track = track
