@@ -3770,7 +3770,7 @@ Partial Public Class Player
 
 #Region "Un4Seen.net FX-Panel"
     ' gain
-    Private WithEvents _gain As BassFxGain
+    Private WithEvents _gain As DSP_Gain
 
 #Region "Gain"
     Private Sub buttonSetGain_Click(ByVal sender As [Object], ByVal e As EventArgs) Handles buttonSetGain.Click
