@@ -82,7 +82,7 @@ Public Class myAddIn
         GetSuffix = ".als"
     End Function
     Public Sub ShowConfig() Implements gallera.interface2.IPlugin2.ShowConfig
-        MsgBox("No config available.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Info""")
+        MsgBox("No config available.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Info")
     End Sub
     Public Sub About() Implements gallera.interface2.IPlugin2.About
         Dim strAbout As String = "PelraVex Transcoder v5 MP4 ALS Addin" & vbLf

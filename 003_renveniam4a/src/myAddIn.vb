@@ -118,7 +118,7 @@ Public Class myAddIn
 
 
         faac.FAAC_NoMidSide = My.Settings.FAAC_NoMidCoding
-        faac.FAAC_EnableTNS = My.Settings.FAAC_EnableTNS
+        faac.FAAC_EnableTNS = My.Settings.FAAC_TNS
         ' Later lines override earlier ones, so Main wins over LTP and LTP wins over LC. If
         ' none is set, the encoder keeps its own object type.
         If My.Settings.FAAC_LC = True Then faac.FAAC_ObjectType = "LC"
@@ -147,12 +147,16 @@ Public Class myAddIn
         End While
         ' Stop finishes the output file, so it has to run before the stream it is attached to
         ' is freed.
-        faac.Stop()
+        Dim ok As Boolean = faac.Stop()
         'cleanup
         Bass.BASS_StreamFree(wavStream)
         ' Releasing BASS here lets the next call's BASS_Init succeed.
         Bass.BASS_Free()
-        Return False
+        Return ok
+    End Function
+
+    Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
+        Return ""
     End Function
 
     Public Function GetSuffix() As String Implements gallera.interface2.IPlugin2.GetSuffix

@@ -74,7 +74,7 @@ Public Class myAddIn
 
     Public ReadOnly Property Name() As String Implements gallera.interface2.IPlugin2.Name
         Get
-            Return "PelraVex Transcoder MPC AddIn"
+            Return "PelraVex Transcoder WAV AddIn"
         End Get
     End Property
 
@@ -130,7 +130,7 @@ Public Class myAddIn
         End While
 
         'wait until all encoded data is written out
-        encoder.Stop()
+        processFile = encoder.Stop()
         ' The encoder is stopped first so it finishes with the stream before the stream is freed.
         Bass.BASS_StreamFree(stream)
         ' This releases the device set up at the start of this call. Every call initialises and
@@ -141,6 +141,10 @@ Public Class myAddIn
     Private Function CreateFlacRules() As String
         Dim rv As String = ""
         Return rv
+    End Function
+
+    Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
+        Return ""
     End Function
 
     Public Function GetSuffix() As String Implements gallera.interface2.IPlugin2.GetSuffix

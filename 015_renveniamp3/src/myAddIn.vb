@@ -182,7 +182,7 @@ Public Class myAddIn
         End While
         ' Stop the encoder before the stream is freed, so it has received all the data and can
         ' finish the output file.
-        myEncoderLame.Stop()
+        processFile = myEncoderLame.Stop()
 
 
         Bass.BASS_StreamFree(myBassStream)
@@ -190,7 +190,7 @@ Public Class myAddIn
         ' file.
         Bass.BASS_Free()
 
-        Return True
+        Return processFile
     End Function
 
     Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions

@@ -111,13 +111,17 @@ Public Class myAddIn
             End While
 
             ' stop the encoder
-            encoderFlac.Stop()
+            ret = encoderFlac.Stop()
             ' The encoder is stopped before the stream and BASS are freed, because it takes its
             ' data from this handle.
             Un4seen.Bass.Bass.BASS_StreamFree(Handle)
             Un4seen.Bass.Bass.BASS_Free()
         End If
         Return ret
+    End Function
+
+    Public Function MoreOptions() As String Implements IPlugin2.MoreOptions
+        Return ""
     End Function
 
     Public Function GetSuffix() As String Implements IPlugin2.GetSuffix

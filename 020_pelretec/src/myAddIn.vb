@@ -79,11 +79,15 @@ Public Class myAddIn
         Loop
 
         ' Stop
-        encoder.Stop()
+        processFile = encoder.Stop()
         ' The stream is freed before BASS_Free, which releases the device opened above.
         Bass.BASS_StreamFree(handle)
         Bass.BASS_Free()
     End Function
+    Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
+        Return ""
+    End Function
+
     Public Function GetSuffix() As String Implements gallera.interface2.IPlugin2.GetSuffix
         ' The suffix includes the leading dot.
         Return ".ogg"
@@ -120,11 +124,11 @@ Public Class myAddIn
         Return ""
     End Function
 
-    Public Function isMDI() As Boolean
+    Public Function isMDI() As Boolean Implements gallera.interface2.IPlugin2.isMDI
         Return False
     End Function
 
-    Public Function GetMDIFormName() As String
+    Public Function GetMDIFormName() As String Implements gallera.interface2.IPlugin2.GetMDIFormName
         Return "main"
     End Function
 

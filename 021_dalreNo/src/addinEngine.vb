@@ -30,7 +30,7 @@ Public Class addinEngine
 
         Try
 
-            For Each aFile In aFolder.GetFiles("renvenia*.dll")
+            For Each aFile In aFolder.GetFiles("renvenia*.dll").Concat(aFolder.GetFiles("dorbera.dll")).Concat(aFolder.GetFiles("pelretec.dll"))
                 aLocation = aFile.FullName.ToString
                 ' For example, renveniaZip.dll gives the type name renveniaZip.myAddIn; each add-in
                 ' must define that class.

@@ -1,7 +1,7 @@
 ' Stand-in for Un4seen's Bass.Net (not to be had here): an audio engine with no sound device.
 Namespace Un4seen.Bass
 
-    Public NotInheritable Class BassNet
+    Partial Public NotInheritable Class BassNet
 
         ''' <summary>
         ''' Registration of the engine. The stand-in keeps no key and grants nothing.
