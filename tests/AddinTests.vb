@@ -10,11 +10,13 @@ Public Class AddinTests
     Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "addintests")
     Private Shared ReadOnly Wav As String = MakeWav()
 
-    ' Each add-in's file and the format ffprobe reads from its output (ALS and TAK: the FLAC their stand-ins write).
+    ' Each add-in's file and the format/codec ffprobe reads from its output (ALS and TAK: the FLAC their stand-ins write).
     Private Shared ReadOnly Formats As New Dictionary(Of String, String) From {
-        {"renvenia_als.dll", "flac"}, {"renvenia_m4a.dll", "mov,mp4,m4a,3gp,3g2,mj2"}, {"dorbera.dll", "flac"},
-        {"renvenia_wav.dll", "wav"}, {"renvenia_mp3.dll", "mp3"}, {"renvenia_tta.dll", "tta"},
-        {"renvenia_flac.dll", "flac"}, {"pelretec.dll", "ogg"}}
+        {"renvenia_als.dll", "flac/flac"}, {"renvenia_m4a.dll", "mov,mp4,m4a,3gp,3g2,mj2/aac"}, {"dorbera.dll", "flac/flac"},
+        {"renvenia_wav.dll", "wav/pcm_s16le"}, {"renvenia_mp3.dll", "mp3/mp3"}, {"renvenia_tta.dll", "tta/tta"},
+        {"renvenia_flac.dll", "flac/flac"}, {"pelretec.dll", "ogg/vorbis"}, {"renvenia_aacplus.dll", "aac/aac"},
+        {"renvenia_mp2.dll", "mp3/mp2"}, {"renvenia_wv.dll", "wv/wavpack"}, {"renvenia_neroaac.dll", "mov,mp4,m4a,3gp,3g2,mj2/aac"},
+        {"renvenia_wma.dll", "asf/wmav2"}}
 
     Private Shared Function MakeWav() As String
         Directory.CreateDirectory(Dir)
@@ -29,6 +31,10 @@ Public Class AddinTests
             p.WaitForExit()
             Return o.Trim()
         End Using
+    End Function
+
+    Private Shared Function Probe(ByVal file As String, ByVal entries As String) As String()
+        Return Run("ffprobe", "-v error -show_entries " & entries & " -of default=nw=1:nk=1 """ & file & """").Split(ChrW(10))
     End Function
 
     Private Shared Function Addins() As Dictionary(Of String, IPlugin2)
@@ -82,7 +88,7 @@ Public Class AddinTests
         Dim host = gallera.My.MyProject.Forms.gxATB
         If Not host.Visible Then host.Show()
         Dim names = Addins().Values.Select(Function(a) a.Name).ToList()
-        Assert.Superset(Formats.Keys.ToHashSet(), Addins().Keys.ToHashSet())
+        Assert.Equal(Formats.Keys.OrderBy(Function(k) k), Addins().Keys.OrderBy(Function(k) k))
         Assert.Superset(names.ToHashSet(), host.lstAddIns.Items.Cast(Of String).ToHashSet())
         Using s As New gallera.host.settings
             s.Show()
@@ -97,9 +103,9 @@ Public Class AddinTests
     Public Sub ProcessFileWritesItsFormat()
         For Each a In Addins().Values.Where(Function(x) Formats.ContainsKey(x.dll))
             Assert.True(Encode(a, Wav), a.dll)
-            Dim probe = Run("ffprobe", "-v error -show_entries format=format_name,duration -of default=nw=1:nk=1 """ & a.strDestinationFile & """").Split(ChrW(10))
-            Assert.Equal(Formats(a.dll), probe(0))
-            Assert.InRange(Double.Parse(probe(1), Globalization.CultureInfo.InvariantCulture), 1.95, 2.1)
+            Dim p = Probe(a.strDestinationFile, "stream=codec_name:format=format_name,duration")
+            Assert.Equal(Formats(a.dll), p(1) & "/" & p(0))
+            Assert.InRange(Double.Parse(p(2), Globalization.CultureInfo.InvariantCulture), 1.95, 2.1)
         Next
     End Sub
 
@@ -151,6 +157,45 @@ Public Class AddinTests
                                                                                                   f.chkTAK_Verify.Checked = True
                                                                                                   f.btnOK.PerformClick()
                                                                                               End Sub, " -v ")
+        Configure(Of renvenia_mp3.Config)(renvenia_mp3.My.MySettings.Default, "renvenia_mp3.dll", "lame.exe", Sub(f)
+                                                                                                                  f.btnMore.PerformClick()
+                                                                                                                  Dim more = Application.OpenForms.OfType(Of renvenia_mp3.Config2).Single()
+                                                                                                                  more.chkCopyright.Checked = True
+                                                                                                                  more.btnOK.PerformClick()
+                                                                                                                  f.btnCancel.PerformClick()
+                                                                                                              End Sub, " -c ")
+        Configure(Of renvenia_aacplus.Config)(renvenia_aacplus.My.MySettings.Default, "renvenia_aacplus.dll", "enc_aacPlus.exe", Sub(f)
+                                                                                                                                 f.optUseAACHigh.Checked = True
+                                                                                                                                 f.cmbAACHigh.Text = "160"
+                                                                                                                                 f.btnOK.PerformClick()
+                                                                                                                             End Sub, "--br 160000 --high")
+        Configure(Of renvenia_mp2.Config)(renvenia_mp2.My.MySettings.Default, "renvenia_mp2.dll", "twolame.exe", Sub(f)
+                                                                                                                     f.cmbChannels.Text = "Mono"
+                                                                                                                     f.btnOK.PerformClick()
+                                                                                                                 End Sub, "-m m")
+        Configure(Of renvenia_wv.config)(renvenia_wv.My.MySettings.Default, "renvenia_wv.dll", "wavpack.exe", Sub(f)
+                                                                                                                  f.chkWVFastMode.Checked = True
+                                                                                                                  f.btnOK.PerformClick()
+                                                                                                              End Sub, " -f ")
+        Configure(Of renvenia_neroaac.Config)(renvenia_neroaac.My.MySettings.Default, "renvenia_neroaac.dll", "neroAacEnc.exe", Sub(f)
+                                                                                                                                f.optCBR.Checked = True
+                                                                                                                                f.btnSave.PerformClick()
+                                                                                                                            End Sub, "-cbr 128000")
+        ' WMA is encoded through BassWma, with no program: its saved Mono option shows in the file.
+        Dim wma = Addins()("renvenia_wma.dll")
+        Try
+            wma.ShowConfig()
+            Dim form = Application.OpenForms.OfType(Of renvenia_wma.config).Single()
+            Assert.Contains(128000, form.cmbCBR_Bitrates.Items.Cast(Of Integer))
+            form.optMono.Checked = True
+            form.btnOK.PerformClick()
+            renvenia_wma.My.MySettings.Default.Reload()
+            Encode(wma, Wav)
+            Assert.Equal("1", Probe(wma.strDestinationFile, "stream=channels")(0))
+        Finally
+            renvenia_wma.My.MySettings.Default.Reset()
+        End Try
+        Assert.Equal("About", MessageBoxTitle(AddressOf wma.About))
         For Each dll In {"renvenia_als.dll", "renvenia_wav.dll", "renvenia_tta.dll"}
             Assert.Equal("Info", MessageBoxTitle(AddressOf Addins()(dll).ShowConfig))
         Next

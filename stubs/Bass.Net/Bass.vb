@@ -33,6 +33,13 @@ Namespace Un4seen.Bass
         BASS_ACTIVE_PAUSED = 3
     End Enum
 
+    Partial Public NotInheritable Class BASS_CHANNELINFO
+        Public freq As Integer
+        Public chans As Integer
+        Public flags As BASSFlag
+        Public filename As String
+    End Class
+
     Partial Public NotInheritable Class Bass
 
         Friend Shared ReadOnly Streams As New Dictionary(Of Integer, BassStream)
@@ -73,6 +80,13 @@ Namespace Un4seen.Bass
             Dim s As BassStream = Nothing
             If Not Streams.TryGetValue(handle, s) OrElse s.Ended Then Return BASSActive.BASS_ACTIVE_STOPPED
             Return BASSActive.BASS_ACTIVE_PLAYING
+        End Function
+
+        ''' <summary>The stream's sample format, or Nothing for an unknown handle.</summary>
+        Public Shared Function BASS_ChannelGetInfo(ByVal handle As Integer) As BASS_CHANNELINFO
+            Dim s As BassStream = Nothing
+            If Not Streams.TryGetValue(handle, s) Then Return Nothing
+            Return New BASS_CHANNELINFO With {.freq = s.Freq, .chans = s.Chans, .flags = s.Flags, .filename = s.File}
         End Function
 
         ''' <summary>Reads decoded bytes (-1 at the end or for an unknown handle).</summary>
@@ -123,6 +137,7 @@ Namespace Un4seen.Bass
                 End Select
             Next
             If s.Freq = 0 OrElse s.Chans = 0 Then Return Nothing
+            If (flags And BASSFlag.BASS_SAMPLE_MONO) <> 0 Then s.Chans = 1
             Return s
         End Function
 

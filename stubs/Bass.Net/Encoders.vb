@@ -47,7 +47,7 @@ Namespace Un4seen.Bass.Misc
             End Get
         End Property
 
-        Protected Shared Function Num(ByVal value As Double) As String
+        Protected Shared Function Num(ByVal value As Single) As String
             Return value.ToString(CultureInfo.InvariantCulture)
         End Function
 
@@ -268,6 +268,116 @@ Namespace Un4seen.Bass.Misc
                 If FAAC_MpegVersion > 0 Then c &= " --mpeg-vers " & FAAC_MpegVersion
                 If FAAC_RawBitstream Then c &= " -r"
                 Return c & " -o " & Output & " " & Input
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>HE-AAC (AAC+) through Winamp's enc_aacPlus.exe.</summary>
+    Public Class EncoderWinampAACplus
+        Inherits BaseEncoder
+        Public AACPlus_Bitrate As Integer = 64
+        Public AACPlus_High As Boolean
+        Public AACPlus_NoPS, AACPlus_DualChannel, AACPlus_IndependentStereo, AACPlus_Mpeg2 As Boolean
+
+        Public Sub New(ByVal channel As Integer)
+            MyBase.New(channel, "enc_aacPlus.exe")
+        End Sub
+
+        Public Overrides ReadOnly Property EncoderCommandLine As String
+            Get
+                Return Input & " " & Output & " --br " & AACPlus_Bitrate * 1000 & If(AACPlus_High, " --high", "") & If(AACPlus_NoPS, " --nops", "") &
+                    If(AACPlus_DualChannel, " --dc", "") & If(AACPlus_IndependentStereo, " --is", "") & If(AACPlus_Mpeg2, " --mpeg2aac", "")
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>MPEG-1 Layer 2 through twolame.exe, which takes headless PCM.</summary>
+    Public Class EncoderTwoLAME
+        Inherits BaseEncoder
+
+        Public Enum TWOLAMEMode
+            Auto
+            Stereo
+            JointStereo
+            DualChannel
+            Mono
+        End Enum
+
+        Public TWOLAME_Mode As TWOLAMEMode
+        Public TWOLAME_Bitrate As Integer = 192
+        Public TWOLAME_UseVBR As Boolean
+        Public TWOLAME_VBRLevel As Integer = 5
+
+        Public Sub New(ByVal channel As Integer)
+            MyBase.New(channel, "twolame.exe")
+        End Sub
+
+        Protected Overrides ReadOnly Property RawInput As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property EncoderCommandLine As String
+            Get
+                Dim c = If(InputFile Is Nothing, "-r -s " & Channel?.Freq & " -N " & Channel?.Chans & " ", "")
+                c &= "-m " & "asjdm"(TWOLAME_Mode) & If(TWOLAME_Mode = TWOLAMEMode.Mono, " -a", "")
+                c &= If(TWOLAME_UseVBR, " -V " & TWOLAME_VBRLevel, " -b " & TWOLAME_Bitrate)
+                Return c & " " & Input & " " & Output
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>WavPack through wavpack.exe.</summary>
+    Public Class EncoderWavPack
+        Inherits BaseEncoder
+        Public WV_UseHybrid As Boolean
+        Public WV_HybridBitrate As Integer = 320
+        Public WV_NoiseShapingOff, WV_CalculatePeak, WV_CreateCorrectionFile, WV_MaximumHybrid, WV_FastMode, WV_LowPriority As Boolean
+
+        Public Sub New(ByVal channel As Integer)
+            MyBase.New(channel, "wavpack.exe")
+        End Sub
+
+        Public Overrides ReadOnly Property EncoderCommandLine As String
+            Get
+                Dim c = "-y -i"
+                If WV_UseHybrid Then c &= " -b" & WV_HybridBitrate & If(WV_CreateCorrectionFile, " -c", "") & If(WV_MaximumHybrid, " -cc", "") & If(WV_CalculatePeak, " -n", "")
+                If WV_NoiseShapingOff Then c &= " -s0"
+                If WV_FastMode Then c &= " -f"
+                If WV_LowPriority Then c &= " -l"
+                Return c & " " & Input & " -o " & Output
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>AAC through neroAacEnc.exe.</summary>
+    Public Class EncoderNeroAAC
+        Inherits BaseEncoder
+
+        Public Enum NEROAACProfile
+            Auto
+            LC
+            HE
+            HEv2
+        End Enum
+
+        Public NERO_Profile As NEROAACProfile
+        Public NERO_UseCBR As Boolean
+        Public NERO_Bitrate As Integer = 128
+        Public NERO_Quality As Single = 0.4
+        Public NERO_2Pass As Boolean
+
+        Public Sub New(ByVal channel As Integer)
+            MyBase.New(channel, "neroAacEnc.exe")
+        End Sub
+
+        Public Overrides ReadOnly Property EncoderCommandLine As String
+            Get
+                Dim c = "-ignorelength " & If(NERO_UseCBR, "-cbr " & NERO_Bitrate * 1000, "-q " & Num(NERO_Quality))
+                If NERO_Profile <> NEROAACProfile.Auto Then c &= " -" & NERO_Profile.ToString().ToLower()
+                If NERO_2Pass Then c &= " -2pass"
+                Return c & " -if " & Input & " -of " & Output
             End Get
         End Property
     End Class
