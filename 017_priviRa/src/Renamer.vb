@@ -118,7 +118,7 @@ Partial Public Class Renamer
     Private Sub Renamer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadRootTree()
         ' Set on load so every later database call uses this folder.
-        dbPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\PelraVexTranscoder"
+        dbPath = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         txtSettings2.Text = My.Settings.TagToFilename
         cmbTrackFormat.Text = My.Settings.TrackFormat
         txtSetting.Text = My.Settings.FilenameToTag_Setting
@@ -306,12 +306,7 @@ Partial Public Class Renamer
         strname = RemoveUnChars(strname)
         strname = ReplaceUnChars(strname)
 
-        ' A drive root such as "C:\" already ends in a backslash, so no separator is added.
-        If Len(strPath) > 3 Then
-            strname = strPath & "\" & strname & strExt
-        Else
-            strname = strPath & strname & strExt
-        End If
+        strname = Path.Combine(strPath, strname & strExt)
 
         txtNewFilename.Text = strname
 
@@ -465,7 +460,7 @@ Partial Public Class Renamer
 
         ' Rules run in list order, so a later rule sees the output of an earlier one. Tag holds
         ' the character to find and cell 1 holds its replacement.
-        For Each node In lvReplace.Nodes
+        For Each node In lvReplace2.Nodes
             strShould = CStr(node.Tag)
             strNewShould = node.Cells(1).Text
 
@@ -856,7 +851,7 @@ Partial Public Class Renamer
     Private Sub UnselectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnselectAllToolStripMenuItem.Click
         lView.SelectedNodes.Clear()
     End Sub
-    Public Sub RenameFromFile(ByVal strFileName As String, ByVal strFile As String)
+    Public Sub RenameFromFile(ByVal strFileName As String, ByVal strFile As String, Optional ByVal bTest As Boolean = False)
         Dim bExit As Boolean
         Dim ListPerformer As List(Of String)
         Dim st As GenericTag
@@ -1020,7 +1015,7 @@ Partial Public Class Renamer
         strChar3 = Mid(strSetting, lPosValue2, 2)
         If lPosValue3 = 0 Then
             If lPosValue2 + 1 <> Len(strSetting) Then
-                strEnd3 = Mid(strSetting, lPosValue + 2, Len(strSetting) - lPosValue2 - 2)
+                strEnd3 = Mid(strSetting, lPosValue2 + 2, Len(strSetting) - lPosValue2 - 2)
                 strFormatValue3 = Mid(strFile, strValue2 + Len(strEnd2), Len(strFile) - strValue2 - Len(strEnd3) - 2)
                 bExit = True
             Else
@@ -1059,7 +1054,7 @@ Partial Public Class Renamer
         strChar4 = Mid(strSetting, lPosValue3, 2)
         If lPosValue4 = 0 Then
             If lPosValue3 + 1 <> Len(strSetting) Then
-                strEnd4 = Mid(strSetting, lPosValue2 + 2, Len(strSetting) - lPosValue3 - 2)
+                strEnd4 = Mid(strSetting, lPosValue3 + 2, Len(strSetting) - lPosValue3 - 2)
                 strFormatValue4 = Mid(strFile, strValue3 + Len(strEnd3), Len(strFile) - strValue3 - Len(strEnd4) - 2)
                 bExit = True
             Else
@@ -1101,16 +1096,16 @@ Partial Public Class Renamer
         strChar5 = Mid(strSetting, lPosValue4, 2)
         If lPosValue5 = 0 Then
             If lPosValue4 + 1 <> Len(strSetting) Then
-                strEnd5 = Mid(strSetting, lPosValue3 + 2, Len(strSetting) - lPosValue4 - 2)
+                strEnd5 = Mid(strSetting, lPosValue4 + 2, Len(strSetting) - lPosValue4 - 2)
                 strFormatvalue5 = Mid(strFile, strValue4 + Len(strEnd4), Len(strFile) - strValue4 - Len(strEnd5) - 2)
                 bExit = True
             Else
-                strFormatvalue5 = Mid(strFile, strValue4 + Len(strEnd4), Len(strFile) - strValue4 - Len(strEnd4))
+                strFormatvalue5 = Mid(strFile, strValue4 + Len(strEnd4), Len(strFile) - strValue4 - Len(strEnd4) + 1)
                 bExit = True
             End If
         Else
-            strEnd5 = Mid(strSetting, lPosValue4 + 2, lPosValue3 - (lPosValue4 + 2))
-            strValue5 = InStr(strValue4 + Len(strEnd5), strFile, strEnd5, CompareMethod.Text)
+            strEnd5 = Mid(strSetting, lPosValue4 + 2, lPosValue5 - (lPosValue4 + 2))
+            strValue5 = InStr(strValue4 + Len(strEnd4), strFile, strEnd5, CompareMethod.Text)
             strFormatvalue5 = Mid(strFile, strValue4 + Len(strEnd4), strValue5 - (strValue4 + Len(strEnd4)))
         End If
 
@@ -1161,6 +1156,12 @@ WriteTag:
         strAlbum = FormatChar(strAlbum)
         strTitle = FormatChar(strTitle)
         strArtist = FormatChar(strArtist)
+        ' A test run (TestRenaming) shows in the Sample box what would be written, and writes nothing.
+        If bTest Then
+            lblAlbum.Text = strAlbum : lblArtist.Text = strArtist : lblTitle.Text = strTitle
+            lblYear.Text = strYear : lblTrack.Text = strTrack
+            Exit Sub
+        End If
 
         st = New GenericTag(strFileName)
         st.ReadFromTag()
@@ -1223,6 +1224,63 @@ WriteTag:
     End Function
     Private Sub lView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lView.Click
 
+    End Sub
+
+    ''' <summary>
+    ''' Fills the Sample box with the tags that Filename to Tag would write for the file in
+    ''' lblFile; a name that does not fit the pattern leaves it empty.
+    ''' </summary>
+    Public Sub TestRenaming()
+        lblAlbum.Text = "" : lblArtist.Text = "" : lblTitle.Text = "" : lblYear.Text = "" : lblTrack.Text = ""
+        Try
+            RenameFromFile(lblFile.Text, lblFile.Text, True)
+        Catch
+        End Try
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ' Filename to Tag for every selected file; the bar counts the selected ones.
+        pgFilenameToTag.Maximum = lView.SelectedNodes.Count
+        pgFilenameToTag.Value = 0
+        For Each Node As DevComponents.AdvTree.Node In lView.Nodes
+            If Node.IsSelected Then
+                RenameFromFile(Node.Tag, Node.Tag)
+                pgFilenameToTag.Value = pgFilenameToTag.Value + 1
+            End If
+        Next
+    End Sub
+
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+        For Each node As Node In lvReplace.Nodes.Cast(Of Node).Where(Function(n) n.IsSelected).ToList()
+            lvReplace.Nodes.Remove(node)
+        Next
+        saveReplace()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the case option of Filename to Tag as Renamer_Load reads it: 1 lower, 2 upper, 3 first
+    ''' upper.
+    ''' </summary>
+    Private Sub optChar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLow.Click, optUp.Click, optFirst.Click
+        If optLow.Checked = True Then My.Settings.FilenameToTag_Char = 1
+        If optUp.Checked = True Then My.Settings.FilenameToTag_Char = 2
+        If optFirst.Checked = True Then My.Settings.FilenameToTag_Char = 3
+        My.Settings.Save()
+        TestRenaming()
+    End Sub
+
+    Private Sub txtSetting_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSetting.TextChanged
+        My.Settings.FilenameToTag_Setting = txtSetting.Text
+        My.Settings.Save()
+        TestRenaming()
+    End Sub
+
+    Private Sub sysTree_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sysTree.Click
+        ' A click on a folder lists its files, as opening it does.
+        Dim node As Node = sysTree.SelectedNode
+        If node Is Nothing Then Exit Sub
+        If TypeOf node.Tag Is DriveInfo Then LoadDirectories(node, CType(node.Tag, DriveInfo).RootDirectory, False)
+        If TypeOf node.Tag Is DirectoryInfo Then LoadDirectories(node, CType(node.Tag, DirectoryInfo), False)
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click

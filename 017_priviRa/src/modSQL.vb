@@ -2,18 +2,39 @@ Imports System.Data.SQLite
 Module modSQL
 
     ''' <summary>
+    ''' The database is always the file mygxdb.s3db inside dbPath; the folder is made when missing.
+    ''' </summary>
+    Private Function ConString(ByVal dbPath As String) As String
+        IO.Directory.CreateDirectory(dbPath)
+        Return "Data Source=" & IO.Path.Combine(dbPath, "mygxdb.s3db")
+    End Function
+
+    ''' <summary>
+    ''' Makes the Player's tables when they are missing: files (one row per file, in the column
+    ''' order of the Player's INSERT), Playlist (the files of the playlist) and CustomPlaylist
+    ''' (Kind, Name, UserSQL, UserDefine).
+    ''' </summary>
+    Private Sub MakeTables(ByVal mConnection As SQLiteConnection)
+        Dim mCommand As New SQLiteCommand(mConnection)
+        mCommand.CommandText = "Create table if not exists files (FullName text primary key, ShortName text, Path text, " & _
+            "Size integer, Title text, Artist text, Album text, Track integer, Year integer, Genre text, Comment text, " & _
+            "Rating integer, PlayCount integer, Mood integer, Duration integer, LastPlayed text, AddToDB text, " & _
+            "SampleRate integer, Bitrate integer, Extra1 text, Extra2 text, AudioType text);" & _
+            "Create table if not exists Playlist (FullName text primary key);" & _
+            "Create table if not exists CustomPlaylist (Kind text, Name text primary key, UserSQL text, UserDefine text)"
+        mCommand.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
     ''' Runs an SQL statment and returns the outcome in a DataTable
     ''' </summary>
     Public Function GetDataTable(ByVal sql As String, ByVal dbPath As String) As DataTable
         Dim mConnection As SQLiteConnection
         Dim dt As New DataTable
-        ' The database is always the file mygxdb.s3db inside dbPath; a dbPath of "db" gives "Data
-        ' Source=db\mygxdb.s3db".
-        Dim ConString As String = "Data Source=" & dbPath & "\mygxdb.s3db"
-
-        mConnection = New SQLiteConnection(ConString)
+        mConnection = New SQLiteConnection(ConString(dbPath))
         Try
             mConnection.Open()
+            MakeTables(mConnection)
             Dim mCommand As New SQLiteCommand(mConnection)
             mCommand.CommandText = sql
             Dim reader As SQLiteDataReader = mCommand.ExecuteReader()
@@ -37,10 +58,10 @@ Module modSQL
     Function ExecuteNonQuery(ByVal sql As String, ByVal dbPath As String) As Integer
 
         Dim mConnection As SQLiteConnection
-        Dim ConString As String = "Data Source=" & dbPath & "\mygxdb.s3db"
-        mConnection = New SQLiteConnection(ConString)
+        mConnection = New SQLiteConnection(ConString(dbPath))
         ' Nothing here is caught; open and SQL errors reach the caller.
         mConnection.Open()
+        MakeTables(mConnection)
         Dim mCommand As New SQLiteCommand(mConnection)
         mCommand.CommandText = sql
         Dim RowsAffected As Integer = mCommand.ExecuteNonQuery()
@@ -51,9 +72,10 @@ Module modSQL
     ''' Runs a query on the DB
     ''' </summary>
     Function ExecuteScalar(ByVal sql As String, ByVal dbPath As String) As String
-        Dim mConnection As New SQLiteConnection("Data Source=" & dbPath & "\myGXDB.s3db")
+        Dim mConnection As New SQLiteConnection(ConString(dbPath))
         ' Open is outside the Try, so a failure to open throws; only command errors are caught.
         mConnection.Open()
+        MakeTables(mConnection)
         Try
             Dim mCommand As New SQLiteCommand(mConnection)
             mCommand.CommandText = sql

@@ -74,7 +74,7 @@ Public Class myPlugin : Implements gallera.interface.IPlugin
 
 #Region " RenamerEvents "
     Public Event FileDone(ByVal nFile As Long, ByVal nFiles As Long)
-    Public Function CreateWinInstance(ByVal myFiles As List(Of String)) As Long Implements gallera.interface.IPlugin.CreateWinInstance
+    Public Function CreateWinInstance(ByVal myFiles As List(Of String)) As Long
         Dim mF As String
         Dim myRenamer As New Renamer
         myRenamer.WindowState = FormWindowState.Normal
@@ -93,7 +93,7 @@ Public Class myPlugin : Implements gallera.interface.IPlugin
         Return Nothing
     End Function
 
-    Public Function TagDirect(ByVal sFile As String, ByVal dFile As String, ByVal dFormat As String) As Boolean Implements gallera.interface.IPlugin.TagDirect
+    Public Function TagDirect(ByVal sFile As String, ByVal dFile As String, ByVal dFormat As String) As Boolean
     End Function
 #End Region
 End Class
