@@ -4,7 +4,7 @@ set -e
 cd "$(dirname "$0")"
 if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v ffmpeg >/dev/null; then
     apt-get update -q
-    DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth ffmpeg libsqlite3-0 \
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth ffmpeg libsqlite3-0 xdg-utils \
         lame flac wavpack vorbis-tools twolame
 fi
 dotnet build PelraVex.slnx -nologo -v q

@@ -30,8 +30,8 @@ Public Class VideoTranscoder
 
         With oFile
             .Title = "Search FFMPEG.EXE"
-            .FileName = "ffmpeg.exe"
-            .Filter = "FFMPEG Lib (ffmpeg.exe)|ffmpeg.exe"
+            .FileName = "ffmpeg"
+            .Filter = "FFMPEG Lib (ffmpeg)|ffmpeg*"
             .Multiselect = False
             .CheckFileExists = True
         End With
@@ -41,7 +41,7 @@ Public Class VideoTranscoder
                 Exit Sub
             Case Else
 
-                If InStr(oFile.FileName, "ffmpeg.exe") <> 0 Then
+                If InStr(oFile.FileName, "ffmpeg") <> 0 Then
 
                     My.Settings.ffmpegPath = oFile.FileName
                     My.Settings.Save()
@@ -72,6 +72,7 @@ Public Class VideoTranscoder
         ' ######################### Lade Presets ####################
         Dim oPreset As New cPresets
 
+        oPreset.WriteXMLToCFG()
         _mList = oPreset.ReadXML()
 
         FilterCats(_mList)
@@ -189,37 +190,37 @@ Public Class VideoTranscoder
     End Sub
 
     ''' <summary>
-    ''' The batch name is random in 0..10,000,000 under the temp folder. The file deletes itself as
-    ''' its last line, after the optional pause.
+    ''' The shell script's name is random in 0..10,000,000 under the temp folder. The file deletes
+    ''' itself as its last line, after the optional pause. mDest is the row's destination folder.
     ''' </summary>
-    Public Function WriteBatFile(ByVal mPara As String, ByVal mFile1 As String, ByVal mFile2 As String, ByVal mExt As String) As String
+    Public Function WriteBatFile(ByVal mPara As String, ByVal mFile1 As String, ByVal mFile2 As String, ByVal mExt As String, ByVal mDest As String) As String
         Randomize()
         Dim mValue As Integer = CInt(Rnd(1) * 10000000)
 
-        _myBat = My.Computer.FileSystem.SpecialDirectories.Temp & "\gxf_" & mValue & ".bat"
+        _myBat = My.Computer.FileSystem.SpecialDirectories.Temp & "/gxf_" & mValue & ".sh"
 
         Dim mStream As New StreamWriter(_myBat)
-        mStream.WriteLine("chcp 1252 | PROMPT")
-        mStream.WriteLine("title Konvertieren """ & EscapeBatchText(mFile1) & """")
+        mStream.WriteLine("#!/bin/sh")
+        mStream.WriteLine("echo Konvertieren """ & EscapeBatchText(mFile1) & """")
 
         Dim mOut As String = ""
 
         ' A drive root such as "C:\" (length 3) already ends in a separator. So "C:\" gives
-        ' "C:\a.mp4", and "D:\Out" gives "D:\Out\a.mp4".
-        If Len(My.Settings.OutputPath) > 3 Then
-            mOut = My.Settings.OutputPath & "\" & mFile2
+        ' "C:\a.mp4", and "/srv/Out" gives "/srv/Out/a.mp4".
+        If Len(mDest) > 3 Then
+            mOut = mDest & "/" & mFile2
         Else
-            mOut = My.Settings.OutputPath & mFile2
+            mOut = mDest & mFile2
         End If
 
         Dim s As String = """" & EscapeBatchText(My.Settings.ffmpegPath) & """ -i """ & EscapeBatchText(mFile1) & """ " & mPara & " """ & EscapeBatchText(mOut) & """"
         mStream.WriteLine(s)
 
         If My.Settings.PauseAfter = True Then
-            mStream.WriteLine("pause")
+            mStream.WriteLine("read x")
         End If
 
-        mStream.WriteLine("del """ & EscapeBatchText(_myBat) & """")
+        mStream.WriteLine("rm """ & EscapeBatchText(_myBat) & """")
         mStream.Close()
 
         Return _myBat
@@ -227,11 +228,11 @@ Public Class VideoTranscoder
     End Function
 
     ''' <summary>
-    ''' cmd expands %name% inside batch files, so a literal % in a path must be written as %%.
+    ''' sh expands $, ` and \ inside double quotes, so these and " are written with a backslash.
     ''' </summary>
     Private Shared Function EscapeBatchText(ByVal value As String) As String
         If value Is Nothing Then Return ""
-        Return value.Replace("%", "%%")
+        Return System.Text.RegularExpressions.Regex.Replace(value, "([\\""$`])", "\$1")
     End Function
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
@@ -264,7 +265,7 @@ Public Class VideoTranscoder
         For Each mItem In lvFiles.Nodes
             If mItem.IsSelected = True Then
 
-                mFile1 = mItem.Cells.Item(1).Text & "\" & mItem.Text
+                mFile1 = mItem.Cells.Item(1).Text & "/" & mItem.Text
                 mOut = mItem.Cells.Item(4).Text
 
                 mExt = ""
@@ -284,10 +285,10 @@ Public Class VideoTranscoder
                 mFile2 = Replace(myFile.Name, myFile.Extension, "") & "." & mExt
 
                 ' ############## Schreibe Batchfile ####################
-                _myBat = WriteBatFile(mPara, mFile1, mFile2, mExt)
+                _myBat = WriteBatFile(mPara, mFile1, mFile2, mExt, mOut)
                 ' ######################################################
 
-                Shell(_myBat, AppWinStyle.NormalFocus, True)
+                Shell("sh """ & _myBat & """", AppWinStyle.NormalFocus, True)
 
                 ' Shell waits for each batch to finish on the UI thread, so the bar is repainted
                 ' by hand.
@@ -298,7 +299,7 @@ Public Class VideoTranscoder
         Next
 
         If chkShowDirAfter.Checked = True Then
-            Dim s As String = "Explorer.exe "
+            Dim s As String = "xdg-open "
             s = s & """" & My.Settings.OutputPath & """"
             Shell(s, AppWinStyle.NormalFocus, False)
         End If
@@ -318,6 +319,13 @@ Public Class VideoTranscoder
 
     Private Sub chkShowDirAfter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowDirAfter.CheckedChanged
         My.Settings.OpenDestWindow = chkShowDirAfter.Checked
+        My.Settings.Save()
+    End Sub
+
+    Private Sub txtPath_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFFMPEGPath.Validated, txtInputPath.Validated, txtOutputPath.Validated
+        My.Settings.ffmpegPath = txtFFMPEGPath.Text
+        My.Settings.InputPath = txtInputPath.Text
+        My.Settings.OutputPath = txtOutputPath.Text
         My.Settings.Save()
     End Sub
 

@@ -52,10 +52,8 @@ Public Class myPlugin
     End Property
 
     'This is optional, if the Control is placed by the Dragged tool, it will be blank
-    Public ReadOnly Property aButtonText() As String
+    Public ReadOnly Property aButtonText() As String Implements gallera.[interface].IPlugin.aButtonText
         Get
-            ' Unlike the other properties, aButtonText has no Implements clause, so it is not part
-            ' of the IPlugin contract.
             Return IPlugin_aButtonText
         End Get
     End Property
