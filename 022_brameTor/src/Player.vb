@@ -59,7 +59,6 @@ Imports LastFmLib.TypeClasses
 Imports brameTor.gxLyricsWikiAPI
 Imports LastFmLib.WebRequests
 Imports Bass.Net
-Imports TagLib
 Imports System.Collections.Generic
 Imports RattleSoft.UI
 Imports System.Runtime.CompilerServices

@@ -377,6 +377,8 @@ Namespace DevComponents.DotNetBar
         VS2005Dock
         Office2007Document
         Office2007Dock
+        SimulatedTheme
+        Classic
     End Enum
     Public Enum eTabLayoutType
         FitContainer
