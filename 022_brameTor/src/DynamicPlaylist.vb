@@ -12,7 +12,7 @@ Public Class DynamicPlaylist
             Exit Sub
         End If
         Dim dtTest As DataTable
-        Dim DB_Path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        Dim DB_Path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         Dim SQL As String = txtSQL.Text
 
         Try
@@ -31,7 +31,7 @@ Public Class DynamicPlaylist
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        Dim DB_Path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        Dim DB_Path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         Dim dtPlaylist As DataTable
         Dim Updating As Boolean = False
 
@@ -189,7 +189,7 @@ Public Class DynamicPlaylist
 
     Sub LoadExistingToCombo()
 
-        Dim DB_Path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        Dim DB_Path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         Dim dtExistingPLS As DataTable
         Dim dbCount As Integer
         Dim RowsCount
@@ -222,7 +222,7 @@ Public Class DynamicPlaylist
         ' found or its Kind is neither SQL nor USER.
         txtPLSName.Text = cmbExistingPLS.Text
 
-        Dim DB_Path As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        Dim DB_Path As String = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         Dim dtLoad As DataTable
 
         Dim SQL As String = "Select * from customplaylist where name = '" & cmbExistingPLS.Text.Replace("'", "''") & "'"

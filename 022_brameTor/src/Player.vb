@@ -4220,7 +4220,7 @@ Partial Public Class Player
         ShowPlugins()
 
 
-        dbPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        dbPath = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         ' The folder under My Documents is created on first start if it is missing.
         If Directory.Exists(dbPath) = False Then
             MkDir(dbPath)
