@@ -3460,7 +3460,7 @@ Partial Public Class Player
                 nod.Text = strLan
                 Try
                     ' A missing or unreadable flag image leaves the node without an icon.
-                    nod.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\language\" & strLan & ".png")
+                    nod.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Language", strLan & ".png"))
                 Catch ex As Exception
                 End Try
 
