@@ -765,7 +765,7 @@ Partial Public Class Renamer
     ''' <summary>
     ''' The match is exact and case-sensitive, including the leading dot, so ".MP3" is rejected.
     ''' </summary>
-    Public Function ProofExtension(ByVal strExt As String) As Boolean
+    Public Shared Function ProofExtension(ByVal strExt As String) As Boolean
         Dim bCheck As Boolean = False
         If strExt = ".asf" Then bCheck = True
         If strExt = ".wma" Then bCheck = True

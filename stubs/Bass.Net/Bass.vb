@@ -12,6 +12,7 @@ Namespace Un4seen.Bass
         BASS_DEVICE_MONO = 2
         BASS_DEVICE_DEFAULT = 2
         BASS_DEVICE_3D = 4
+        BASS_DEVICE_LATENCY = 256
     End Enum
 
     <Flags>
@@ -24,6 +25,7 @@ Namespace Un4seen.Bass
         BASS_STREAM_PRESCAN = &H20000
         BASS_STREAM_AUTOFREE = &H40000
         BASS_STREAM_DECODE = &H200000
+        BASS_SPEAKER_FRONT = &H1000000
     End Enum
 
     Public Enum BASSActive
