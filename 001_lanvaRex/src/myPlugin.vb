@@ -65,7 +65,7 @@ Public Class myPlugin
 
     'Eigene Metadaten
 
-    Public Sub about()
+    Public Sub about() Implements gallera.[interface].IPlugin.about
 
     End Sub
 

@@ -188,10 +188,6 @@ Namespace LastFmLib.WebRequests
         Public Sub New(ByVal artist As String)
             Me.Artist = artist
         End Sub
-
-        Public Sub Start()
-            errorMessage = "not answered by the last.fm stand-in"
-        End Sub
     End Class
 
     Public Class AlbumMetaDataRequest
@@ -199,7 +195,6 @@ Namespace LastFmLib.WebRequests
         Public Property Album As String
         Public Property succeeded As Boolean
         Public Property releaseDate As String = ""
-        Public Property Tracks As New List(Of String)
         Public Property PlayCount As Integer
         Public Property CoverLarge As Uri
         Public Property CoverMedium As Uri
@@ -209,9 +204,6 @@ Namespace LastFmLib.WebRequests
         Public Sub New(ByVal artist As String, ByVal album As String)
             Me.Artist = artist
             Me.Album = album
-        End Sub
-
-        Public Sub Start()
         End Sub
     End Class
 
