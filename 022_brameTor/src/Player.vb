@@ -59,7 +59,6 @@ Imports LastFmLib.TypeClasses
 Imports brameTor.gxLyricsWikiAPI
 Imports LastFmLib.WebRequests
 Imports Bass.Net
-Imports TagLib
 Imports System.Collections.Generic
 Imports RattleSoft.UI
 Imports System.Runtime.CompilerServices
@@ -3461,7 +3460,7 @@ Partial Public Class Player
                 nod.Text = strLan
                 Try
                     ' A missing or unreadable flag image leaves the node without an icon.
-                    nod.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\language\" & strLan & ".png")
+                    nod.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Application.Info.DirectoryPath, "Language", strLan & ".png"))
                 Catch ex As Exception
                 End Try
 
@@ -4221,7 +4220,7 @@ Partial Public Class Player
         ShowPlugins()
 
 
-        dbPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments + "\PelraVexTranscoder"
+        dbPath = IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "PelraVexTranscoder")
         ' The folder under My Documents is created on first start if it is missing.
         If Directory.Exists(dbPath) = False Then
             MkDir(dbPath)
