@@ -120,18 +120,20 @@ Public Class frmMain
         ' them.
         Me.SetButtonStyle()
 
+        ' Replaces the font set by the designer; it runs before the saved bounds are applied, as
+        ' the font change rescales the window.
+        Me.SetupFontsForOs(Me)
+
         ' A height of 0 means no bounds have been saved yet, so the designer size and CenterScreen
         ' stay in effect. X holds Top and Y holds Left, the same mapping used in
         ' frmMain_ResizeEnd.
         If My.Settings.Hight > 0 Then
+            Me.StartPosition = FormStartPosition.Manual
             Me.Top = My.Settings.X
             Me.Left = My.Settings.Y
             Me.Height = My.Settings.Hight
             Me.Width = My.Settings.Width
         End If
-
-        ' Runs last, so this font replaces the one set by the designer.
-        Me.SetupFontsForOs(Me)
     End Sub
 
 
@@ -258,7 +260,7 @@ Public Class frmMain
                 btnOption = New ButtonItem(btnTitle, btnTitle)
                 ' The icon path is relative to the application folder. Image.FromFile throws
                 ' FileNotFoundException if the file is missing.
-                btnOption.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\" & btnIcon)
+                btnOption.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/" & btnIcon)
                 btnOption.Text = btnTitle
                 btnOption.Tooltip = btnTitle
                 btnOption.Tag = intCount

@@ -1,6 +1,6 @@
 Imports System.IO
 
-Imports gx.interface
+Imports gallera.interface
 Public Class pluginEngine
     Public Event pluginAdded(ByVal oPath As String, ByVal oType As String)
 

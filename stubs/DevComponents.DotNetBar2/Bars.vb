@@ -1,7 +1,7 @@
 ' Stand-in for DevComponents DotNetBar (not to be had here): bars, ribbon, panels and tabs as WinForms controls.
 Namespace DevComponents.DotNetBar
 
-    ''' <summary>A bar of items: a tool strip whose ItemClick names the clicked item as sender.</summary>
+    ''' <summary>A bar of items: a tool strip whose ItemClick names the clicked item as sender (see BaseItem.OnClick).</summary>
     Partial Public Class Bar
         Inherits ToolStrip
         Implements ISupportInitialize
@@ -13,11 +13,21 @@ Namespace DevComponents.DotNetBar
         Public Sub New()
             MyBase.New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            Renderer = New Painter
         End Sub
 
-        Protected Overrides Sub OnItemClicked(ByVal e As ToolStripItemClickedEventArgs)
-            MyBase.OnItemClicked(e)
-            RaiseEvent ItemClick(e.ClickedItem, EventArgs.Empty)
+        ''' <summary>Paints the bar in its BackColor, which the ribbon's colour scheme sets.</summary>
+        Private Class Painter
+            Inherits ToolStripSystemRenderer
+            Protected Overrides Sub OnRenderToolStripBackground(ByVal e As ToolStripRenderEventArgs)
+                Using b As New SolidBrush(e.ToolStrip.BackColor)
+                    e.Graphics.FillRectangle(b, e.AffectedBounds)
+                End Using
+            End Sub
+        End Class
+
+        Friend Sub OnItemClick(ByVal item As BaseItem)
+            RaiseEvent ItemClick(item, EventArgs.Empty)
         End Sub
 
         Public Sub RecalcLayout()
@@ -49,8 +59,10 @@ Namespace DevComponents.DotNetBar
 
     Partial Public Class RibbonBar
         Inherits Bar
-        Public Sub New()
-            LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
+        ''' <summary>Items stand side by side, also where the bar is docked left.</summary>
+        Protected Overrides Sub OnLayoutStyleChanged(ByVal e As EventArgs)
+            If LayoutStyle <> ToolStripLayoutStyle.HorizontalStackWithOverflow Then LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow
+            MyBase.OnLayoutStyleChanged(e)
         End Sub
     End Class
 
@@ -62,8 +74,8 @@ Namespace DevComponents.DotNetBar
     Partial Public Class RibbonControl
         Inherits Panel
 
-        Private ReadOnly qat As New MenuStrip With {.Dock = DockStyle.Top}
-        Private ReadOnly tabs As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        Private ReadOnly qat As New Bar With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        Private ReadOnly tabs As New Bar With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
         Private mScheme As Rendering.eOffice2007ColorScheme
 
         Public Sub New()
@@ -94,12 +106,17 @@ Namespace DevComponents.DotNetBar
                 mScheme = value
                 BackColor = {Color.FromArgb(191, 219, 255), Color.FromArgb(208, 212, 221), Color.FromArgb(83, 83, 83)}(value)
                 ForeColor = If(value = Rendering.eOffice2007ColorScheme.Black, Color.White, Color.Black)
-                For Each s As ToolStrip In {qat, tabs}
-                    s.BackColor = BackColor
-                    s.ForeColor = ForeColor
-                Next
+                Recolor(Me)
             End Set
         End Property
+
+        Private Sub Recolor(ByVal parent As Control)
+            For Each c As Control In parent.Controls
+                Dim bar As ToolStrip = TryCast(c, ToolStrip)
+                If bar IsNot Nothing Then bar.BackColor = BackColor : bar.ForeColor = ForeColor
+                Recolor(c)
+            Next
+        End Sub
 
         ''' <summary>Tab panels fill what the two strips leave.</summary>
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)

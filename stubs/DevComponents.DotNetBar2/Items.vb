@@ -37,26 +37,17 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(ByVal value As eButtonStyle)
                 mStyle = value
-                ApplyStyle()
+                Select Case value
+                    Case eButtonStyle.TextOnlyAlways : DisplayStyle = ToolStripItemDisplayStyle.Text
+                    Case eButtonStyle.ImageAndText : DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
+                    Case Else : DisplayStyle = If(Image Is Nothing, ToolStripItemDisplayStyle.Text, ToolStripItemDisplayStyle.Image)
+                End Select
             End Set
         End Property
 
-        Public Overrides Property Image As Image
-            Get
-                Return MyBase.Image
-            End Get
-            Set(ByVal value As Image)
-                MyBase.Image = value
-                ApplyStyle()
-            End Set
-        End Property
-
-        Private Sub ApplyStyle()
-            Select Case mStyle
-                Case eButtonStyle.TextOnlyAlways : DisplayStyle = ToolStripItemDisplayStyle.Text
-                Case eButtonStyle.ImageAndText : DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-                Case Else : DisplayStyle = If(Image Is Nothing, ToolStripItemDisplayStyle.Text, ToolStripItemDisplayStyle.Image)
-            End Select
+        Protected Overrides Sub OnClick(ByVal e As EventArgs)
+            MyBase.OnClick(e)
+            TryCast(Owner, Bar)?.OnItemClick(Me)
         End Sub
 
         ''' <summary>Item containers only group items: the drop-down shows their items in their place.</summary>
