@@ -17,6 +17,21 @@ Namespace DevComponents.AdvTree
         Public Sub New()
             SelectedNodes = New SelectedNodeCollection
             HideSelection = False
+            DrawMode = TreeViewDrawMode.OwnerDrawText
+        End Sub
+
+        ''' <summary>A node shows its text in its colours, and its further cells in its row, each where its column begins.</summary>
+        Protected Overrides Sub OnDrawNode(ByVal e As DrawTreeNodeEventArgs)
+            Dim node As Node = TryCast(e.Node, Node)
+            If node Is Nothing Then e.DrawDefault = True : Return
+            Dim fore As Color = If(node.ForeColor.IsEmpty, ForeColor, node.ForeColor)
+            If Not node.BackColor.IsEmpty Then e.Graphics.FillRectangle(New SolidBrush(node.BackColor), e.Bounds)
+            TextRenderer.DrawText(e.Graphics, node.Text, Font, e.Bounds.Location, fore)
+            Dim x As Integer = 0
+            For i As Integer = 0 To Math.Min(Columns.Count, node.Cells.Count) - 1
+                If i > 0 Then TextRenderer.DrawText(e.Graphics, node.Cells(i).Text, Font, New Point(x, e.Bounds.Y), ForeColor)
+                x += If(Columns(i).Width.Absolute > 0, Columns(i).Width.Absolute, Columns(i).Width.Relative * ClientSize.Width \ 100)
+            Next
         End Sub
 
         Public Shadows ReadOnly Property Nodes As NodeCollection
