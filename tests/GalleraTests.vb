@@ -97,4 +97,19 @@ Public Class GalleraTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AboutFillsEveryTabWithTheVersionsOfTheLibraries()
+        Using a As New gallera.host.About
+            a.Show()
+            Assert.StartsWith("Version: ", a.lblVersion.Text)
+            Assert.NotEmpty(a.ListBox1.Items)
+            Assert.StartsWith("CPU's: ", a.lblProcessorCount.Text)
+            Assert.Equal(17, a.lvCopyright.Items.Count)
+            Dim libs = a.lstLibs.Items.Cast(Of String)().ToList()
+            Assert.Equal(12, libs.Count)
+            Assert.StartsWith("TagLib# Lib : 2.3.0", libs(11))
+            Assert.StartsWith("SQLite Lib Version : ", libs(6))
+        End Using
+    End Sub
+
 End Class

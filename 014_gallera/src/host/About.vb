@@ -137,7 +137,7 @@ Public Class About
         Dim mBassLib As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\bass.dll")
         lstLibs.Items.Add("Bass Lib Version : " & mBassLib.FileVersion.ToString)
 
-        Dim mSQLiteLib As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\System.Data.SQLite.DLL")
+        Dim mSQLiteLib As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\System.Data.SQLite.dll")
         lstLibs.Items.Add("SQLite Lib Version : " & mSQLiteLib.FileVersion.ToString)
 
         Dim miPodSharp As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(My.Application.Info.DirectoryPath & "\ipod-sharp.dll")
