@@ -37,6 +37,7 @@ Partial Public Class Tagger
     Private Structure copyT
         Dim Album, Artist, Comment, Genre, Title, Track, Tracks, Year As String
     End Structure
+
     Private _imgPath As String
 
 #Region "Constants"
