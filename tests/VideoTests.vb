@@ -61,15 +61,26 @@ Public Class VideoTests
         Return host.winFrame.Controls.OfType(Of VideoTranscoder).Single()
     End Function
 
+    ''' <summary>The plug-in's form in quavonor, opened from its ribbon button.</summary>
+    Private Shared Function InQuavonor() As VideoTranscoder
+        Dim host = quavonor.My.MyProject.Forms.frmMain
+        If Not host.Visible Then host.Show()
+        host.rtbFunction.Items("V-Transcoder").PerformClick()
+        Application.DoEvents()
+        Return host.winFrame.Controls.OfType(Of VideoTranscoder).Single()
+    End Function
+
     Private Shared Sub AddFiles(ByVal f As VideoTranscoder)
         f.lvFiles.Nodes.Clear()
         Answer(Sub() f.btnAddFiles.PerformClick(), Sub(d) Choose(f.oFile, String.Join(" ", Names.Select(Function(n) """" & Path.Combine(Folder, n) & """"))))
     End Sub
 
     <Fact>
-    Public Sub OpensWithCategoriesAndPresetsAndRemembersTheChoice()
+    Public Sub OpensInBothHostsWithCategoriesAndPresetsAndRemembersTheChoice()
+        Dim cats As String() = {"AVI", "MP4", "MPEG", "WebM", "Audio"}
+        Assert.Equal(cats, InQuavonor().cmbCat.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         Dim f = Transcoder()
-        Assert.Equal({"AVI", "MP4", "MPEG", "WebM", "Audio"}, f.cmbCat.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        Assert.Equal(cats, f.cmbCat.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         f.cmbCat.SelectedIndex = 1
         Assert.Equal({"MP4 - H.264 video, AAC audio", "MP4 - MPEG-4 video, AAC audio"}, f.cmbPreset.Items.Cast(Of Object).Select(Function(i) i.ToString()))
         f.cmbPreset.SelectedIndex = 1
