@@ -62,17 +62,13 @@ Public Class cTagger
                 Return True
         End Select
     End Function
-    ''' <summary>
-    ''' The extension is compared as-is, unlike readTag, so an upper-case extension takes the
-    ''' AudioGenie path.
-    ''' </summary>
     Public Function writeTag() As Boolean
         If mFile = "" Then Return False
 
         Try
             Dim finfo As New FileInfo(mFile)
-            Dim strex As String = finfo.Extension
-            Select Case finfo.Extension
+            Dim strex As String = LCase(finfo.Extension)
+            Select Case strex
                 Case ".mp3", ".wv", ".mp4", ".m4a", ".wma", ".asf", ".ogg", ".wav", ".avi", ".flac", ".mpc", ".mpp"
 
                     'Write tags the Lib way
@@ -88,8 +84,8 @@ Public Class cTagger
                     objGTAg.Title = mTitle
                     objGTAg.Album = mAlbum
                     objGTAg.Comment = mComment
-                    objGTAg.Year = mYear
-                    objGTAg.Track = mTrack
+                    objGTAg.Year = Val(mYear)
+                    objGTAg.Track = Val(mTrack)
 
                     ' One artist fills both album artists and performers. The genre list holds a
                     ' single entry.
