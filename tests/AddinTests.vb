@@ -25,7 +25,7 @@ Public Class AddinTests
         Return w
     End Function
 
-    Private Shared Function Run(ByVal program As String, ByVal args As String) As String
+    Friend Shared Function Run(ByVal program As String, ByVal args As String) As String
         Using p = Process.Start(New ProcessStartInfo(program, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim o = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
@@ -68,7 +68,7 @@ Public Class AddinTests
     End Function
 
     ''' <summary>Runs action and closes the message box it shows; returns the box's title.</summary>
-    Private Shared Function MessageBoxTitle(ByVal action As Action) As String
+    Friend Shared Function MessageBoxTitle(ByVal action As Action) As String
         Dim title As String = Nothing
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()

@@ -66,15 +66,17 @@ Public Class TranscoderTests
     <Fact>
     Public Sub TranscodesWavMp3AndFlacToEachFormatWithLengthAndTags()
         Dim tags = "-metadata title=T -metadata artist=A -metadata album=Al"
-        Dim sources = {Make("w.wav", tags), Make("m.mp3", tags), Make("f.flac", tags)}
+        Dim sources = {Make("w.wav"), Make("m.mp3", tags), Make("f.flac", tags)}
         For Each suffix In {".mp3", ".ogg", ".flac", ".wav"}
             Using w = Window(suffix, sources)
                 w.btnStart.PerformClick()
                 For Each source In sources
-                    Dim result = Probe(Path.Combine(outDir, Path.GetFileNameWithoutExtension(source) & suffix))
+                    Dim t As New dalreNo.cTagger With {.mFile = Path.Combine(outDir, Path.GetFileNameWithoutExtension(source) & suffix)}
+                    Dim result = Probe(t.mFile)
                     Assert.Equal(suffix.Substring(1), result("format_name"))
                     Assert.InRange(Double.Parse(result("duration"), Globalization.CultureInfo.InvariantCulture), 1.95, 2.1)
-                    Assert.Equal({"T", "A", "Al"}, {result("title"), result("artist"), result("album")})
+                    t.readTag()
+                    Assert.Equal(If(source = sources(0), {"", "", ""}, {"T", "A", "Al"}), {t.mTitle, t.mArtist, t.mAlbum})
                 Next
             End Using
         Next

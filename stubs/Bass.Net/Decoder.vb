@@ -134,44 +134,39 @@ End Namespace
 Namespace Un4seen.Bass.Misc
 
     ''' <summary>
-    ''' Writes the data of a decoding channel to a WAV file as 16-bit PCM; the header is written when
-    ''' the writer is closed. Float channels are converted, 16-bit channels written as they are.
+    ''' Writes the data of a decoding channel to a WAV file as 16-bit PCM; the header's lengths are
+    ''' set when the writer is closed. Float channels are converted, 16-bit channels written as they are.
     ''' </summary>
     Public Class WaveWriter
-        Private ReadOnly out As BinaryWriter
-        Private ReadOnly chans As Integer
-        Private ReadOnly freq As Integer
+        Private ReadOnly out As FileStream
+        Private ReadOnly format As BassStream
         Private ReadOnly floatData As Boolean
 
         Public Sub New(ByVal fileName As String, ByVal stream As Integer, ByVal bitsPerSample As Integer, ByVal rewrite As Boolean)
             Dim s = Bass.Streams(stream)
-            chans = s.Chans
-            freq = s.Freq
+            format = New BassStream With {.Chans = s.Chans, .Freq = s.Freq}
             floatData = s.Float
-            out = New BinaryWriter(File.Create(fileName))
-            out.Write(New Byte(43) {})
+            out = File.Create(fileName)
+            out.Write(BaseEncoder.WaveHeader(format, 0), 0, 44)
         End Sub
 
         ''' <summary>length is in bytes of the channel's own data.</summary>
         Public Sub Write(ByVal buffer As Single(), ByVal length As Integer)
+            Dim data(If(floatData, length \ 2, length) - 1) As Byte
             If floatData Then
                 For i = 0 To length \ 4 - 1
-                    out.Write(CShort(Math.Max(-32768, Math.Min(32767, Math.Round(buffer(i) * 32768)))))
+                    BitConverter.GetBytes(CShort(Math.Max(-32768, Math.Min(32767, Math.Round(buffer(i) * 32768))))).CopyTo(data, i * 2)
                 Next
             Else
-                Dim data(length - 1) As Byte
                 System.Buffer.BlockCopy(buffer, 0, data, 0, length)
-                out.Write(data)
             End If
+            out.Write(data, 0, data.Length)
         End Sub
 
         Public Sub Close()
-            Dim size = CInt(out.BaseStream.Length) - 44
+            Dim length = CUInt(out.Length - 44)
             out.Seek(0, SeekOrigin.Begin)
-            out.Write("RIFF".ToCharArray) : out.Write(36 + size)
-            out.Write("WAVEfmt ".ToCharArray) : out.Write(16) : out.Write(CShort(1)) : out.Write(CShort(chans))
-            out.Write(freq) : out.Write(freq * chans * 2) : out.Write(CShort(chans * 2)) : out.Write(CShort(16))
-            out.Write("data".ToCharArray) : out.Write(size)
+            out.Write(BaseEncoder.WaveHeader(format, length), 0, 44)
             out.Close()
         End Sub
     End Class
