@@ -50,10 +50,12 @@ Public Class TranscoderTests
 
     <Fact>
     Public Sub GalleraButtonAndCreateWinInstanceOpenTheWindow()
-        Dim host = gallera.My.MyProject.Forms.gxATB
-        If Not host.Visible Then host.Show()
-        host.mToolbar.Items("Transcoder").PerformClick()
-        Assert.Single(host.winFrame.Controls.OfType(Of dalreNo.Transcoder))
+        ' A host of its own: no other plug-in's window is open in it.
+        Using host As New gallera.host.gxATB
+            host.Show()
+            host.mToolbar.Items("Transcoder").PerformClick()
+            Assert.Single(host.winFrame.Controls.OfType(Of dalreNo.Transcoder))
+        End Using
         Dim files As New List(Of String) From {Make("a.wav"), Make("b.mp3")}
         Call New dalreNo.myPlugin().CreateWinInstance(files)
         Using w = Application.OpenForms.OfType(Of dalreNo.Transcoder).Last
