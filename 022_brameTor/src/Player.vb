@@ -3840,8 +3840,8 @@ Partial Public Class Player
         If _stream = 0 Then
             Return
         End If
-        ' The trackbar is in tenths of a dB: −200 is −20.0 dB, a linear level of 0.1.
-        _comp.fThreshold = Utils.DBToLevel((trackBarCompressor.Value / 10), 1) '  not good, just for show
+        ' The trackbar is in tenths of a dB: −200 is −20.0 dB.
+        _comp.fThreshold = CSng(trackBarCompressor.Value / 10)
         ' With the compressor off, _compFX is 0 and this call does nothing. The threshold stays in
         ' _comp and is applied when the effect is re-enabled.
         Bass.BASS_FXSetParameters(_compFX, _comp)
@@ -4137,7 +4137,7 @@ Partial Public Class Player
 
         ' send scobble
 
-        If My.Settings.Scrobble = True And lTimer = 0 Then
+        If My.Settings.Scrobble = True And lTimer = 0 And sldrSeek.Maximum > 0 Then
             ' lTimer keeps this to one scrobble per track. The percentage is whole seconds played
             ' over track length; for example, 150 of 240 s gives CInt(62.5) = 62, which must
             ' exceed ScrobblerPercent.
@@ -4148,7 +4148,7 @@ Partial Public Class Player
             End If
         End If
 
-        If My.Settings.Scrobble = True And nTimer = 0 Then
+        If My.Settings.Scrobble = True And nTimer = 0 And sldrSeek.Maximum > 0 Then
             ' Now-playing is sent once, while the position is still under 1 % of the track; nTimer
             ' blocks repeats.
             If CInt(sldrSeek.Value / sldrSeek.Maximum * 100) < 1 Then
@@ -4566,10 +4566,6 @@ Partial Public Class Player
                     _stream = BassOfr.BASS_OFR_StreamCreateFile(FileInfoString, _
                                         0L, 0L, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_SPEAKER_FRONT)
 
-                Case ".tta"
-                    _stream = BassTta.BASS_TTA_StreamCreateFile(FileInfoString, _
-                                        0L, 0L, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_SPEAKER_FRONT)
-
                 Case ".spx"
                     _stream = BassSpx.BASS_SPX_StreamCreateFile(FileInfoString, _
                                         0L, 0L, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_SPEAKER_FRONT)
@@ -4586,6 +4582,9 @@ Partial Public Class Player
             ' The volume setting is 0..100 and BASS expects 0..1; for example, 75 becomes 0.75.
             Bass.BASS_ChannelSetAttribute(_stream, BASSAttribute.BASS_ATTRIB_VOL, CSng((currVolume) / 100))
             trackerVolume.Value = currVolume
+            ' sound off and the balance hold for the new track as well
+            trackerVolume_ValueChanged(Me, EventArgs.Empty)
+            sldrBalance_ValueChanged(Me, EventArgs.Empty)
             ' get the number of bytes that the latency represents
             _deviceLatencyBytes = CInt(Bass.BASS_ChannelSeconds2Bytes(_stream, _
                _deviceLatencyMS / 1000.0F))
@@ -4655,7 +4654,7 @@ Partial Public Class Player
                 If _zoomed Then buttonZoom.PerformClick()
 
                 ' The waveform is only built for local files. Streams get no zoom.
-                If LCase(Mid(FileInfoString, 1, 7)) <> "http://" And LCase(Mid(FileInfoString, 1, 7)) <> "//:iTunes" Then
+                If LCase(Mid(FileInfoString, 1, 7)) <> "http://" And Mid(FileInfoString, 1, 9) <> "//:iTunes" Then
                     Call GetWaveForm()
                     Me.buttonZoom.Enabled = True
 
@@ -4848,6 +4847,94 @@ Partial Public Class Player
         Exit Sub
 
 
+    End Sub
+
+    ''' <summary>
+    ''' The track before the playing one (the last one before the first).
+    ''' </summary>
+    Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
+        If lView.Nodes.Count = 0 Then Exit Sub
+        StopPlayer()
+        currPlayTrack = If(currPlayTrack > 0 And currPlayTrack < lView.Nodes.Count, currPlayTrack, lView.Nodes.Count) - 1
+        MarkCurrPlayTrack(currPlayTrack)
+        StartPlay(currPlayTrack)
+    End Sub
+
+    ''' <summary>
+    ''' The next track, as at the end of one (in order, repeated or at random).
+    ''' </summary>
+    Private Sub btnFWD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFWD.Click
+        If lView.Nodes.Count > 0 Then PlayNext()
+    End Sub
+
+    ''' <summary>
+    ''' Pauses the playing track, goes on with a paused one, and plays the selected one when none
+    ''' plays.
+    ''' </summary>
+    Private Sub btnPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
+        Select Case Bass.BASS_ChannelIsActive(_stream)
+            Case BASSActive.BASS_ACTIVE_PLAYING
+                Bass.BASS_ChannelPause(_stream)
+                isPaused = 1
+            Case BASSActive.BASS_ACTIVE_PAUSED
+                Bass.BASS_ChannelPlay(_stream, False)
+                isPaused = 0
+            Case Else
+                StopPlayer()
+                StartPlay()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Sound off, and on again at the volume of the slider.
+    ''' </summary>
+    Private Sub btnSoundOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSoundOff.Click
+        btnSoundOff.Tag = If(btnSoundOff.Tag = "off", "on", "off")
+        trackerVolume_ValueChanged(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The play modes in turn: in order, repeat, random.
+    ''' </summary>
+    Private Sub btnPlayMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlayMode.Click
+        ChangePlayMode(If(My.Settings.playRepeat Or My.Settings.playRandom, 2, 1))
+    End Sub
+
+    ''' <summary>
+    ''' A click on the seek bar plays on from the time under the mouse.
+    ''' </summary>
+    Private Sub sldrSeek_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles sldrSeek.MouseDown
+        If _stream = 0 OrElse oStream OrElse sldrSeek.Width = 0 Then Exit Sub
+        Dim sec As Double = Math.Max(0, Math.Min(1, e.X / sldrSeek.Width)) * Bass.BASS_ChannelBytes2Seconds(_stream, Bass.BASS_ChannelGetLength(_stream))
+        Bass.BASS_ChannelSetPosition(_stream, Bass.BASS_ChannelSeconds2Bytes(_stream, sec))
+    End Sub
+
+    ''' <summary>
+    ''' The volume of the slider (0..100) goes to the playing track unless the sound is off, and is
+    ''' kept for the next start.
+    ''' </summary>
+    Private Sub trackerVolume_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles trackerVolume.ValueChanged
+        currVolume = trackerVolume.Value
+        My.Settings.Volume = currVolume
+        Bass.BASS_ChannelSetAttribute(_stream, BASSAttribute.BASS_ATTRIB_VOL, If(btnSoundOff.Tag = "off", 0, CSng(currVolume / 100)))
+    End Sub
+
+    ''' <summary>
+    ''' The balance of the slider: 0 left only, 50 both, 100 right only; kept for the next start.
+    ''' </summary>
+    Private Sub sldrBalance_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles sldrBalance.ValueChanged
+        My.Settings.Ballance = sldrBalance.Value
+        Bass.BASS_ChannelSetAttribute(_stream, BASSAttribute.BASS_ATTRIB_PAN, CSng((sldrBalance.Value - 50) / 50))
+    End Sub
+
+    ''' <summary>
+    ''' The cover of the playing track, large.
+    ''' </summary>
+    Private Sub fileInfoPIC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileInfoPIC.Click
+        If fileInfoPIC.Image Is Nothing Then Exit Sub
+        Dim w As New artDisplay
+        w.refImage.Image = fileInfoPIC.Image
+        w.Show()
     End Sub
 #End Region
 

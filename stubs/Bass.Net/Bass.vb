@@ -80,7 +80,9 @@ Namespace Un4seen.Bass
 
         Public Shared Function BASS_ChannelIsActive(ByVal handle As Integer) As BASSActive
             Dim s As BassStream = Nothing
-            If Not Streams.TryGetValue(handle, s) OrElse s.Ended Then Return BASSActive.BASS_ACTIVE_STOPPED
+            If Not Streams.TryGetValue(handle, s) Then Return BASSActive.BASS_ACTIVE_STOPPED
+            If (s.Flags And BASSFlag.BASS_STREAM_DECODE) = 0 Then Return s.PlayState(handle)
+            If s.Ended Then Return BASSActive.BASS_ACTIVE_STOPPED
             Return BASSActive.BASS_ACTIVE_PLAYING
         End Function
 
@@ -91,10 +93,11 @@ Namespace Un4seen.Bass
             Return New BASS_CHANNELINFO With {.freq = s.Freq, .chans = s.Chans, .flags = s.Flags, .filename = s.File}
         End Function
 
-        ''' <summary>Reads decoded bytes (-1 at the end or for an unknown handle).</summary>
+        ''' <summary>Reads decoded bytes (-1 at the end or for an unknown handle); a playing channel gives what was last heard.</summary>
         Public Shared Function BASS_ChannelGetData(ByVal handle As Integer, ByVal buffer As Byte(), ByVal length As Integer) As Integer
             Dim s As BassStream = Nothing
             If Not Streams.TryGetValue(handle, s) Then Return -1
+            If (s.Flags And BASSFlag.BASS_STREAM_DECODE) = 0 Then Return s.GetHeard(handle, buffer, Math.Min(length And &HFFFFFFF, buffer.Length))
             Dim n = s.Read(buffer, Math.Min(length And &HFFFFFFF, buffer.Length))
             Return If(n > 0, n, -1)
         End Function

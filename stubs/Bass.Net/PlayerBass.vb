@@ -124,10 +124,6 @@ Namespace Un4seen.Bass
             Return CInt(Math.Round(CDbl(frequency) * length / samplerate))
         End Function
 
-        Public Shared Function DBToLevel(ByVal dB As Double, ByVal maxLevel As Double) As Double
-            Return maxLevel * Math.Pow(10, dB / 20)
-        End Function
-
         ''' <summary>An open-file filter of the formats the engine and the loaded add-ons play.</summary>
         Public Shared Function BASSAddOnGetSupportedFileFilter(ByVal plugins As Hashtable, ByVal allName As String) As String
             Dim exts As String = "*.mp3;*.mp2;*.mp1;*.ogg;*.wav;*.aiff;*.flac;*.mpc;*.tta;*.wv;*.m4a;*.mp4;*.aac;*.ape;*.wma;*.ac3;*.ofr;*.spx"
