@@ -2,8 +2,8 @@ Imports DevComponents.AdvTree
 Imports Un4seen.Bass
 
 ''' <summary>
-''' The Player's playing jobs (brameTor in a gallera window of its own) on two-second tones ffmpeg
-''' makes: the engine plays them silently, its clock running as if they were heard.
+''' The Player's playing jobs (brameTor in a gallera window of its own) on short tones ffmpeg makes:
+''' the engine plays them silently, its clock running as if they were heard.
 ''' </summary>
 Public Class PlaybackTests
     Implements IDisposable
@@ -149,7 +149,6 @@ Public Class PlaybackTests
         Assert.True(Wait(Function() Seconds() > held + 0.1))
         ' a click on the seek bar
         MouseDown(p.sldrSeek, 0.5)
-        IO.File.WriteAllText("/tmp/pbw", p.sldrSeek.Width & " " & host.Width & " " & p.Width & " " & p.sldrSeek.Maximum)
         Assert.InRange(Seconds(), 1.0, 1.2)
         ' volume, balance and sound off, on the data heard
         Dim full = Heard().Max()
@@ -174,7 +173,7 @@ Public Class PlaybackTests
         Assert.True(Wait(Function() Title() = t(0)))
         p.btnRepeat.PerformClick()
         MouseDown(p.sldrSeek, 0.97)
-        Assert.True(Wait(Function() Seconds() < 0.5))
+        Assert.True(Wait(Function() Seconds() < 0.5 AndAlso Seconds() > 0))
         Assert.Equal(t(0), Title())
         p.btnPlayMode.PerformClick()
         Assert.True(brameTor.My.MySettings.Default.playRandom)
@@ -227,10 +226,9 @@ Public Class PlaybackTests
         OpenFolder()
         Play("c.flac")
         Reveal(p.buttonSetGain)
-        Dim pre = Function() p.progressBarPeak1Left.Value
         Dim ratio = Function(bar As DevComponents.DotNetBar.Controls.ProgressBarX) bar.Value / Math.Max(1, p.progressBarPeak1Left.Value)
         Dim within = Function(bar As DevComponents.DotNetBar.Controls.ProgressBarX, low As Double, high As Double) Wait(Function() ratio(bar) >= low AndAlso ratio(bar) <= high)
-        Assert.InRange(pre(), 16000, 16700)
+        Assert.InRange(p.progressBarPeak1Left.Value, 16000, 16700)
         Assert.True(within(p.progressBarPeak2Left, 0.98, 1.02))
         ' gain 6 dB; dithering takes the samples off the 16-bit steps
         p.textBoxGainDBValue.Text = "6"

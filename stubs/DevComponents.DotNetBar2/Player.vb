@@ -7,6 +7,7 @@ Namespace DevComponents.DotNetBar.Controls
         Inherits TrackBar
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            AutoSize = False ' keeps the designed size, also when turned upright
             Maximum = 100
             TickStyle = TickStyle.None
         End Sub
