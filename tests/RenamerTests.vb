@@ -10,7 +10,7 @@ Public Class RenamerTests
 
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "renamer" & Guid.NewGuid().ToString("N"))
     Private ReadOnly forms As New List(Of Form)
-    Private ReadOnly dbPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "PelraVexTranscoder")
+    Private Shared ReadOnly dbPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "PelraVexTranscoder")
 
     Public Sub New()
         Directory.CreateDirectory(dir)
@@ -34,7 +34,7 @@ Public Class RenamerTests
     End Function
 
     ''' <summary>Runs SQL with ? parameters on the Player's database, whose tables modSQL makes.</summary>
-    Private Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As DataTable
+    Friend Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As DataTable
         priviRa.modSQL.ExecuteScalar("Select count(*) from files", dbPath)
         Using c As New SQLiteConnection("Data Source=" & Path.Combine(dbPath, "mygxdb.s3db"))
             c.Open()

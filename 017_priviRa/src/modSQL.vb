@@ -19,7 +19,7 @@ Module modSQL
         mCommand.CommandText = "Create table if not exists files (FullName text primary key, ShortName text, Path text, " & _
             "Size integer, Title text, Artist text, Album text, Track integer, Year integer, Genre text, Comment text, " & _
             "Rating integer, PlayCount integer, Mood integer, Duration integer, LastPlayed text, AddToDB text, " & _
-            "SampleRate integer, Bitrate integer, Extra1 text, Extra2 text, AudioType text);" & _
+            "SampleRate integer, Bitrate integer, DB text, Extra2 text, AudioType text);" & _
             "Create table if not exists Playlist (FullName text primary key);" & _
             "Create table if not exists CustomPlaylist (Kind text, Name text primary key, UserSQL text, UserDefine text)"
         mCommand.ExecuteNonQuery()
@@ -54,8 +54,9 @@ Module modSQL
     ''' Runs a command on the DB
     ''' </summary>
     ''' <param name="sql">SQL command to be run</param>
+    ''' <param name="values">the values of its parameters @0, @1 ...</param>
     ''' <returns>Returns the numbers of rows affected</returns>
-    Function ExecuteNonQuery(ByVal sql As String, ByVal dbPath As String) As Integer
+    Function ExecuteNonQuery(ByVal sql As String, ByVal dbPath As String, ByVal ParamArray values() As Object) As Integer
 
         Dim mConnection As SQLiteConnection
         mConnection = New SQLiteConnection(ConString(dbPath))
@@ -64,6 +65,9 @@ Module modSQL
         MakeTables(mConnection)
         Dim mCommand As New SQLiteCommand(mConnection)
         mCommand.CommandText = sql
+        For i As Integer = 0 To values.Length - 1
+            mCommand.Parameters.AddWithValue("@" & i, values(i))
+        Next
         Dim RowsAffected As Integer = mCommand.ExecuteNonQuery()
         mConnection.Close()
         Return RowsAffected

@@ -5318,6 +5318,13 @@ Partial Public Class Player
     End Sub
 
     ''' <summary>
+    ''' A click on the database tree brings the track list to the front, which its nodes fill.
+    ''' </summary>
+    Private Sub tvDB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvDB.Click
+        tabPlayGrid.SelectedTab = tabPlayerGrid
+    End Sub
+
+    ''' <summary>
     ''' Fills a category as on a single click. On a value node, it then lists matching tracks, with
     ''' the parent's Name choosing the column.
     ''' </summary>
@@ -5392,10 +5399,10 @@ Partial Public Class Player
                 ' text "3 - OK".
                 ssql = "Select * from files where Rating = " & Mid(tvDB.SelectedNode.Text, 1, 1) & " order by " & My.Settings.Sort1 & " ASC , " & My.Settings.Sort2 & " ASC"
 
-            ' Mood nodes are matched by their display text, for example Mood = 'Wild'. Changing a
-            ' mood's Text changes which tracks match.
+            ' Mood nodes are matched by the number in their Name, for example mMood1 (Wild) gives
+            ' Mood = 1, the number the mood menu stores.
             Case Is = "mMood"
-                ssql = "Select * from files where Mood = " & SqlTextLiteral(tvDB.SelectedNode.Text) & " order by " & My.Settings.Sort1 & " ASC , " & My.Settings.Sort2 & " ASC"
+                ssql = "Select * from files where Mood = " & Mid(tvDB.SelectedNode.Name, 6) & " order by " & My.Settings.Sort1 & " ASC , " & My.Settings.Sort2 & " ASC"
 
             ' The custom and playlist branches load tracks themselves and leave ssql empty, so
             ' FillGrid below is skipped for them.
@@ -6220,7 +6227,7 @@ Partial Public Class Player
         lView.SelectedNodes.Clear()
 
         Dim td As System.Data.DataTable
-        ' Fields below are read by column position (0, 4, 5, 6, 7, 11, 13, 14) from "Select *", so
+        ' Fields below are read by column position (0, 4, 5, 6, 7, 11, 12, 14) from "Select *", so
         ' every one of them depends on the column order of the files table. The row cap is
         ' RandomPlaylistCount, appended as it stands.
         Dim __sql As String = "Select * from files where PlayCount = 0 order by PlayCount asc limit " & My.Settings.RandomPlaylistCount
@@ -6319,7 +6326,7 @@ Partial Public Class Player
             End Select
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(6)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell(SecToMin(CInt((td.Rows(mIndex).Item(14)).ToString))))
-            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(13)).ToString))
+            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(12)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(0)).ToString))
 
             lView.Nodes.Add(Node1)
@@ -6433,7 +6440,7 @@ Partial Public Class Player
             End Select
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(6)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell(SecToMin(CInt((td.Rows(mIndex).Item(14)).ToString))))
-            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(13)).ToString))
+            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(12)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(0)).ToString))
 
             lView.Nodes.Add(Node1)
@@ -6543,7 +6550,7 @@ Partial Public Class Player
             End Select
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(6)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell(SecToMin(CInt((td.Rows(mIndex).Item(14)).ToString))))
-            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(13)).ToString))
+            Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(12)).ToString))
             Node1.Cells.Add(New DevComponents.AdvTree.Cell((td.Rows(mIndex).Item(0)).ToString))
 
             lView.Nodes.Add(Node1)
@@ -6596,7 +6603,7 @@ Partial Public Class Player
 
             Dim node As New Node
             ' Select * ties these indexes to the column order of files: 0 id, 4 album, 5 artist, 6
-            ' genre, 7 track, 11 rating, 13 year, 14 length in seconds.
+            ' genre, 7 track, 11 rating, 12 play count, 14 length in seconds.
             node.Tag = dt.Rows(n).Item(0).ToString
             node.Text = dt.Rows(n).Item(11).ToString
 
@@ -6664,7 +6671,7 @@ Partial Public Class Player
                         Case 2
                             sPin.Style = Rating.mStyle.Nuke
                         Case 3
-                            sPin.Style = Rating.mStyle.Heart
+                            sPin.Style = Rating.mStyle.Ladybug
                     End Select
                     sPin.SetValue(dt.Rows(n).Item(11))
                     ' mTag carries the file's id for the sValue handler.
@@ -6679,7 +6686,7 @@ Partial Public Class Player
                         Case 2
                             sPin.Style = sRating.mStyle.Nuke
                         Case 3
-                            sPin.Style = sRating.mStyle.Heart
+                            sPin.Style = sRating.mStyle.Ladybug
                     End Select
                     sPin.SetValue(dt.Rows(n).Item(11))
                     sPin.mTag = dt.Rows(n).Item(0).ToString
@@ -6693,8 +6700,8 @@ Partial Public Class Player
             'length
             node.Cells.Add(New Cell(SecToMin(CInt(dt.Rows(n).Item(14).ToString))))
 
-            'year
-            node.Cells.Add(New Cell(dt.Rows(n).Item(13).ToString))
+            'play count
+            node.Cells.Add(New Cell(dt.Rows(n).Item(12).ToString))
 
             'id
             node.Cells.Add(New Cell(dt.Rows(n).Item(0).ToString))
@@ -6811,7 +6818,7 @@ Partial Public Class Player
                         Case 2
                             sPin.Style = Rating.mStyle.Nuke
                         Case 3
-                            sPin.Style = Rating.mStyle.Heart
+                            sPin.Style = Rating.mStyle.Ladybug
                     End Select
                     sPin.SetValue(dt.Rows(n).Item(11))
                     sPin.mTag = dt.Rows(n).Item(0).ToString
@@ -6825,7 +6832,7 @@ Partial Public Class Player
                         Case 2
                             sPin.Style = sRating.mStyle.Nuke
                         Case 3
-                            sPin.Style = sRating.mStyle.Heart
+                            sPin.Style = sRating.mStyle.Ladybug
                     End Select
                     sPin.SetValue(dt.Rows(n).Item(11))
                     sPin.mTag = dt.Rows(n).Item(0).ToString
@@ -6839,8 +6846,8 @@ Partial Public Class Player
             'length
             node.Cells.Add(New Cell(SecToMin(CInt(dt.Rows(n).Item(14).ToString))))
 
-            'year
-            node.Cells.Add(New Cell(dt.Rows(n).Item(13).ToString))
+            'play count
+            node.Cells.Add(New Cell(dt.Rows(n).Item(12).ToString))
 
             'id
             node.Cells.Add(New Cell(dt.Rows(n).Item(0).ToString))
@@ -6930,7 +6937,8 @@ Partial Public Class Player
         Dim sqlstr As Object = ""
         Dim sqlstrVal As String = ""
         Dim tmp()
-        tmp = strValue.Split(",")
+        ' The rule fields "Add to Database" and "Last Played" are the columns AddToDB and LastPlayed.
+        tmp = Replace(Replace(strValue, "Add to Database", "AddToDB"), "Last Played", "LastPlayed").Split(",")
         If tmp(0) <> "" Then
 
             Select Case LCase(tmp(0))
@@ -7065,7 +7073,7 @@ Partial Public Class Player
 
             oNew.Cells.Add(New DevComponents.AdvTree.Cell(dbTable.Rows(i).Item(6).ToString)) 'Album
             oNew.Cells.Add(New DevComponents.AdvTree.Cell(SecToMin(dbTable.Rows(i).Item(14).ToString))) 'Duration
-            oNew.Cells.Add(New DevComponents.AdvTree.Cell(dbTable.Rows(i).Item(13).ToString)) 'Mood
+            oNew.Cells.Add(New DevComponents.AdvTree.Cell(dbTable.Rows(i).Item(12).ToString)) 'PlayCount
             oNew.Cells.Add(New DevComponents.AdvTree.Cell(dbTable.Rows(i).Item(0).ToString)) 'Fullname
 
             lView.Nodes.Add(oNew)
@@ -7540,7 +7548,7 @@ Partial Public Class Player
             Try
                 Dim directories As IO.DirectoryInfo() = directoryInfo.GetDirectories
                 For Each info As IO.DirectoryInfo In directories
-                    If CStr(CInt(info.Attributes) & 2) <> 2 Then
+                    If (CInt(info.Attributes) And 2) <> 2 Then
                         Dim nodeDirectory As New DevComponents.AdvTree.Node
                         nodeDirectory.Tag = info
                         nodeDirectory.Text = info.Name
@@ -7660,9 +7668,8 @@ Partial Public Class Player
 #End Region
 
     ''' <summary>
-    ''' Poor stores 2, Good stores 4. The value goes to the database, then to list cell 6, then to
-    ''' the file tag. Setting Rating 0 leaves the row look unchanged, 1 sets a pin image, and 2 sets
-    ''' a node style.
+    ''' Poor stores 2, Good stores 4. The value goes to the database, then to the row, then to the
+    ''' file tag. Setting Rating 0 shows the number, 1 sets a pin image, and 2 sets a node style.
     ''' </summary>
     Private Sub PoorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mBtnRatePoor.Click
 
@@ -7671,9 +7678,8 @@ Partial Public Class Player
             If myNodeS.IsSelected Then
                 Dim sSQL As String = "Update files set Rating=2 where FullName = '" & Replace(myNodeS.Cells(7).Text, "'", "''") & "'"
                 ExecuteNonQuery(sSQL, dbPath)
-                myNodeS.Cells(6).Text = 2
                 Select Case My.Settings.Rating
-                    Case 0
+                    Case 0 : myNodeS.Text = 2
                     Case 1 : myNodeS.Image = My.Resources.pin_orange
                     Case 2 : myNodeS.Style = DevComponents.AdvTree.NodeStyles.Orange
                 End Select
@@ -7690,15 +7696,51 @@ Partial Public Class Player
             If myNodeS.IsSelected Then
                 Dim sSQL As String = "Update files set Rating=4 where FullName = '" & Replace(myNodeS.Cells(7).Text, "'", "''") & "'"
                 ExecuteNonQuery(sSQL, dbPath)
-                myNodeS.Cells(6).Text = 4
                 Select Case My.Settings.Rating
-                    Case 0
+                    Case 0 : myNodeS.Text = 4
                     Case 1 : myNodeS.Image = My.Resources.pin_blue
-                    Case 2 : myNodeS.Style = DevComponents.AdvTree.NodeStyles.Red
+                    Case 2 : myNodeS.Style = DevComponents.AdvTree.NodeStyles.Blue
                 End Select
                 SetPopularimeter(4, myNodeS.Cells(7).Text)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Rate Bad, OK and Excellent store 1, 3 and 5, their place in the Rate menu, as Poor and Good
+    ''' store theirs.
+    ''' </summary>
+    Private Sub mBtnRate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mBtnRateBad.Click, mBtnRateOK.Click, mBtnRateExcellent.Click
+        Dim iRating As Integer = mMenuRate.DropDownItems.IndexOf(sender) + 1
+        For Each myNodeS As DevComponents.AdvTree.Node In lView.SelectedNodes
+            ExecuteNonQuery("Update files set Rating=@0 where FullName = @1", dbPath, iRating, myNodeS.Cells(7).Text)
+            Select Case My.Settings.Rating
+                Case 0 : myNodeS.Text = iRating
+                Case 1 : myNodeS.Image = Choose(iRating, My.Resources.pin_red, My.Resources.pin_orange, My.Resources.pin_yellow, My.Resources.pin_blue, My.Resources.pin_green)
+                Case 2 : myNodeS.Style = Choose(iRating, NodeStyles.Red, NodeStyles.Orange, NodeStyles.Yellow, NodeStyles.Blue, NodeStyles.Green)
+            End Select
+            SetPopularimeter(iRating, myNodeS.Cells(7).Text)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A mood is stored as its place in the Mood menu, 1 (Wild) to 6 (Asleeping), the number the
+    ''' Mood nodes of the database tree ask for.
+    ''' </summary>
+    Private Sub mnuMood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWild.Click, mnuQuickly.Click, mnuCheerful.Click, mnuRelaxed.Click, mnuGloomy.Click, mnuAsleeping.Click
+        For Each myNodeS As DevComponents.AdvTree.Node In lView.SelectedNodes
+            ExecuteNonQuery("Update files set Mood=@0 where FullName = @1", dbPath, mnuMood.DropDownItems.IndexOf(sender) + 1, myNodeS.Cells(7).Text)
+        Next
+    End Sub
+
+    Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
+        For Each myNodeS As DevComponents.AdvTree.Node In lView.Nodes
+            lView.SelectedNodes.Add(myNodeS)
+        Next
+    End Sub
+
+    Private Sub mnuSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectNone.Click
+        lView.SelectedNodes.Clear()
     End Sub
     Public Function SetPopularimeter(ByVal iValue As Integer, ByVal strFile As String, Optional ByVal iPlaycount As Long = 0) As Boolean
         'Set the popularimeter-value-field
@@ -7896,10 +7938,10 @@ Partial Public Class Player
                     myTag.Track = mDisk
 
                     myTag.AlbumArtists.Clear() : myTag.Performers.Clear()
-                    aInfo.Add(txtIDArtist.Text) : myTag.AlbumArtists = aInfo : myTag.Performers = aInfo
+                    aInfo = New List(Of String) From {txtIDArtist.Text} : myTag.AlbumArtists = aInfo : myTag.Performers = aInfo
                     myTag.Album = txtIDAlbum.Text
                     myTag.Year = txtIDYear.Text
-                    myTag.Genres.Clear() : aInfo2.Add(txtIDGenre.Text) : myTag.Genres = aInfo2
+                    myTag.Genres.Clear() : aInfo2 = New List(Of String) From {txtIDGenre.Text} : myTag.Genres = aInfo2
                     myTag.SaveToTag()
 
                 End If
@@ -7931,6 +7973,7 @@ Partial Public Class Player
         If Me.lView.SelectedNodes.Count = 1 Then
             strIDFullName = Me.btnIDSave.Tag.ToString
             Dim tg As New GenericTag(strIDFullName)
+            tg.ReadFromTag()
             tg.Title = Me.txtIDTitle.Text
             tg.Album = Me.txtIDAlbum.Text
             ' CInt throws on empty or non-numeric text, so the save stops here before either the
@@ -7980,11 +8023,11 @@ Partial Public Class Player
                     tg.Year = CInt(Me.txtIDYear.Text)
                     tg.AlbumArtists.Clear()
                     tg.Performers.Clear()
-                    lstAlbumArtists.Add(Me.txtIDArtist.Text)
+                    lstAlbumArtists = New List(Of String) From {Me.txtIDArtist.Text}
                     tg.AlbumArtists = lstAlbumArtists
                     tg.Performers = lstAlbumArtists
                     tg.Genres.Clear()
-                    lstGenres.Add(Me.txtIDGenre.Text)
+                    lstGenres = New List(Of String) From {Me.txtIDGenre.Text}
                     tg.Genres = lstGenres
 
                     tg.SaveToTag()
@@ -8005,6 +8048,26 @@ Partial Public Class Player
         End If
 
         Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Tag Title, Tag Artist and Tag Album write that box of the ID tag page into the tag and the
+    ''' database row of each selected file.
+    ''' </summary>
+    Private Sub btnTagField_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTagTitle.Click, btnTagArtist.Click, btnTagAlbum.Click
+        For Each myNodeS As DevComponents.AdvTree.Node In lView.SelectedNodes
+            If CheckFilename(myNodeS.Tag) = False Then Continue For
+            Dim myTag As New GenericTag(myNodeS.Tag)
+            Dim sText As String = ""
+            myTag.ReadFromTag()
+            Select Case sender.Name
+                Case "btnTagTitle" : sText = txtIDTitle.Text : myTag.Title = sText
+                Case "btnTagArtist" : sText = txtIDArtist.Text : myTag.Performers = New List(Of String) From {sText} : myTag.AlbumArtists = myTag.Performers
+                Case "btnTagAlbum" : sText = txtIDAlbum.Text : myTag.Album = sText
+            End Select
+            myTag.SaveToTag()
+            ExecuteNonQuery("Update files set " & Mid(sender.Name, 7) & "=@0 where FullName = @1", dbPath, sText, myNodeS.Tag)
+        Next
     End Sub
 
     'quotes a value as an SQL string literal
@@ -8075,7 +8138,7 @@ Partial Public Class Player
         ' Duration is treated as seconds. Fix drops the fraction instead of rounding. For example,
         ' 7,500 gives 125 minutes, which splits into 2 hours and 5 minutes, shown as 02:05.
         newLongDurTemp = CLng(Fix(longDurTemp / 60))
-        If newLongDurTemp > 60 Then
+        If newLongDurTemp >= 60 Then
             iHours = CLng(Fix(newLongDurTemp / 60))
         End If
 
@@ -8125,7 +8188,7 @@ Partial Public Class Player
         strQuery = "Select sum(Size) as gSize from files"
         myTable = modSQL.GetDataTable(strQuery, dbPath)
 
-        infoString &= lstTrans(9).ToString & Format((myTable.Rows(0).Item(0) / 1025 / 1024), "#,##0") & " MB"
+        infoString &= lstTrans(9).ToString & Format((myTable.Rows(0).Item(0) / 1024 / 1024), "#,##0") & " MB"
         MsgBox(infoString, MsgBoxStyle.Information, lstTrans(10).ToString)
 
 
@@ -9389,7 +9452,7 @@ Partial Public Class Player
             ' Column 14 must hold whole seconds. CInt throws otherwise, and that is not caught
             ' here.
             nodeSong.Cells.Add(New Cell(SecToMin(CInt(dt.Rows(i)(14).ToString))))
-            nodeSong.Cells.Add(New Cell(dt.Rows(i)(13).ToString))
+            nodeSong.Cells.Add(New Cell(dt.Rows(i)(12).ToString))
             nodeSong.Cells.Add(New Cell(dt.Rows(i)(0).ToString))
 
             lView.Nodes.Add(nodeSong)
