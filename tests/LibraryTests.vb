@@ -55,6 +55,10 @@ Public Class LibraryTests
         Return RenamerTests.Sql("Select FullName, " & column & " from files where Path like ?", dir & "%").Rows.Cast(Of DataRow).ToDictionary(Function(r) CStr(r(0)), Function(r) r(1))
     End Function
 
+    Private Shared Function Value(ByVal file As Object, ByVal column As String) As String
+        Return RenamerTests.Sql("Select " & column & " from files where FullName = ?", file).Rows(0)(0).ToString
+    End Function
+
     ''' <summary>Runs action; each window it opens modally gets the next answer: the button of that text is
     ''' clicked, after a file dialog's name box took the text before "|". Returns the messages shown.</summary>
     Private Shared Function Answering(ByVal action As Action, ByVal ParamArray answers() As String) As List(Of String)
@@ -136,6 +140,221 @@ Public Class LibraryTests
         Assert.EndsWith(Format(2050, "#,##0") & " MB", info)
         Answering(AddressOf p.tbtnDeleteWholeDB.PerformClick, "Yes", "OK")
         Assert.Equal("0", priviRa.modSQL.ExecuteScalar("Select count(*) from files", p.dbPath))
+    End Sub
+
+    <Fact>
+    Public Sub TreeNodesAndPlaylistsFillTheGridAndTheFiltersNarrowThem()
+        Dim p = Open()
+        Dim one = Make("1.mp3", "title=One", "artist=A" & key, "album=L" & key, "genre=G" & key, "date=1971", "track=2")
+        Dim two = Make("2.mp3", "title=Two", "artist=A" & key, "album=L" & key, "genre=G" & key, "date=1971", "track=1")
+        Dim other = Make("3.mp3", "title=Other", "artist=B" & key)
+        InDB(p, one, two, other)
+        RenamerTests.Sql("Update files set Rating = 5, Mood = 3, PlayCount = 999999 where FullName = ?", one)
+        For Each node In {"mArtist|A", "mAlbum|L", "mGenre|G"}
+            Open(p, node.Split("|"c)(0), node.Split("|"c)(1) & key)
+            Assert.Equal({one, two}, Grid(p).OrderBy(Function(f) f))
+        Next
+        Open(p, "mYear", "1971")
+        Assert.Contains(one, Grid(p))
+        Open(p, "mRating", "5 - Excellent")
+        Assert.Contains(one, Grid(p))
+        Assert.DoesNotContain(two, Grid(p))
+        Open(p, "mMood", "Cheerful")
+        Assert.Contains(one, Grid(p))
+        Assert.DoesNotContain(two, Grid(p))
+
+        ' The playlists: the count column shows the play count.
+        Open(p, "mPlaylists", "Mosted played Tracks")
+        Assert.Equal({one, "999999"}, {CStr(p.lView.Nodes(0).Tag), p.lView.Nodes(0).Cells(6).Text})
+        For Each list In {"Random from not played tracks", "Last added Tracks", "Random Playlist from Database", "Random Playlist from Top Tracks"}
+            Open(p, "mPlaylists", list)
+            Assert.NotEmpty(Grid(p))
+            Assert.All(p.lView.Nodes.Cast(Of Node), Sub(n) Assert.Equal(If(list.Contains("not played"), "0", Value(n.Tag, "PlayCount")), n.Cells(6).Text))
+        Next
+        Assert.All(p.lView.Nodes.Cast(Of Node), Sub(n) Assert.True(CInt(Value(n.Tag, "Rating")) > 3))
+
+        Open(p, "mArtist", "A" & key)
+        p.txtTrackFilter.Text = "two"
+        p.btnFileFilter.PerformClick()
+        Assert.Equal({two}, Grid(p))
+        p.txtDBFilter.Text = "b" & key
+        p.btnDBFilter.PerformClick()
+        Assert.Equal({"B" & key}, p.tvDB.Nodes(0).Nodes.Cast(Of Node).Where(Function(n) n.Visible And n.Text.EndsWith(key)).Select(Function(n) n.Text))
+    End Sub
+
+    <Fact>
+    Public Sub StaticPlaylistTakesAndGivesBackTracksOfTheGridAndOtherFiles()
+        Dim p = Open()
+        Dim one = Make("1.mp3", "artist=A" & key), two = Make("2.mp3", "artist=A" & key), loose = Make("loose.mp3", "title=Loose")
+        InDB(p, one, two)
+        Open(p, "mArtist", "A" & key)
+        SelectRows(p, one)
+        p.mnuAddToPlaylist.PerformClick()
+        SelectRows(p, two)
+        p.btnAddPlaylist.PerformClick()
+        p.LoadFileToList(loose)
+        SelectRows(p, loose)
+        p.mnuAddToPlaylist.PerformClick()
+        Open(p, "mPlaylists", "my Playlist")
+        Assert.Superset(New HashSet(Of String)(Grid(p)), New HashSet(Of String)({one, two, loose}))
+        Assert.Equal("Loose", p.lView.Nodes.Cast(Of Node).First(Function(n) CStr(n.Tag) = loose).Cells(3).Text)
+
+        SelectRows(p, one)
+        p.RemoveFromPlaylistToolStripMenuItem.PerformClick()
+        SelectRows(p, loose)
+        p.btnRemovePlaylist.PerformClick()
+        Open(p, "mPlaylists", "my Playlist")
+        Assert.Equal({two}, Grid(p).Where(Function(f) f.StartsWith(dir)))
+    End Sub
+
+    <Fact>
+    Public Sub DynamicPlaylistsOfRulesAndSqlAreSavedTestedLoadedPlayedAndDeleted()
+        Dim p = Open()
+        Dim one = Make("1.mp3", "title=One", "artist=A" & key), two = Make("2.mp3", "title=Two", "artist=A" & key)
+        InDB(p, one, two, Make("3.mp3", "artist=B" & key))
+        p.tbtnUserSQL.PerformClick()
+        Dim d = Application.OpenForms.OfType(Of brameTor.DynamicPlaylist).Single
+        d.txtPLSName.Text = "rules" & key
+        d.cmbField1.Text = "Artist" : d.cmbCon1.Text = "=" : d.cmbVal1.Text = "A" & key
+        d.cmbField2.Text = "Add to Database" : d.cmbCon2.Text = ">" : d.cmbVal2.Text = "2000-01-01"
+        Assert.Equal({"Add dynamic playlist."}, Answering(AddressOf d.btnSave.PerformClick, "OK"))
+        d.TabControl1.SelectedIndex = 1
+        d.txtPLSName.Text = "sql" & key
+        d.txtSQL.Text = "Select * from files where Title = 'Two' and Artist = 'A" & key & "'"
+        Assert.Equal({"SQL get 1 records back.", "Add dynamic playlist."}, Answering(Sub()
+                                                                                           d.btnTest.PerformClick()
+                                                                                           d.btnSave.PerformClick()
+                                                                                       End Sub, "OK", "OK"))
+        d.Close()
+        p.tbtnUserSQL.PerformClick()
+        d = Application.OpenForms.OfType(Of brameTor.DynamicPlaylist).Single
+        d.cmbExistingPLS.Text = "rules" & key
+        d.btnLoadPLS.PerformClick()
+        Assert.Equal({"Artist", "=", "A" & key, "Add to Database"}, {d.cmbField1.Text, d.cmbCon1.Text, d.cmbVal1.Text, d.cmbField2.Text})
+        d.Close()
+
+        p.tbtnRefreshDB.PerformClick()
+        Open(p, "mCPlaylist", "sql" & key)
+        Assert.Equal({two}, Grid(p))
+        Open(p, "mCPlaylist", "rules" & key)
+        Assert.Equal({one, two}, Grid(p).OrderBy(Function(f) f))
+        ' Played as a list: the second track follows the first.
+        Raise(p.lView, "OnNodeMouseDoubleClick", p.lView.Nodes(0))
+        Dim first = p.lblTrackInfo.Text
+        p.PlayNext()
+        Assert.Equal({"One", "Two"}, {first, p.lblTrackInfo.Text}.Select(Function(t) t.Split(ChrW(10))(0)).OrderBy(Function(t) t))
+        p.StopPlayer()
+
+        ' The selected playlist, the one played, is deleted.
+        Answering(AddressOf p.tbtnUserSQLDelete.PerformClick, "Yes")
+        Assert.Equal({"sql" & key}, p.tvDB.Nodes(6).Nodes.Cast(Of Node).Select(Function(n) n.Text).Where(Function(n) n.EndsWith(key)))
+        Assert.Equal(1, RenamerTests.Sql("Select * from CustomPlaylist where Name like ?", "%" & key).Rows.Count)
+    End Sub
+
+    Private Shared Function Tag(ByVal file As String) As GenericTag
+        Dim t As New GenericTag(file)
+        t.ReadFromTag()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub RatingBarAndRateMenuStoreTheRatingInDbAndFileMoodTheMoodAndSelectAllNone()
+        Dim p = Open()
+        Dim one = Make("1.mp3", "artist=A" & key), two = Make("2.mp3", "artist=A" & key)
+        InDB(p, one, two)
+        Dim style = brameTor.My.MySettings.Default.Rating
+        brameTor.My.MySettings.Default.Rating = 4
+        Open(p, "mArtist", "A" & key)
+        brameTor.My.MySettings.Default.Rating = style
+        ' A click on the third image of the row's rating bar.
+        Dim bar As Control = p.lView.Nodes.Cast(Of Node).First(Function(n) CStr(n.Tag) = one).HostedControl
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, bar.Height * 5 \ 2, 1, 0)})
+        Assert.Equal({"3", "3"}, {Value(one, "Rating"), CStr(Tag(one).Popularimeter.Single.Rating)})
+
+        SelectRows(p, two)
+        Dim rated As New List(Of String)
+        For Each item In {p.mBtnRateBad, p.mBtnRatePoor, p.mBtnRateOK, p.mBtnRateGood, p.mBtnRateExcellent}
+            item.PerformClick()
+            rated.Add(Value(two, "Rating") & Tag(two).Popularimeter.Single.Rating)
+        Next
+        Assert.Equal({"11", "22", "33", "44", "55"}, rated)
+        p.mnuCheerful.PerformClick()
+        Assert.Equal({"0", "3"}, {Value(one, "Mood"), Value(two, "Mood")})
+        p.mnuSelectAll.PerformClick()
+        Assert.Equal(2, p.lView.SelectedNodes.Count)
+        p.mnuSelectNone.PerformClick()
+        Assert.Empty(p.lView.SelectedNodes)
+    End Sub
+
+    <Fact>
+    Public Sub LyricsIdTagPageAndTagButtonsSaveToTheFilesAndTheDb()
+        Dim p = Open()
+        Dim one = Make("1.mp3", "title=One", "artist=A" & key, "track=1", "date=2001"), two = Make("2.mp3", "title=Two", "artist=A" & key)
+        InDB(p, one, two)
+        Open(p, "mArtist", "A" & key)
+        Dim row = p.lView.Nodes.Cast(Of Node).First(Function(n) CStr(n.Tag) = one)
+
+        File.WriteAllText(Path.Combine(dir, "A" & key & " - One.txt"), "la la")
+        Dim server = WebServices.Start(New Uri(New gxLyricsWikiAPI.org.lyricwiki.LyricWiki().Url).Port, dir)
+        Try
+            Raise(p.lView, "OnNodeMouseClick", row)
+            RenamerTests.Click(p.btnGetLyrics)
+        Finally
+            server.Close()
+        End Try
+        Assert.Equal("la la", p.txtLyrics.Text)
+        RenamerTests.Click(p.btnSaveLyrics)
+        Assert.Equal("la la", Tag(one).Lyrics)
+
+        ' The row's click read its tags into the page on a thread of its own.
+        For i = 1 To 50
+            If CStr(p.btnIDSave.Tag) = one Then Exit For
+            Threading.Thread.Sleep(100)
+            Application.DoEvents()
+        Next
+        p.txtIDTitle.Text = "Uno"
+        RenamerTests.Click(p.btnIDSaveDB)
+        Assert.Equal({"Uno", "la la", "Uno"}, {Tag(one).Title, Tag(one).Lyrics, Value(one, "Title")})
+
+        ' Several files: artist and genre go to each of them, once.
+        SelectRows(p, one, two)
+        p.txtIDArtist.Text = "Z" & key
+        p.txtIDGenre.Text = "Jazz"
+        RenamerTests.Click(p.btnIDSave)
+        Assert.Equal({"Z" & key, "Jazz"}, Tag(two).Performers.Concat(Tag(two).Genres))
+        p.txtIDArtist.Text = "Y" & key
+        RenamerTests.Click(p.btnIDSaveDB)
+        Assert.Equal({"Y" & key, "Jazz", "Y" & key, "Two"}, Tag(two).Performers.Concat(Tag(two).Genres).Concat({Value(two, "Artist"), Value(two, "Title")}))
+
+        SelectRows(p, two)
+        p.txtIDTitle.Text = "T"
+        p.txtIDArtist.Text = "Ar"
+        p.txtIDAlbum.Text = "Al"
+        For Each button In {p.btnTagTitle, p.btnTagArtist, p.btnTagAlbum}
+            button.PerformClick()
+        Next
+        Dim t = Tag(two)
+        Assert.Equal({"T", "Ar", "Al", "T", "Ar", "Al"}, {t.Title, t.FirstPerformer, t.Album, Value(two, "Title"), Value(two, "Artist"), Value(two, "Album")})
+    End Sub
+
+    <Fact>
+    Public Sub TranscoderTaggerAndRenamerButtonsOpenThemWithTheSelectedFiles()
+        Dim p = Open()
+        Dim files = InDB(p, Make("1.mp3", "artist=A" & key), Make("2.mp3", "artist=A" & key))
+        Open(p, "mArtist", "A" & key)
+        SelectRows(p, files)
+        p.btnIntTranscoder.PerformClick()
+        Using w = Application.OpenForms.OfType(Of dalreNo.Transcoder).Last
+            Assert.Equal(files, w.lvFiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(f) f))
+        End Using
+        p.btnIntTagger.PerformClick()
+        Using w = Application.OpenForms.OfType(Of lanvaRex.Tagger).Last
+            Assert.Equal(files, w.treeFile.Nodes.Cast(Of Node).Select(Function(n) CStr(n.Tag)).OrderBy(Function(f) f))
+        End Using
+        p.btnIntRenamer.PerformClick()
+        Using w = Application.OpenForms.OfType(Of priviRa.Renamer).Last
+            Assert.Equal(files, w.lView.Nodes.Cast(Of Node).Select(Function(n) CStr(n.Tag)).OrderBy(Function(f) f))
+        End Using
     End Sub
 
 End Class

@@ -91,7 +91,7 @@ Public Class RenamerTests
     End Sub
 
     ''' <summary>A click on the control, also where it is on a tab page not shown.</summary>
-    Private Shared Sub Click(ByVal c As Control)
+    Friend Shared Sub Click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
