@@ -82,9 +82,9 @@ Public Class LibraryTests
         Return texts
     End Function
 
-    Private Shared Sub Raise(ByVal tree As AdvTree, ByVal handler As String, ByVal node As Node)
+    Private Shared Sub Raise(ByVal tree As AdvTree, ByVal handler As String, ByVal node As Node, Optional ByVal x As Integer = 0)
         tree.SelectedNode = node
-        GetType(TreeView).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        GetType(TreeView).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, x, node.Bounds.Y)})
     End Sub
 
     ''' <summary>A double-click on the node of the database tree under root whose text is text.</summary>
@@ -95,7 +95,7 @@ Public Class LibraryTests
     End Sub
 
     Private Shared Function Grid(ByVal p As brameTor.Player) As List(Of String)
-        Return p.lView.Nodes.Cast(Of Node).Where(Function(n) n.Visible).Select(Function(n) CStr(n.Tag)).ToList()
+        Return CType(p.lView, TreeView).Nodes.Cast(Of TreeNode).Select(Function(n) CStr(n.Tag)).ToList()
     End Function
 
     Private Shared Sub SelectRows(ByVal p As brameTor.Player, ByVal ParamArray files() As String)
@@ -179,7 +179,7 @@ Public Class LibraryTests
         Assert.Equal({two}, Grid(p))
         p.txtDBFilter.Text = "b" & key
         p.btnDBFilter.PerformClick()
-        Assert.Equal({"B" & key}, p.tvDB.Nodes(0).Nodes.Cast(Of Node).Where(Function(n) n.Visible And n.Text.EndsWith(key)).Select(Function(n) n.Text))
+        Assert.Equal({"B" & key}, CType(p.tvDB.Nodes(0), TreeNode).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).Where(Function(t) t.EndsWith(key)))
     End Sub
 
     <Fact>
@@ -251,12 +251,6 @@ Public Class LibraryTests
         Assert.Equal(1, RenamerTests.Sql("Select * from CustomPlaylist where Name like ?", "%" & key).Rows.Count)
     End Sub
 
-    Private Shared Function Tag(ByVal file As String) As GenericTag
-        Dim t As New GenericTag(file)
-        t.ReadFromTag()
-        Return t
-    End Function
-
     <Fact>
     Public Sub RatingBarAndRateMenuStoreTheRatingInDbAndFileMoodTheMoodAndSelectAllNone()
         Dim p = Open()
@@ -267,15 +261,15 @@ Public Class LibraryTests
         Open(p, "mArtist", "A" & key)
         brameTor.My.MySettings.Default.Rating = style
         ' A click on the third image of the row's rating bar.
-        Dim bar As Control = p.lView.Nodes.Cast(Of Node).First(Function(n) CStr(n.Tag) = one).HostedControl
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New MouseEventArgs(MouseButtons.Left, 1, bar.Height * 5 \ 2, 1, 0)})
-        Assert.Equal({"3", "3"}, {Value(one, "Rating"), CStr(Tag(one).Popularimeter.Single.Rating)})
+        Dim row = p.lView.Nodes.Cast(Of Node).First(Function(n) CStr(n.Tag) = one)
+        Raise(p.lView, "OnNodeMouseClick", row, row.Bounds.X + row.HostedControl.Height * 5 \ 2)
+        Assert.Equal({"3", "3"}, {Value(one, "Rating"), CStr(TaggerTests.Read(one).Popularimeter.Single.Rating)})
 
         SelectRows(p, two)
         Dim rated As New List(Of String)
         For Each item In {p.mBtnRateBad, p.mBtnRatePoor, p.mBtnRateOK, p.mBtnRateGood, p.mBtnRateExcellent}
             item.PerformClick()
-            rated.Add(Value(two, "Rating") & Tag(two).Popularimeter.Single.Rating)
+            rated.Add(Value(two, "Rating") & TaggerTests.Read(two).Popularimeter.Single.Rating)
         Next
         Assert.Equal({"11", "22", "33", "44", "55"}, rated)
         p.mnuCheerful.PerformClick()
@@ -304,7 +298,7 @@ Public Class LibraryTests
         End Try
         Assert.Equal("la la", p.txtLyrics.Text)
         RenamerTests.Click(p.btnSaveLyrics)
-        Assert.Equal("la la", Tag(one).Lyrics)
+        Assert.Equal("la la", TaggerTests.Read(one).Lyrics)
 
         ' The row's click read its tags into the page on a thread of its own.
         For i = 1 To 50
@@ -314,17 +308,17 @@ Public Class LibraryTests
         Next
         p.txtIDTitle.Text = "Uno"
         RenamerTests.Click(p.btnIDSaveDB)
-        Assert.Equal({"Uno", "la la", "Uno"}, {Tag(one).Title, Tag(one).Lyrics, Value(one, "Title")})
+        Assert.Equal({"Uno", "la la", "Uno"}, {TaggerTests.Read(one).Title, TaggerTests.Read(one).Lyrics, Value(one, "Title")})
 
         ' Several files: artist and genre go to each of them, once.
         SelectRows(p, one, two)
         p.txtIDArtist.Text = "Z" & key
         p.txtIDGenre.Text = "Jazz"
         RenamerTests.Click(p.btnIDSave)
-        Assert.Equal({"Z" & key, "Jazz"}, Tag(two).Performers.Concat(Tag(two).Genres))
+        Assert.Equal({"Z" & key, "Jazz"}, TaggerTests.Read(two).Performers.Concat(TaggerTests.Read(two).Genres))
         p.txtIDArtist.Text = "Y" & key
         RenamerTests.Click(p.btnIDSaveDB)
-        Assert.Equal({"Y" & key, "Jazz", "Y" & key, "Two"}, Tag(two).Performers.Concat(Tag(two).Genres).Concat({Value(two, "Artist"), Value(two, "Title")}))
+        Assert.Equal({"Y" & key, "Jazz", "Y" & key, "Two"}, TaggerTests.Read(two).Performers.Concat(TaggerTests.Read(two).Genres).Concat({Value(two, "Artist"), Value(two, "Title")}))
 
         SelectRows(p, two)
         p.txtIDTitle.Text = "T"
@@ -333,7 +327,7 @@ Public Class LibraryTests
         For Each button In {p.btnTagTitle, p.btnTagArtist, p.btnTagAlbum}
             button.PerformClick()
         Next
-        Dim t = Tag(two)
+        Dim t = TaggerTests.Read(two)
         Assert.Equal({"T", "Ar", "Al", "T", "Ar", "Al"}, {t.Title, t.FirstPerformer, t.Album, Value(two, "Title"), Value(two, "Artist"), Value(two, "Album")})
     End Sub
 

@@ -35,7 +35,7 @@ Public Class TaggerTests
         Return Path.Combine(dir, name)
     End Function
 
-    Private Shared Function Read(ByVal file As String) As GenericTag
+    Friend Shared Function Read(ByVal file As String) As GenericTag
         Dim t As New GenericTag(file)
         t.ReadFromTag()
         Return t

@@ -20,13 +20,21 @@ Namespace DevComponents.AdvTree
             DrawMode = TreeViewDrawMode.OwnerDrawText
         End Sub
 
-        ''' <summary>A node shows its text in its colours, and its further cells in its row, each where its column begins.</summary>
+        ''' <summary>A node shows its text (or the picture of its hosted control) in its colours, and its further cells in its
+        ''' row, each where its column begins.</summary>
         Protected Overrides Sub OnDrawNode(ByVal e As DrawTreeNodeEventArgs)
             Dim node As Node = TryCast(e.Node, Node)
             If node Is Nothing Then e.DrawDefault = True : Return
             Dim fore As Color = If(node.ForeColor.IsEmpty, ForeColor, node.ForeColor)
             If Not node.BackColor.IsEmpty Then e.Graphics.FillRectangle(New SolidBrush(node.BackColor), e.Bounds)
-            TextRenderer.DrawText(e.Graphics, node.Text, Font, e.Bounds.Location, fore)
+            If node.HostedControl Is Nothing Then
+                TextRenderer.DrawText(e.Graphics, node.Text, Font, e.Bounds.Location, fore)
+            Else
+                Using picture As New Bitmap(node.HostedControl.Width, node.HostedControl.Height)
+                    node.HostedControl.DrawToBitmap(picture, New Rectangle(Point.Empty, picture.Size))
+                    e.Graphics.DrawImage(picture, e.Bounds.Location)
+                End Using
+            End If
             Dim x As Integer = 0
             For i As Integer = 0 To Math.Min(Columns.Count, node.Cells.Count) - 1
                 If i > 0 Then TextRenderer.DrawText(e.Graphics, node.Cells(i).Text, Font, New Point(x, e.Bounds.Y), ForeColor)
@@ -61,10 +69,14 @@ Namespace DevComponents.AdvTree
             MyBase.EndUpdate()
         End Sub
 
-        ''' <summary>A click selects the node; with MultiSelect, Ctrl adds or removes it and Shift takes the range of its siblings.</summary>
+        ''' <summary>A click selects the node; with MultiSelect, Ctrl adds or removes it and Shift takes the range of its siblings.
+        ''' A click on the picture of its hosted control is the control's.</summary>
         Protected Overrides Sub OnNodeMouseClick(ByVal e As TreeNodeMouseClickEventArgs)
             Dim node As Node = TryCast(e.Node, Node)
             If node Is Nothing Then Return
+            If node.HostedControl IsNot Nothing AndAlso e.X >= node.Bounds.X AndAlso e.X < node.Bounds.X + node.HostedControl.Width Then
+                GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(node.HostedControl, {New MouseEventArgs(e.Button, e.Clicks, e.X - node.Bounds.X, e.Y - node.Bounds.Y, 0)})
+            End If
             If MultiSelect AndAlso (ModifierKeys And Keys.Control) <> 0 Then
                 If SelectedNodes.Contains(node) Then SelectedNodes.Remove(node) Else SelectedNodes.Add(node)
             ElseIf MultiSelect AndAlso (ModifierKeys And Keys.Shift) <> 0 AndAlso mAnchor IsNot Nothing AndAlso mAnchor.Parent Is node.Parent Then
@@ -135,7 +147,7 @@ Namespace DevComponents.AdvTree
     Partial Public Class NodeCollection
         Inherits CollectionBase
 
-        Private ReadOnly mView As TreeNodeCollection
+        Friend ReadOnly mView As TreeNodeCollection
 
         Public Sub New()
         End Sub
@@ -186,6 +198,7 @@ Namespace DevComponents.AdvTree
         End Sub
 
         Protected Overrides Sub OnInsertComplete(ByVal index As Integer, ByVal value As Object)
+            CType(value, Node).Owner = Me
             If mView Is Nothing Then Return
             DropMark()
             mView.Insert(index, CType(value, Node))
@@ -239,6 +252,7 @@ Namespace DevComponents.AdvTree
 
         Private mNodes As NodeCollection
         Private mExpand As eNodeExpandVisibility
+        Friend Owner As NodeCollection
 
         Public Sub New()
             Cells = New CellCollection(Me)

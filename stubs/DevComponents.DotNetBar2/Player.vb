@@ -194,7 +194,21 @@ Namespace DevComponents.AdvTree
         End Property
 
         Public Property HostedControl As Control
-        Public Property Visible As Boolean = True
+
+        Private mVisible As Boolean = True
+
+        ''' <summary>A node made not visible leaves the view; made visible, it comes back among its visible siblings.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return mVisible
+            End Get
+            Set(ByVal value As Boolean)
+                If value = mVisible Then Return
+                mVisible = value
+                If Owner Is Nothing OrElse Owner.mView Is Nothing Then Return
+                If value Then Owner.mView.Insert(Owner.Cast(Of Node).TakeWhile(Function(n) n IsNot Me).Count(Function(n) n.Visible), Me) Else Remove()
+            End Set
+        End Property
     End Class
 
     Public Enum eExpandButtonType
