@@ -138,7 +138,7 @@ Public Class frmMain
 
 
     Public Sub callWebsite(ByVal sender As Object, ByVal e As EventArgs)
-        System.Diagnostics.Process.Start("http://www.vendor.example")
+        System.Diagnostics.Process.Start("xdg-open", "http://www.vendor.example")
     End Sub
 
     Private Sub loadPlugins()
