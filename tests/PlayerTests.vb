@@ -43,7 +43,7 @@ Public Class PlayerTests
             p.GetType().GetMethod("AdvTree2_NodeClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p, {Nothing, Nothing})
             Assert.Equal(page.Substring(1), p.tabSettings.SelectedTab.Name.Replace("tab", ""), StringComparer.OrdinalIgnoreCase)
         Next
-        Dim oldUser = brameTor.My.Settings.lastfm_user
+        Dim oldUser = brameTor.My.Settings.lastfm_user, oldSort = brameTor.My.Settings.Sort1
         p.txtLastFmUser.Text = "tester"
         p.btnApply.PerformClick()
         Assert.Equal("tester", brameTor.My.Settings.lastfm_user)
@@ -56,6 +56,7 @@ Public Class PlayerTests
             Assert.Equal("Title", nextStart.cmbSort1.Text)
         End Using
         p.txtLastFmUser.Text = oldUser
+        p.cmbSort1.Text = oldSort
         p.btnSave.PerformClick()
 
         p.mBtnRateGood.Text = "?"
