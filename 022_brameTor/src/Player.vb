@@ -4767,12 +4767,13 @@ Partial Public Class Player
     End Sub
 
     ''' <summary>
-    ''' Runs on its own thread: the last.fm top tags of the playing track fill the last.fm list.
+    ''' Runs on its own thread: the last.fm top tags of the playing track (the selected row; its ID
+    ''' fields may still be read by another thread) fill the last.fm list.
     ''' </summary>
     Private Sub lfn_GetTrackTags()
         Dim t As New LastFmLib.API20.Types.Track
-        t.Artist.Name = txtIDArtist.Text
-        t.Title = txtIDTitle.Text
+        t.Artist.Name = lView.SelectedNodes(0).Cells(2).Text
+        t.Title = lView.SelectedNodes(0).Cells(3).Text
         Dim m_Request As New LastFmLib.API20.Tracks.TrackGetTopTags(t)
         m_Request.RequestMode = API20.modEnums.RequestMode.Sync
         m_Request.Start()
@@ -4792,11 +4793,11 @@ Partial Public Class Player
     End Sub
 
     ''' <summary>
-    ''' Runs on its own thread: the last.fm text and picture of the track's artist fill the artist
-    ''' pages.
+    ''' Runs on its own thread: the last.fm text and picture of the artist of the selected row fill
+    ''' the artist pages.
     ''' </summary>
     Private Sub ShowArtistInfo()
-        Dim m_Request As New LastFmLib.API20.Artist.ArtistGetInfo(txtIDArtist.Text)
+        Dim m_Request As New LastFmLib.API20.Artist.ArtistGetInfo(lView.SelectedNodes(0).Cells(2).Text)
         m_Request.RequestMode = API20.modEnums.RequestMode.Sync
         m_Request.Start()
         If m_Request.succeeded Then Me.Invoke(New Action(Of LastFmLib.API20.Types.ArtistInfo)(AddressOf ShowArtist), m_Request.Result)
@@ -5494,6 +5495,13 @@ Partial Public Class Player
 
         End Select
     End Sub
+
+    ''' <summary>
+    ''' A click on a view loads it, as a double-click does.
+    ''' </summary>
+    Private Sub treeLastFM_Click(sender As Object, e As EventArgs) Handles treeLastFM.Click
+        treeLastFM_NodeDoubleClick(sender, Nothing)
+    End Sub
 #End Region
 
 #Region "LastFMGrid"
@@ -5522,6 +5530,13 @@ Partial Public Class Player
             tabPlayGrid.SelectedTab = tabPlayerGrid
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' A click on an entry opens its page, as a double-click does.
+    ''' </summary>
+    Private Sub lfInfo_Click(sender As Object, e As EventArgs) Handles lfInfo.Click
+        lfInfo_NodeDoubleClick(sender, Nothing)
     End Sub
 
     Sub loadLastTagRecommandations(ByVal mTag As String)
@@ -5582,7 +5597,7 @@ Partial Public Class Player
             Dim m_NewStation As Station
             Dim url As New StationUrl(My.Settings.lastfm_user)
 
-            url = "lastfm://user/" & My.Settings.lastfm_user & "/recommanded"
+            url = "lastfm://user/" & My.Settings.lastfm_user & "/recommended"
 
             m_NewStation = client.ChangeStation(url)
 
@@ -5700,7 +5715,7 @@ Partial Public Class Player
 
         Dim m_Request As New LastFmLib.API20.Tag.TagGetTopTags
         m_Request.RequestMode = API20.modEnums.RequestMode.Sync
-        Me.colLastFM.Text = "Top Tags on last.FM"
+        Me.colLFMInfo.Text = "Top Tags on last.FM"
         Me.Cursor = __wait
         m_Request.Start()
         If m_Request.succeeded Then
@@ -5746,7 +5761,7 @@ Partial Public Class Player
         ' meanwhile.
         Dim m_Request As New LastFmLib.API20.User.UserGetWeeklyTrackChart(_User, Nothing)
         m_Request.RequestMode = API20.modEnums.RequestMode.Sync
-        Me.colLastFM.Text = "Weekly User Charts"
+        Me.colLFMInfo.Text = "Weekly User Charts"
         Me.Cursor = __wait
         m_Request.Start()
         If m_Request.succeeded Then
@@ -7592,8 +7607,8 @@ Partial Public Class Player
         Dim strTemp As String = ""
         sTemp = My.Computer.FileSystem.SpecialDirectories.Temp
         Try
-            mImg.Save(sTemp & "\simage.jpg")
-            strTemp = sTemp & "\simage.jpg"
+            mImg.Save(Path.Combine(sTemp, "simage.jpg"))
+            strTemp = Path.Combine(sTemp, "simage.jpg")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -8579,15 +8594,9 @@ Partial Public Class Player
         lastfmusr.Username = My.Settings.lastfm_user
         lastfmusr.Password = My.Settings.lastfm_pw
 
-        ' The ID fields are used only when the shared title or artist is empty. The fallback is
-        ' written back into sTitle and sArtist, so later calls reuse it.
-        If sTitle = "" Then
-            sTitle = txtIDTitle.Text
-        End If
-
-        If sArtist = "" Then
-            sArtist = txtIDArtist.Text
-        End If
+        ' Title and artist are those of the ID fields, the track now playing or selected.
+        sTitle = txtIDTitle.Text
+        sArtist = txtIDArtist.Text
 
         lfmclient = New LastFmClient(lastfmusr)
         lfmhs = lfmclient.Login()
@@ -8650,13 +8659,8 @@ Partial Public Class Player
         lastfmusr.Username = My.Settings.lastfm_user
         lastfmusr.Password = My.Settings.lastfm_pw
 
-        If sTitle = "" Then
-            sTitle = txtIDTitle.Text
-        End If
-
-        If sArtist = "" Then
-            sArtist = txtIDArtist.Text
-        End If
+        sTitle = txtIDTitle.Text
+        sArtist = txtIDArtist.Text
 
         lfmclient = New LastFmClient(lastfmusr)
         lfmhs = lfmclient.Login()
@@ -8704,13 +8708,8 @@ Partial Public Class Player
         lastfmusr.Username = My.Settings.lastfm_user
         lastfmusr.Password = My.Settings.lastfm_pw
 
-        If sTitle = "" Then
-            sTitle = txtIDTitle.Text
-        End If
-
-        If sArtist = "" Then
-            sArtist = txtIDArtist.Text
-        End If
+        sTitle = txtIDTitle.Text
+        sArtist = txtIDArtist.Text
 
         lfmclient = New LastFmClient(lastfmusr)
         lfmhs = lfmclient.Login()
@@ -8758,14 +8757,14 @@ Partial Public Class Player
         End If
 
         Settings.AuthData.Session = New Types.Session()
-        Settings.AuthData.Session.SessionKey = New LastFmLib.MD5Hash(API_KEY)
+        Settings.AuthData.Session.SessionKey = New LastFmLib.MD5Hash(My.Settings.lf_sessionKey, True)
 
         ' Scrobbling Setup
         Dim t As New Types.Track
         Dim song As New Types.ArtistInfo
         song.Name = txtIDArtist.Text
         t.Artist = song
-        t.Title = ""
+        t.Title = txtIDTitle.Text
 
         Dim tnpli As New Tracks.TrackLove(t)
         tnpli.RequestMode = modEnums.RequestMode.Get
@@ -8790,13 +8789,8 @@ Partial Public Class Player
         lastfmusr.Username = My.Settings.lastfm_user
         lastfmusr.Password = My.Settings.lastfm_pw
 
-        If sTitle = "" Then
-            sTitle = txtIDTitle.Text
-        End If
-
-        If sArtist = "" Then
-            sArtist = txtIDArtist.Text
-        End If
+        sTitle = txtIDTitle.Text
+        sArtist = txtIDArtist.Text
 
         lfmclient = New LastFmClient(lastfmusr)
         lfmhs = lfmclient.Login()

@@ -37,7 +37,10 @@ Namespace LastFmLib.API20.Types
             Me.Session = session
         End Sub
 
+        ''' <summary>The user grants at once (there is no browser to ask in): the token is kept as granted.</summary>
         Public Sub AskUserToGrantPermissions()
+            Token = Guid.NewGuid.ToString("N")
+            Store.Keep(New XElement("Grant", New XAttribute("Token", Token)))
         End Sub
     End Class
 
@@ -98,6 +101,14 @@ Namespace LastFmLib.API20.Auth
         Public Sub New(ByVal token As String)
             Me.Token = token
         End Sub
+
+        ''' <summary>A session for a granted token, kept; each token gives one.</summary>
+        Protected Overrides Function Fetch() As Types.Session
+            If Not Store.Kept("Grant").Any(Function(e) e.@Token = Token) Then Return Nothing
+            Dim key As String = GeneralFunctions.MD5Digest(Token & Settings.AuthData?.Secret?.ToString)
+            Store.Change("Grant", Function(e) e.@Token = Token, New XElement("Session", New XAttribute("Key", key)))
+            Return New Types.Session With {.SessionKey = New MD5Hash(key, True)}
+        End Function
     End Class
 End Namespace
 
@@ -108,6 +119,10 @@ Namespace LastFmLib.API20.Artist
         Public Sub New(ByVal artist As String)
             Me.Artist = artist
         End Sub
+
+        Protected Overrides Function Fetch() As Types.ArtistInfo
+            Return If(LocalData.Artist(Artist) Is Nothing, Nothing, LocalData.ArtistEntry(Artist))
+        End Function
     End Class
 End Namespace
 
@@ -120,12 +135,25 @@ Namespace LastFmLib.API20.Album
             Me.Artist = artist
             Me.Album = album
         End Sub
+
+        Protected Overrides Function Fetch() As Types.AlbumInfo
+            Return If(LocalData.Album(Artist, Album) Is Nothing, Nothing, LocalData.AlbumEntry(Artist, Album))
+        End Function
     End Class
 End Namespace
 
 Namespace LastFmLib.API20.Tag
+    ''' <summary>The tags of the data file's artists, the most used first.</summary>
     Public Class TagGetTopTags
         Inherits Request(Of Dictionary(Of String, Uri))
+
+        Protected Overrides Function Fetch() As Dictionary(Of String, Uri)
+            Return Tags(LocalData.Root.<Artist>.<Tag>)
+        End Function
+
+        Friend Shared Function Tags(ByVal list As IEnumerable(Of XElement)) As Dictionary(Of String, Uri)
+            Return list.GroupBy(Function(e) e.Value).OrderByDescending(Function(g) g.Count()).ToDictionary(Function(g) g.Key, Function(g) Site.Page("tag", g.Key))
+        End Function
     End Class
 End Namespace
 
@@ -136,6 +164,12 @@ Namespace LastFmLib.API20.Tracks
         Public Sub New(ByVal track As Types.Track)
             Me.Track = track
         End Sub
+
+        ''' <summary>The tracks of the similar artists' albums.</summary>
+        Protected Overrides Function Fetch() As List(Of Types.Track)
+            Return LocalData.Similar({Track.ArtistName}).SelectMany(Function(a) If(LocalData.Artist(a)?...<Track>, Enumerable.Empty(Of XElement))) _
+                .Select(Function(t) LocalData.TrackEntry(Of Types.Track)(t.Parent.Parent.@Name, t.Value, t.Parent.@Name)).ToList()
+        End Function
     End Class
 
     Public Class TrackGetTopTags
@@ -144,6 +178,12 @@ Namespace LastFmLib.API20.Tracks
         Public Sub New(ByVal track As Types.Track)
             Me.Track = track
         End Sub
+
+        ''' <summary>The tags of the track's artist.</summary>
+        Protected Overrides Function Fetch() As Dictionary(Of String, Uri)
+            Dim a As XElement = LocalData.Artist(Track.ArtistName)
+            Return If(a Is Nothing, Nothing, Tag.TagGetTopTags.Tags(a.<Tag>))
+        End Function
     End Class
 
     Public Class TrackLove
@@ -152,6 +192,14 @@ Namespace LastFmLib.API20.Tracks
         Public Sub New(ByVal track As Types.Track)
             Me.Track = track
         End Sub
+
+        ''' <summary>Kept with the session's key, which must be one the service gave.</summary>
+        Protected Overrides Function Fetch() As Types.Track
+            Dim key As String = Settings.AuthData?.Session?.SessionKey
+            If Not Store.Kept("Session").Any(Function(e) e.@Key = key) Then Return Nothing
+            Store.Keep(New XElement("Love", New XAttribute("Session", key), New XAttribute("Artist", If(Track.ArtistName, "")), New XAttribute("Title", If(Track.Title, ""))))
+            Return Track
+        End Function
     End Class
 End Namespace
 
@@ -162,14 +210,27 @@ Namespace LastFmLib.API20.Geo
         Public Sub New(ByVal country As String)
             Me.Country = country
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.Track)
+            Return GetTopArtists.Of(Country).SelectMany(Function(a) a...<Track>.Select(Function(t) LocalData.TrackEntry(Of Types.Track)(a.@Name, t.Value, t.Parent.@Name))).ToList()
+        End Function
     End Class
 
+    ''' <summary>The data file's artists of the country, in its order.</summary>
     Public Class GetTopArtists
         Inherits Request(Of List(Of Types.ArtistInfo))
         Public Property Country As String
         Public Sub New(ByVal country As String)
             Me.Country = country
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.ArtistInfo)
+            Return [Of](Country).Select(Function(a) LocalData.ArtistEntry(a.@Name)).ToList()
+        End Function
+
+        Friend Shared Function [Of](ByVal country As String) As IEnumerable(Of XElement)
+            Return LocalData.Root.<Artist>.Where(Function(a) String.Equals(a.@Country, country, StringComparison.CurrentCultureIgnoreCase))
+        End Function
     End Class
 End Namespace
 
@@ -180,6 +241,11 @@ Namespace LastFmLib.API20.Groups
         Public Sub New(ByVal group As String, ByVal range As Object)
             Me.Group = group
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.ArtistInfo)
+            Dim g As XElement = LocalData.Named(LocalData.Root.<Group>, Group)
+            Return g?.<Artist>.Select(Function(a) LocalData.ArtistEntry(a.Value)).ToList()
+        End Function
     End Class
 End Namespace
 
@@ -189,27 +255,52 @@ Namespace LastFmLib.API20.User
         Inherits Types.Entry
     End Class
 
-    ''' <summary>A request about one user's data.</summary>
-    Public Class UserRequest(Of T)
+    ''' <summary>A request about one user's data: the scrobbles the store keeps, or the data file's users.</summary>
+    Public MustInherit Class UserRequest(Of T)
         Inherits Request(Of T)
         Public Property User As String
         Public Sub New(ByVal user As String)
             Me.User = user
         End Sub
+
+        ''' <summary>The user's tracks (of these scrobbles), the most played first.</summary>
+        Protected Function TopTracks(ByVal scrobbles As IEnumerable(Of XElement)) As List(Of Types.Track)
+            Return scrobbles.GroupBy(Function(e) e.@Artist & "/" & e.@Title).OrderByDescending(Function(g) g.Count()) _
+                .Select(Function(g) LocalData.TrackEntry(Of Types.Track)(g.First.@Artist, g.First.@Title, g.First.@Album, g.Count())).ToList()
+        End Function
+
+        Protected Function Users(ByVal kind As String) As IEnumerable(Of String)
+            Dim u As XElement = LocalData.Named(LocalData.Root.<User>, User)
+            Return If(u Is Nothing, Enumerable.Empty(Of String), u.Elements(kind).Select(Function(e) e.Value))
+        End Function
     End Class
 
     Public Class UserGetRecentTracks
         Inherits UserRequest(Of List(Of Types.RecentTrack))
+        Private ReadOnly limit As Integer
+        ''' <summary>A limit of 0 gives all.</summary>
         Public Sub New(ByVal user As String, ByVal limit As Integer)
             MyBase.New(user)
+            Me.limit = limit
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.RecentTrack)
+            Dim list = Store.Scrobbles(User).Select(Function(e) LocalData.TrackEntry(Of Types.RecentTrack)(e.@Artist, e.@Title, e.@Album))
+            Return If(limit > 0, list.Take(limit), list).ToList()
+        End Function
     End Class
 
+    ''' <summary>The tracks scrobbled in the last seven days.</summary>
     Public Class UserGetWeeklyTrackChart
         Inherits UserRequest(Of List(Of Types.Track))
         Public Sub New(ByVal user As String, ByVal range As Object)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.Track)
+            Dim since As Long = DateTimeOffset.UtcNow.AddDays(-7).ToUnixTimeSeconds()
+            Return TopTracks(Store.Scrobbles(User).Where(Function(e) CLng(e.@Time) >= since))
+        End Function
     End Class
 
     Public Class UserGetTopTracks
@@ -217,6 +308,10 @@ Namespace LastFmLib.API20.User
         Public Sub New(ByVal user As String, ByVal period As modEnums.ChartPeriod)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.Track)
+            Return TopTracks(Store.Scrobbles(User))
+        End Function
     End Class
 
     Public Class UserGetTopAlbums
@@ -224,6 +319,11 @@ Namespace LastFmLib.API20.User
         Public Sub New(ByVal user As String, ByVal period As modEnums.ChartPeriod)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.AlbumInfo)
+            Return Store.Scrobbles(User).Where(Function(e) e.@Album <> "").GroupBy(Function(e) e.@Artist & "/" & e.@Album).OrderByDescending(Function(g) g.Count()) _
+                .Select(Function(g) LocalData.AlbumEntry(g.First.@Artist, g.First.@Album)).ToList()
+        End Function
     End Class
 
     Public Class UserGetTopArtists
@@ -231,6 +331,10 @@ Namespace LastFmLib.API20.User
         Public Sub New(ByVal user As String, ByVal period As modEnums.ChartPeriod)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.ArtistInfo)
+            Return Store.Scrobbles(User).GroupBy(Function(e) e.@Artist).OrderByDescending(Function(g) g.Count()).Select(Function(g) LocalData.ArtistEntry(g.Key)).ToList()
+        End Function
     End Class
 
     Public Class UserGetFriends
@@ -238,6 +342,10 @@ Namespace LastFmLib.API20.User
         Public Sub New(ByVal user As String, ByVal recentTracks As Boolean)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of Types.FriendUser)
+            Return Users("Friend").Select(Function(n) LocalData.UserEntry(Of Types.FriendUser)(n)).ToList()
+        End Function
     End Class
 
     Public Class UserGetNeighbours
@@ -245,6 +353,10 @@ Namespace LastFmLib.API20.User
         Public Sub New(ByVal user As String)
             MyBase.New(user)
         End Sub
+
+        Protected Overrides Function Fetch() As List(Of NeighbourUser)
+            Return Users("Neighbour").Select(Function(n) LocalData.UserEntry(Of NeighbourUser)(n)).ToList()
+        End Function
     End Class
 
 End Namespace

@@ -1,6 +1,8 @@
 ' Stand-in for LastFmLib (LastFmLibNet.dll, not to be had here): the last.fm client library that the
-' Player calls. No address outside this machine is called: requests are answered here, and those
-' this stand-in does not answer yet end with succeeded = False, as a failed request does.
+' Player and the Tagger call, with a local stand-in of the service behind it (Service.vb). No address
+' outside this machine is called: what is sent is kept in a store in the user's folder, and what is
+' asked is answered from that store and a data file in the program folder; a request it can't answer
+' ends with succeeded = False, as a failed request does. Any user name with a password logs in.
 Imports System.Security.Cryptography
 
 Namespace LastFmLib
@@ -38,9 +40,13 @@ Namespace LastFmLib
         Public Property Result As T
 
         Public Sub Start()
-            Result = Fetch()
+            Try
+                Result = Fetch()
+            Catch ex As Exception ' as a request the service fails
+                errorMessage = ex.Message
+            End Try
             succeeded = Result IsNot Nothing
-            If Not succeeded Then errorMessage = "not answered by the last.fm stand-in"
+            If Not succeeded AndAlso errorMessage = "" Then errorMessage = "not answered by the last.fm stand-in"
         End Sub
 
         Protected Overridable Function Fetch() As T
@@ -58,16 +64,26 @@ Namespace LastFmLib
             Me.User = user
         End Sub
 
+        Private station As TypeClasses.Station
+
+        ''' <summary>The handshake, done.</summary>
         Public Function Login() As WebRequests.Handshake
-            Return New WebRequests.Handshake With {.User = User}
+            Dim h As New WebRequests.Handshake With {.User = User}
+            h.Start()
+            Return h
         End Function
 
         Public Function ChangeStation(ByVal url As TypeClasses.StationUrl) As TypeClasses.Station
-            Return New TypeClasses.Station With {.Url = url}
+            station = New TypeClasses.Station With {.Url = url}
+            Return station
         End Function
 
+        ''' <summary>The playlist of the station tuned to.</summary>
         Public Function GetRadioPlaylist(ByVal path As String) As Radio.RadioPlaylist
-            Return New Radio.RadioPlaylist
+            Dim p As New Radio.RadioPlaylist
+            If station IsNot Nothing Then p.setBasePath(station.Url.Url)
+            p.Tracks = p.GetTrackList()
+            Return p
         End Function
     End Class
 
@@ -79,6 +95,12 @@ Namespace LastFmLib.TypeClasses
         Public Property Username As String
         Public Property Password As String
         Public Property PasswordMD5 As String
+
+        Friend ReadOnly Property LogsIn As Boolean
+            Get
+                Return Username <> "" AndAlso (Password <> "" OrElse PasswordMD5 <> "")
+            End Get
+        End Property
     End Class
 
     Public Class StationUrl
@@ -130,10 +152,11 @@ Namespace LastFmLib.WebRequests
         Public Property succeeded As Boolean
 
         Public Sub Start()
+            succeeded = User IsNot Nothing AndAlso User.LogsIn
         End Sub
     End Class
 
-    Public Class TrackRequest
+    Public MustInherit Class TrackRequest
         Public Property Track As TypeClasses.TrackInfo
         Public Property User As TypeClasses.LastFmUser
         Public Property succeeded As Boolean
@@ -144,13 +167,22 @@ Namespace LastFmLib.WebRequests
         End Sub
 
         Public Sub Start()
+            succeeded = User IsNot Nothing AndAlso User.LogsIn
+            If succeeded Then Send()
         End Sub
+
+        Protected MustOverride Sub Send()
     End Class
 
+    ''' <summary>Takes the track from the user's loves.</summary>
     Public Class UnLoveRequest
         Inherits TrackRequest
         Public Sub New(ByVal track As TypeClasses.TrackInfo, ByVal user As TypeClasses.LastFmUser)
             MyBase.New(track, user)
+        End Sub
+
+        Protected Overrides Sub Send()
+            Store.Change("Love", Function(e) String.Equals(e.@Artist, Track.ArtistName, StringComparison.CurrentCultureIgnoreCase) AndAlso String.Equals(e.@Title, Track.Title, StringComparison.CurrentCultureIgnoreCase), Nothing)
         End Sub
     End Class
 
@@ -158,6 +190,10 @@ Namespace LastFmLib.WebRequests
         Inherits TrackRequest
         Public Sub New(ByVal track As TypeClasses.TrackInfo, ByVal user As TypeClasses.LastFmUser)
             MyBase.New(track, user)
+        End Sub
+
+        Protected Overrides Sub Send()
+            Store.Keep(Store.Track("Playlist", User.Username, Track))
         End Sub
     End Class
 
@@ -169,7 +205,12 @@ Namespace LastFmLib.WebRequests
             Me.Users = users
         End Sub
 
+        ''' <summary>The picture of each user the data file has one for.</summary>
         Public Sub Start()
+            For Each u In Users
+                Dim picture As Uri = LocalData.UserEntry(Of API20.Types.FriendUser)(u).ImageLarge
+                If picture IsNot Nothing Then Urls(u) = picture.ToString
+            Next
         End Sub
     End Class
 
@@ -228,18 +269,24 @@ Namespace LastFmLib.Scrobbler
         End Sub
     End Class
 
+    ''' <summary>Scrobbles are kept for the track's user; now playing keeps one track a user.</summary>
     Public Class ScrobblerManager
         Public Function Handshake(ByVal init As ScrobblerInit) As Boolean
-            Return False
+            Return init.User IsNot Nothing AndAlso init.User.LogsIn
         End Function
 
         Public Sub Scrobble(ByVal track As TypeClasses.TrackInfo, ByVal now As Boolean)
+            Store.Keep(Store.Track("Scrobble", track.Username, track))
         End Sub
 
         Public Sub Scrobble(ByVal cache As ScrobblerCache)
+            For Each t In cache.Tracks
+                Store.Keep(Store.Track("Scrobble", If(t.Username, cache.User), t))
+            Next
         End Sub
 
         Public Sub NowPlayingNotification(ByVal track As TypeClasses.TrackInfo)
+            Store.Change("NowPlaying", Function(e) e.@User = track.Username, Store.Track("NowPlaying", track.Username, track))
         End Sub
     End Class
 
@@ -260,8 +307,21 @@ Namespace LastFmLib.Radio
             BasePath = path
         End Sub
 
+        ''' <summary>
+        ''' The station's tracks: lastfm://artist/NAME/similarartists plays the artists similar to it,
+        ''' lastfm://user/NAME/recommended those similar to the artists the user scrobbled; others none.
+        ''' </summary>
         Public Function GetTrackList() As List(Of TypeClasses.TrackInfo)
-            Return Tracks
+            Dim url As String = If(BasePath, "").Replace("lastfm://", "")
+            If url.IndexOf("/"c) < 0 Then Return New List(Of TypeClasses.TrackInfo)
+            Dim name As String = url.Substring(url.IndexOf("/"c) + 1, Math.Max(0, url.LastIndexOf("/"c) - url.IndexOf("/"c) - 1))
+            Select Case url.Substring(0, url.IndexOf("/"c)) & url.Substring(url.LastIndexOf("/"c))
+                Case "artist/similarartists"
+                    Return LocalData.RadioTracks(LocalData.Similar({name}))
+                Case "user/recommended"
+                    Return LocalData.RadioTracks(LocalData.Similar(Store.Scrobbles(name).Select(Function(e) e.@Artist).Distinct()))
+            End Select
+            Return New List(Of TypeClasses.TrackInfo)
         End Function
     End Class
 

@@ -1,32 +1,6 @@
 ' Stand-in for LastFmLib (see LastFmLib.vb): the artist, album and track data the Tagger asks for,
 ' answered from the data file LastFm/LastFm.xml in the program folder (artists with their wiki,
 ' similar artists and picture; their albums with release date, play count, cover and tracks).
-Namespace LastFmLib
-
-    Friend NotInheritable Class LocalData
-        Friend Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(LocalData).Assembly.Location), "LastFm")
-
-        Private Shared Function Named(ByVal list As IEnumerable(Of XElement), ByVal name As String) As XElement
-            Return list.FirstOrDefault(Function(e) String.Equals(e.@Name, name, StringComparison.CurrentCultureIgnoreCase))
-        End Function
-
-        Friend Shared Function Artist(ByVal name As String) As XElement
-            Return Named(XDocument.Load(IO.Path.Combine(Folder, "LastFm.xml")).Root.<Artist>, name)
-        End Function
-
-        Friend Shared Function Album(ByVal artistName As String, ByVal name As String) As XElement
-            Dim a As XElement = Artist(artistName)
-            Return If(a Is Nothing, Nothing, Named(a.<Album>, name))
-        End Function
-
-        ''' <summary>A file named in the data file, as an address; names are relative to its folder.</summary>
-        Friend Shared Function Address(ByVal file As String) As Uri
-            Return If(String.IsNullOrEmpty(file), Nothing, New Uri(New Uri(Folder & IO.Path.DirectorySeparatorChar), file))
-        End Function
-    End Class
-
-End Namespace
-
 Namespace LastFmLib.WebRequests
 
     Partial Public Class ArtistMetadataRequest
@@ -56,6 +30,7 @@ Namespace LastFmLib.WebRequests
             CoverLarge = LocalData.Address(a.@Cover)
             CoverMedium = CoverLarge
             mbId = If(a.@MbId, "")
+            Url = Site.Page("music", Artist, Album)
             Tracks.Clear()
             For Each t As XElement In a.<Track>
                 Tracks.Add(New TypeClasses.TrackInfo With {.ArtistName = a.Parent.@Name, .Album = a.@Name, .Title = t.Value, .TrackNumber = CStr(Tracks.Count + 1)})
