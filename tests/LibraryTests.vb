@@ -150,6 +150,9 @@ Public Class LibraryTests
         Dim other = Make("3.mp3", "title=Other", "artist=B" & key)
         InDB(p, one, two, other)
         RenamerTests.Sql("Update files set Rating = 5, Mood = 3, PlayCount = 999999 where FullName = ?", one)
+        p.tabPlayGrid.SelectedTab = p.tabBrowser
+        RenamerTests.Click(p.tvDB)
+        Assert.Same(p.tabPlayerGrid, p.tabPlayGrid.SelectedTab)
         For Each node In {"mArtist|A", "mAlbum|L", "mGenre|G"}
             Open(p, node.Split("|"c)(0), node.Split("|"c)(1) & key)
             Assert.Equal({one, two}, Grid(p).OrderBy(Function(f) f))
