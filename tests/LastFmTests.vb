@@ -125,9 +125,7 @@ Public Class LastFmTests
         Dim track = p.lView.Nodes(p.lView.Nodes.Count - 1)
         p.lView.SelectedNode = track
         p.btnLastFM_Cover.PerformClick()
-        Dim tag As New GenericTag(file)
-        tag.ReadFromTag()
-        Assert.Single(tag.Pictures)
+        Assert.Single(TaggerTests.Read(file).Pictures)
         Raise(p.lView, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(track, MouseButtons.Left, 1, 0, 0))
         WaitFor(Function() p.txtArtistInfo.Text <> "" AndAlso p.txtIDTitle.Text = "First Song")
         Assert.StartsWith("Demo Artist is", p.txtArtistInfo.Text)
@@ -144,9 +142,8 @@ Public Class LastFmTests
         Dim saved = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "PelraVexTranscoder", "Downloads", "Other Song - Other Artist - Other Album.mp3")
         If IO.File.Exists(saved) Then IO.File.Delete(saved)
         Raise(p.btnDownload, "OnClick", EventArgs.Empty)
-        WaitFor(Function() IO.File.Exists(saved) AndAlso Not p.GetType().GetField("dlStart", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(p))
-        tag = New GenericTag(saved)
-        tag.ReadFromTag()
+        WaitFor(Function() TaggerTests.Read(saved).Title <> "")
+        Dim tag = TaggerTests.Read(saved)
         Assert.Equal({"Other Song", "Other Artist", "Other Album"}, {tag.Title, tag.FirstPerformer, tag.Album})
         IO.File.Delete(saved)
     End Sub

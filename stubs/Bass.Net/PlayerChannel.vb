@@ -27,7 +27,7 @@ Namespace Un4seen.Bass
         Public ReadOnly Property PlayPosition As Long
             Get
                 If Clock Is Nothing Then Return PlayedFrom
-                Return Math.Min(Length, PlayedFrom + CLng(Clock.Elapsed.TotalSeconds * BytesPerSecond) \ BlockAlign * BlockAlign)
+                Return Math.Min(Length, PlayedFrom + (CLng(Clock.Elapsed.TotalSeconds * BytesPerSecond) \ BlockAlign) * BlockAlign)
             End Get
         End Property
     End Class
