@@ -208,7 +208,7 @@ Namespace LastFmLib.WebRequests
         ''' <summary>The picture of each user the data file has one for.</summary>
         Public Sub Start()
             For Each u In Users
-                Dim picture As Uri = LocalData.UserEntry(Of API20.Types.FriendUser)(u).ImageLarge
+                Dim picture As Uri = LocalData.Address(LocalData.Named(LocalData.Root.<User>, u)?.@Picture)
                 If picture IsNot Nothing Then Urls(u) = picture.ToString
             Next
         End Sub
@@ -312,10 +312,9 @@ Namespace LastFmLib.Radio
         ''' lastfm://user/NAME/recommended those similar to the artists the user scrobbled; others none.
         ''' </summary>
         Public Function GetTrackList() As List(Of TypeClasses.TrackInfo)
-            Dim url As String = If(BasePath, "").Replace("lastfm://", "")
-            If url.IndexOf("/"c) < 0 Then Return New List(Of TypeClasses.TrackInfo)
-            Dim name As String = url.Substring(url.IndexOf("/"c) + 1, Math.Max(0, url.LastIndexOf("/"c) - url.IndexOf("/"c) - 1))
-            Select Case url.Substring(0, url.IndexOf("/"c)) & url.Substring(url.LastIndexOf("/"c))
+            Dim parts() As String = If(BasePath, "").Replace("lastfm://", "").Split("/"c)
+            Dim name As String = String.Join("/", parts.Skip(1).Take(parts.Length - 2))
+            Select Case parts(0) & "/" & parts.Last
                 Case "artist/similarartists"
                     Return LocalData.RadioTracks(LocalData.Similar({name}))
                 Case "user/recommended"
