@@ -7742,7 +7742,7 @@ Partial Public Class Player
     ''' A mood is stored as its place in the Mood menu, 1 (Wild) to 6 (Asleeping), the number the
     ''' Mood nodes of the database tree ask for.
     ''' </summary>
-    Private Sub mnuMood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWild.Click, mnuQuickly.Click, mnuCheerful.Click, mnuRelaxed.Click, mnuGloomy.Click, mnuAsleeping.Click
+    Private Sub mnuMoodItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWild.Click, mnuQuickly.Click, mnuCheerful.Click, mnuRelaxed.Click, mnuGloomy.Click, mnuAsleeping.Click
         For Each myNodeS As DevComponents.AdvTree.Node In lView.SelectedNodes
             ExecuteNonQuery("Update files set Mood=@0 where FullName = @1", dbPath, mnuMood.DropDownItems.IndexOf(sender) + 1, myNodeS.Cells(7).Text)
         Next
