@@ -2,10 +2,18 @@
 # Installs what the suite needs on a new Debian machine, builds every part into bin/ and runs the tests.
 set -e
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v ffmpeg >/dev/null; then
+missing=0
+for c in mono xvfb-run xauth ffmpeg lame flac wavpack oggenc twolame xdg-open; do
+    command -v $c >/dev/null || missing=1
+done
+ldconfig -p | grep -q libsqlite3.so.0 || missing=1
+if [ $missing = 1 ]; then
     apt-get update -q
     DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth ffmpeg libsqlite3-0 xdg-utils \
         lame flac wavpack vorbis-tools twolame
 fi
 dotnet build PelraVex.slnx -nologo -v q
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/Tests.vbproj --no-build -nologo
+# The tests keep their settings and stores in a folder of their own, as on a new machine.
+state=$(mktemp -d)
+XDG_DATA_HOME=$state/data XDG_CONFIG_HOME=$state/config MONO_IOMAP=all \
+    xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/Tests.vbproj --no-build -nologo

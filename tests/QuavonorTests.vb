@@ -19,6 +19,8 @@ Public Class QuavonorTests
         Assert.Equal({"Functions", "Other"}, f.RibbonControl1.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text))
         Assert.Equal(f.lstPlugins.Items.Count & " plugins were loaded!", f.lblStatus.Text)
         Assert.Equal(f.lstPlugins.Items.Count, f.rtbFunction.Items.Count)
+        ' The Video Transcoder asks for ffmpeg at its first start.
+        gxVideoTranscoder.My.MySettings.Default.ffmpegPath = "/usr/bin/ffmpeg"
         For Each b As ToolStripItem In f.rtbFunction.Items
             b.PerformClick()
             Assert.Equal(f.GetPluginValue("Form", b.Tag), f.winFrame.Controls.OfType(Of Form).Last().GetType().Name)
