@@ -105,7 +105,9 @@ Namespace LastFmLib
                 root.Elements(kind).Where(remove).Remove()
                 If item IsNot Nothing Then root.Add(item)
                 IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(File))
-                root.Save(File)
+                ' Written beside it and moved into place, so that no reader sees a half-written store.
+                root.Save(File & ".part")
+                If IO.File.Exists(File) Then IO.File.Replace(File & ".part", File, Nothing) Else IO.File.Move(File & ".part", File)
             End SyncLock
         End Sub
 
