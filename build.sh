@@ -3,15 +3,18 @@
 set -e
 cd "$(dirname "$0")"
 missing=0
-for c in mono xvfb-run xauth ffmpeg lame flac wavpack oggenc twolame xdg-open; do
+for c in mono xvfb-run xauth xdotool ffmpeg lame flac wavpack oggenc twolame xdg-open; do
     command -v $c >/dev/null || missing=1
 done
 ldconfig -p | grep -q libsqlite3.so.0 || missing=1
+dpkg -s fonts-liberation2 >/dev/null 2>&1 || missing=1
 if [ $missing = 1 ]; then
     apt-get update -q
-    DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth ffmpeg libsqlite3-0 xdg-utils \
-        lame flac wavpack vorbis-tools twolame
+    DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth xdotool ffmpeg libsqlite3-0 xdg-utils \
+        lame flac wavpack vorbis-tools twolame fonts-liberation2
 fi
+# The Windows fonts the forms name get served fonts of close metrics (common/fonts.conf).
+cp common/fonts.conf /etc/fonts/conf.d/35-pelravex-windows-fonts.conf
 dotnet build PelraVex.slnx -nologo -v q
 # The tests keep their settings and stores in a folder of their own, as on a new machine.
 state=$(mktemp -d)

@@ -98,12 +98,54 @@ Public Class GalleraTests
     End Sub
 
     <Fact>
+    Public Sub AnErrorNoHandlerCatchesShowsTheExceptionDialogAndGalleraGoesOn()
+        ' gallera's start, as its My.Application runs it.
+        Dim app = gallera.My.MyProject.Application
+        app.GetType().GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
+        Dim handler = CType([Delegate].CreateDelegate(GetType(Threading.ThreadExceptionEventHandler), app, "ShowThreadException"), Threading.ThreadExceptionEventHandler)
+        Dim f = MainWindow()
+        Dim language = gallera.My.Settings.Language
+        ' Settings fails when the chosen language file is gone; its button is clicked on the screen.
+        gallera.My.Settings.Language = "Gone"
+        Try
+            f.BringToFront()
+            Dim button = f.mToolbar.Items("tbSettings").Bounds
+            Dim at = f.mToolbar.PointToScreen(New Point(button.X + button.Width \ 2, button.Y + button.Height \ 2))
+            ' The dialog is closed as soon as it shows: the program goes on.
+            Dim shown = False
+            Using t As New Timer With {.Interval = 200}
+                AddHandler t.Tick, Sub()
+                                       Dim dialog = Application.OpenForms.OfType(Of ThreadExceptionDialog).FirstOrDefault()
+                                       If dialog Is Nothing Then Return
+                                       shown = True
+                                       dialog.Close()
+                                   End Sub
+                t.Start()
+                AddinTests.Run("xdotool", "mousemove " & at.X & " " & at.Y & " click 1")
+                Dim watch = Stopwatch.StartNew()
+                Do Until shown OrElse watch.Elapsed.TotalSeconds > 5
+                    Application.DoEvents()
+                Loop
+            End Using
+            Assert.True(shown)
+            Assert.True(f.Visible)
+        Finally
+            RemoveHandler Application.ThreadException, handler
+            gallera.My.Settings.Language = language
+            For Each s In Application.OpenForms.OfType(Of gallera.host.settings).ToList()
+                s.Dispose()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AboutFillsEveryTabWithTheVersionsOfTheLibraries()
         Using a As New gallera.host.About
             a.Show()
             Assert.StartsWith("Version: ", a.lblVersion.Text)
             Assert.NotEmpty(a.ListBox1.Items)
             Assert.StartsWith("CPU's: ", a.lblProcessorCount.Text)
+            Assert.Matches("^RAM Usage : [1-9][\d,.\s]* Bytes$", a.lblWindowsVersion.Text)
             Assert.Equal(17, a.lvCopyright.Items.Count)
             Dim libs = a.lstLibs.Items.Cast(Of String)().ToList()
             Assert.Equal(12, libs.Count)

@@ -80,9 +80,9 @@ Public Class LastFmTests
     End Function
 
     ''' <summary>Lets the window work until done says so (at most 15 s).</summary>
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Double = 15)
         Dim clock = Stopwatch.StartNew()
-        Do Until done() OrElse clock.Elapsed.TotalSeconds > 15
+        Do Until done() OrElse clock.Elapsed.TotalSeconds > seconds
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         Loop
@@ -137,8 +137,10 @@ Public Class LastFmTests
         Raise(p.btnSimular, "OnClick", EventArgs.Empty)
         Dim radio = p.lView.Nodes(0)
         Assert.Equal({"Other Artist", "Other Song", "Other Album"}, {radio.Cells(2).Text, radio.Cells(3).Text, radio.Cells(4).Text})
+        ' A click on the web row fills the ID boxes from its cells; the click's tag reader has its turn.
         p.lView.SelectedNode = radio
-        Raise(p.lView, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(radio, MouseButtons.Left, 2, 0, 0))
+        Raise(p.lView, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(radio, MouseButtons.Left, 1, 0, 0))
+        WaitFor(Function() False, 1)
         Dim saved = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "PelraVexTranscoder", "Downloads", "Other Song - Other Artist - Other Album.mp3")
         If IO.File.Exists(saved) Then IO.File.Delete(saved)
         Raise(p.btnDownload, "OnClick", EventArgs.Empty)

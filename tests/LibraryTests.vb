@@ -257,8 +257,8 @@ Public Class LibraryTests
     <Fact>
     Public Sub RatingBarAndRateMenuStoreTheRatingInDbAndFileMoodTheMoodAndSelectAllNone()
         Dim p = Open()
-        Dim one = Make("1.mp3", "artist=A" & key), two = Make("2.mp3", "artist=A" & key)
-        InDB(p, one, two)
+        Dim one = Make("1.mp3", "artist=A" & key), two = Make("2.mp3", "artist=A" & key), three = Make("3.mp3", "artist=B" & key)
+        InDB(p, one, two, three)
         Dim style = brameTor.My.MySettings.Default.Rating
         brameTor.My.MySettings.Default.Rating = 4
         Open(p, "mArtist", "A" & key)
@@ -268,17 +268,23 @@ Public Class LibraryTests
         Raise(p.lView, "OnNodeMouseClick", row, row.Bounds.X + row.HostedControl.Height * 5 \ 2)
         Assert.Equal({"3", "3"}, {Value(one, "Rating"), CStr(TaggerTests.Read(one).Popularimeter.Single.Rating)})
 
-        SelectRows(p, two)
+        ' Select All from the row's context menu: a right click on a selected row keeps the selection.
+        CType(p.lView, TreeView).SelectedNode = row
+        p.mnuSelectAll.PerformClick()
+        GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p.lView, {New TreeNodeMouseClickEventArgs(row, MouseButtons.Right, 1, 0, 0)})
+        Assert.Equal(2, p.lView.SelectedNodes.Count)
+        ' The rows leave the selection when another artist's grid fills it; the one selected there is rated.
+        Open(p, "mArtist", "B" & key)
+        p.lView.SelectedNodes.Add(p.lView.Nodes(0))
         Dim rated As New List(Of String)
         For Each item In {p.mBtnRateBad, p.mBtnRatePoor, p.mBtnRateOK, p.mBtnRateGood, p.mBtnRateExcellent}
             item.PerformClick()
-            rated.Add(Value(two, "Rating") & TaggerTests.Read(two).Popularimeter.Single.Rating)
+            rated.Add(Value(three, "Rating") & TaggerTests.Read(three).Popularimeter.Single.Rating)
         Next
         Assert.Equal({"11", "22", "33", "44", "55"}, rated)
+        Assert.Equal({"3", "0"}, {Value(one, "Rating"), Value(two, "Rating")})
         p.mnuCheerful.PerformClick()
-        Assert.Equal({"0", "3"}, {Value(one, "Mood"), Value(two, "Mood")})
-        p.mnuSelectAll.PerformClick()
-        Assert.Equal(2, p.lView.SelectedNodes.Count)
+        Assert.Equal({"0", "0", "3"}, {Value(one, "Mood"), Value(two, "Mood"), Value(three, "Mood")})
         p.mnuSelectNone.PerformClick()
         Assert.Empty(p.lView.SelectedNodes)
     End Sub

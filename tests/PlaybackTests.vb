@@ -19,8 +19,9 @@ Public Class PlaybackTests
             Dim a = t.Split({" "c}, 2)
             AddinTests.Run("ffmpeg", "-v error -f lavfi -i sine=f=" & a(1) & " -ac 2 -metadata title=Tone" & a(0)(0) & " """ & Path.Combine(dir, a(0)) & """")
         Next
+        ' The hosts' starting size, as on a new machine: the seek bar has room there.
+        gallera.My.Settings.Hight = "0"
         host.Show()
-        host.Size = New Size(1280, 1000) ' room for the seek bar
         host.mToolbar.Items("Player").PerformClick()
         p = host.winFrame.Controls.OfType(Of brameTor.Player).Single
         p.trackerVolume.Value = 100
@@ -147,7 +148,8 @@ Public Class PlaybackTests
         Assert.Equal(held, Seconds())
         p.btnPause.PerformClick()
         Assert.True(Wait(Function() Seconds() > held + 0.1))
-        ' a click on the seek bar
+        ' a click on the seek bar, which has room beside the spectrum
+        Assert.InRange(p.sldrSeek.Width, 1, Box("pictureBoxSpectrum").Left - p.sldrSeek.Left)
         MouseDown(p.sldrSeek, 0.5)
         Assert.InRange(Seconds(), 1.0, 1.2)
         ' volume, balance and sound off, on the data heard

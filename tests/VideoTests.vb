@@ -72,6 +72,9 @@ Public Class VideoTests
 
     Private Shared Sub AddFiles(ByVal f As VideoTranscoder)
         f.lvFiles.Nodes.Clear()
+        ' The dialog opens in the files' folder, not in one another test has deleted since.
+        Saved.LastUsedPath = ""
+        Saved.InputPath = Folder
         Answer(Sub() f.btnAddFiles.PerformClick(), Sub(d) Choose(f.oFile, String.Join(" ", Names.Select(Function(n) """" & Path.Combine(Folder, n) & """"))))
     End Sub
 

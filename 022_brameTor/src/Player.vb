@@ -4428,10 +4428,11 @@ Partial Public Class Player
     End Sub
 
     ''' <summary>
-    ''' Runs on its own thread when a track is clicked: its tags go to the ID tag page.
+    ''' Runs on its own thread when a track is clicked: a local file's tags go to the ID tag page; a web
+    ''' or iTunes row keeps the values the click took from its cells.
     ''' </summary>
     Private Sub LoadFileDetails(ByVal strFile As Object)
-        ReadIDTagToTab(CStr(strFile))
+        If CheckFilename(CStr(strFile)) Then ReadIDTagToTab(CStr(strFile))
     End Sub
 
 #End Region

@@ -70,7 +70,8 @@ Namespace DevComponents.AdvTree
         End Sub
 
         ''' <summary>A click selects the node; with MultiSelect, Ctrl adds or removes it and Shift takes the range of its siblings.
-        ''' A click on the picture of its hosted control is the control's.</summary>
+        ''' A right click on a selected node keeps the selection, for the context menu. A click on the picture of its hosted
+        ''' control is the control's.</summary>
         Protected Overrides Sub OnNodeMouseClick(ByVal e As TreeNodeMouseClickEventArgs)
             Dim node As Node = TryCast(e.Node, Node)
             If node Is Nothing Then Return
@@ -84,7 +85,7 @@ Namespace DevComponents.AdvTree
                 For i As Integer = Math.Min(mAnchor.Index, node.Index) To Math.Max(mAnchor.Index, node.Index)
                     SelectedNodes.Add(If(node.Parent Is Nothing, Nodes(i), CType(node.Parent, Node).Nodes(i)))
                 Next
-            Else
+            ElseIf e.Button <> MouseButtons.Right OrElse Not SelectedNodes.Contains(node) Then
                 SelectNode(node)
             End If
             If (ModifierKeys And Keys.Shift) = 0 Then mAnchor = node
@@ -101,6 +102,14 @@ Namespace DevComponents.AdvTree
         Protected Overrides Sub OnAfterSelect(ByVal e As TreeViewEventArgs)
             If TypeOf e.Node Is Node AndAlso (ModifierKeys And (Keys.Control Or Keys.Shift)) = 0 Then SelectNode(e.Node)
             MyBase.OnAfterSelect(e)
+        End Sub
+
+        ''' <summary>Nodes that left the tree (removed, or under a removed node) leave its selection; the tree view has
+        ''' then raised AfterSelect for a node that is going too.</summary>
+        Friend Sub DropLeftNodes()
+            For Each n As Node In SelectedNodes.Cast(Of Node).ToArray()
+                If n.TreeView IsNot Me Then SelectedNodes.Remove(n)
+            Next
         End Sub
 
         Private Sub SelectNode(ByVal node As Node)
@@ -148,6 +157,7 @@ Namespace DevComponents.AdvTree
         Inherits CollectionBase
 
         Friend ReadOnly mView As TreeNodeCollection
+        Private mClearing As AdvTree
 
         Public Sub New()
         End Sub
@@ -205,15 +215,24 @@ Namespace DevComponents.AdvTree
         End Sub
 
         Protected Overrides Sub OnRemoveComplete(ByVal index As Integer, ByVal value As Object)
-            If mView IsNot Nothing Then mView.Remove(CType(value, Node))
+            If mView Is Nothing Then Return
+            Dim tree As AdvTree = TryCast(CType(value, Node).TreeView, AdvTree)
+            mView.Remove(CType(value, Node))
+            tree?.DropLeftNodes()
         End Sub
 
         Protected Overrides Sub OnSetComplete(ByVal index As Integer, ByVal oldValue As Object, ByVal newValue As Object)
             If mView IsNot Nothing Then mView(index) = CType(newValue, Node)
         End Sub
 
+        Protected Overrides Sub OnClear()
+            If mView IsNot Nothing AndAlso Count > 0 Then mClearing = TryCast(CType(InnerList(0), Node).TreeView, AdvTree)
+        End Sub
+
         Protected Overrides Sub OnClearComplete()
             If mView IsNot Nothing Then mView.Clear()
+            mClearing?.DropLeftNodes()
+            mClearing = Nothing
         End Sub
     End Class
 

@@ -1,10 +1,13 @@
 ' Stand-in for DevComponents DotNetBar (not to be had here): its controls as the WinForms controls they extend.
 Namespace DevComponents.DotNetBar
 
+    ''' <summary>Mono's button keeps its caption four pixels inside its edges and leaves out one whose line has no room
+    ''' there; a DotNetBar button draws it across its face, so the padding gives that room back.</summary>
     Partial Public Class ButtonX
         Inherits Button
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            Padding = New Padding(-3)
         End Sub
         Public Property ColorTable As eButtonColor
         Public Property Tooltip As String

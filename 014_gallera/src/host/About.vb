@@ -37,7 +37,7 @@ Public Class About
         ' WorkingSet is the physical memory mapped to this process, read once when the form loads.
         ' For example, 52428800 is shown as "52,428,800 Bytes", with the group separator taken
         ' from the current culture.
-        lblWindowsVersion.Text = "RAM Usage : " & Format(System.Environment.WorkingSet, "#,##0") & " Bytes"
+        lblWindowsVersion.Text = "RAM Usage : " & Format(Process.GetCurrentProcess().WorkingSet64, "#,##0") & " Bytes"
         ' Environment.Version gives the CLR version, not the Framework release, so 4.5 shows as
         ' 4.0.30319.x.
         lblNetVersion.Text = ".NET Framework: " & System.Environment.Version.ToString
