@@ -157,7 +157,6 @@ Namespace DevComponents.AdvTree
         Inherits CollectionBase
 
         Friend ReadOnly mView As TreeNodeCollection
-        Private mClearing As AdvTree
 
         Public Sub New()
         End Sub
@@ -226,13 +225,14 @@ Namespace DevComponents.AdvTree
         End Sub
 
         Protected Overrides Sub OnClear()
-            If mView IsNot Nothing AndAlso Count > 0 Then mClearing = TryCast(CType(InnerList(0), Node).TreeView, AdvTree)
+            If mView Is Nothing OrElse Count = 0 Then Return
+            Dim tree As AdvTree = TryCast(CType(InnerList(0), Node).TreeView, AdvTree)
+            mView.Clear()
+            tree?.DropLeftNodes()
         End Sub
 
         Protected Overrides Sub OnClearComplete()
             If mView IsNot Nothing Then mView.Clear()
-            mClearing?.DropLeftNodes()
-            mClearing = Nothing
         End Sub
     End Class
 
