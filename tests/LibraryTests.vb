@@ -107,7 +107,9 @@ Public Class LibraryTests
 
     <Fact>
     Public Sub AddFilesFolderAndGridFileThenDeleteCleanInfoAndDeleteAll()
+        gallera.My.Settings.Hight = "0" ' the host's starting size: the bar's last buttons are in its chevron
         Dim p = Open()
+        Assert.Equal({ToolStripItemPlacement.Overflow, ToolStripItemPlacement.Overflow}, {p.tbtnCleanDB.Placement, p.btnDBInfo.Placement})
         Dim a = Make("a.mp3", "title=A" & key, "artist=Band"), b = Make("b.mp3"), c = Make("sub/c.mp3"), e = Make("sub/deeper/e.mp3"), d = Make("grid/d.mp3")
         File.WriteAllText(Path.Combine(dir, "sub", "notes.txt"), "")
         p.oFile.InitialDirectory = dir

@@ -8,10 +8,12 @@ Namespace DevComponents.DotNetBar
         Private mStyle As eButtonStyle
 
         Public Sub New()
+            Overflow = ToolStripItemOverflow.AsNeeded
         End Sub
 
         Public Sub New(ByVal sItemName As String, ByVal ItemText As String)
             MyBase.New(ItemText)
+            Overflow = ToolStripItemOverflow.AsNeeded
             Name = sItemName
         End Sub
 
