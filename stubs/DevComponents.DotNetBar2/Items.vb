@@ -12,8 +12,8 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Public Sub New(ByVal sItemName As String, ByVal ItemText As String)
-            MyBase.New(ItemText)
-            Overflow = ToolStripItemOverflow.AsNeeded
+            Me.New()
+            Text = ItemText
             Name = sItemName
         End Sub
 
