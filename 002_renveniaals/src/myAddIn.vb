@@ -70,10 +70,14 @@ Public Class myAddIn
         ' Argument order is options, then source, then destination. Each path is wrapped in quotes
         ' so that spaces in it stay in one argument.
         program = program & CreateALSRules() & " " & """" & sFile & """" & " " & """" & dFile & """"
-        ' Wait is True, so the call blocks until the encoder exits and the destination file is
+        ' The call blocks until the encoder exits and the destination file is
         ' finished before processFile returns.
-        Shell(program, vbHide, True)
-        processFile = True
+        Dim info As New ProcessStartInfo(commando, program.Substring(commando.Length))
+        info.WindowStyle = ProcessWindowStyle.Hidden
+        Using p As Process = Process.Start(info)
+            p.WaitForExit()
+            processFile = (p.ExitCode = 0) AndAlso IO.File.Exists(dFile)
+        End Using
     End Function
     Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
         MoreOptions = ""
