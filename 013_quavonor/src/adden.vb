@@ -44,8 +44,8 @@ Public Class IAddin_Collection
         Me.InnerList.Remove(iPluginObj)
     End Sub
 
-    Public Function toArray() As IPlugin2
-        Return CType(Me.InnerList.ToArray(), IPlugin2)
+    Public Function toArray() As IPlugin2()
+        Return CType(Me.InnerList.ToArray(GetType(IPlugin2)), IPlugin2())
     End Function
 End Class
 
@@ -88,7 +88,7 @@ Public Class IPlugin_Collection
         Me.InnerList.Remove(iPluginObj)
     End Sub
 
-    Public Function toArray() As gallera.interface.IPlugin
-        Return CType(Me.InnerList.ToArray(), gallera.interface.IPlugin)
+    Public Function toArray() As gallera.interface.IPlugin()
+        Return CType(Me.InnerList.ToArray(GetType(gallera.interface.IPlugin)), gallera.interface.IPlugin())
     End Function
 End Class
