@@ -84,7 +84,7 @@ Public Class gxATB
             openWindow = openWindow + 1
         Else
             'Form is tab
-            If InStr(oTab, sender.ToString) Then
+            If InStr(oTab, "|" & sender.ToString & "|") > 0 Then
                 Exit Sub
             End If
             pDll = GetPluginValue("dll", sender.tag)
@@ -114,7 +114,7 @@ Public Class gxATB
             tabFrame.TabPages.Add(oTested)
             tabFrame.TabPages.Item(tabFrame.TabCount() - 1).Controls.Add(oFtab)
             oFtab.Dock = DockStyle.Fill
-            oTab = oTab & sender.ToString
+            oTab = oTab & "|" & sender.ToString & "|"
 
         End If
 
@@ -388,48 +388,48 @@ Public Class gxATB
         allLines = reader.ReadLine
         ' Only the part between the first and second "=" is used, so a text that itself contains
         ' "=" is cut at that sign.
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuFile.Text = linevalue(1)
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuFile.DropDownItems("mnuExit").Text = linevalue(1)
         'Functiom
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuFunction.Text = linevalue(1)
         'Extra
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuExtra.Text = linevalue(1)
         'Extra/Settings
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         ' mnuSettings and mnuAbout are added in gxATB_Load, so this must run after Load, which is
         ' why it is called from Shown.
         mnuExtra.DropDownItems("mnuSettings").Text = linevalue(1)
         '/Help
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuHelp.Text = linevalue(1)
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuHelp.DropDownItems("mnuOnlineHelp").Text = linevalue(1)
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mnuHelp.DropDownItems("mnuAbout").Text = linevalue(1)
         '/toolbar 1
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         ' Toolbar lines name the item by the key before "=", for example "tbSettings=Settings",
         ' and a key with no matching item changes nothing.
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         'toolbar 2
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         'toolbar 3
         allLines = reader.ReadLine
-        linevalue = allLines.Split(New Char(0) {"="})
+        linevalue = (allLines & "").Split(New Char(0) {"="})
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         reader.Close()
 
