@@ -46,12 +46,12 @@ Namespace host
                 For Each oCurrentFolder In oFolder.GetFiles("*.dll")
 
                     sRepository = oCurrentFolder.FullName.ToString
-                    sAssembly = Replace(oCurrentFolder.Name.ToString, ".dll", "") & ".myPlugin"
+                    sAssembly = Replace(oCurrentFolder.Name.ToString, ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
 
                     Try
                         ' The type name is built from the file name, so "foo.dll" must contain
                         ' a public type named "foo.myPlugin" that implements IPlugin. Replace
-                        ' is case-sensitive, so "foo.DLL" gives "foo.DLL.myPlugin".
+                        ' ignores case, so "foo.DLL" also gives "foo.myPlugin".
                         Dim oObjectHandle As System.Runtime.Remoting.ObjectHandle = Activator.CreateInstanceFrom(sRepository, sAssembly)
                         Dim piPlugin As gallera.[interface].IPlugin = CType(oObjectHandle.Unwrap, gallera.[interface].IPlugin)
 
