@@ -74,7 +74,9 @@ Public Class settings
             Dim strLan As String = Replace(fiTemp.Name, ".lng", "")
             ' Every .lng file needs a .png of the same base name in the folder, or Load stops
             ' here. Images are appended in file order, so Count - 1 is this file's flag.
-            imgFlags.Images.Add(imgFlags.Images.Count, Image.FromFile(My.Application.Info.DirectoryPath & "/" + "Language" & "/" & strLan + ".png"))
+            Using imgFlag As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/" + "Language" & "/" & strLan + ".png")
+                imgFlags.Images.Add(imgFlags.Images.Count, New Bitmap(imgFlag))
+            End Using
 
             Dim strReadoutAutor As Object = ""
             Dim strReadoutLanguageNat As Object = ""
@@ -82,30 +84,33 @@ Public Class settings
             Dim strLanguageNat As Object = ""
 
             Dim oReader As IO.StreamReader = New IO.StreamReader(fiTemp.FullName)
+            Try
 
-            Dim sR As String = oReader.ReadLine
-            sR = oReader.ReadLine()
-            strReadoutLanguageNat = sR.Split("=")
-            sR = oReader.ReadLine()
-            strReadoutAutor = sR.Split("=")
-            sR = oReader.ReadLine
-            sR = oReader.ReadLine
-            sR = oReader.ReadLine
-            sR = oReader.ReadLine
-            sR = oReader.ReadLine
-            strAutor = sR.Split("=")
+                Dim sR As String = oReader.ReadLine
+                sR = oReader.ReadLine()
+                strReadoutLanguageNat = sR.Split("=")
+                sR = oReader.ReadLine()
+                strReadoutAutor = sR.Split("=")
+                sR = oReader.ReadLine
+                sR = oReader.ReadLine
+                sR = oReader.ReadLine
+                sR = oReader.ReadLine
+                sR = oReader.ReadLine
+                strAutor = sR.Split("=")
 
-            Dim lstLang As New ListViewItem
-            lstLang.Text = strLan
-            lstLang.ImageKey = imgFlags.Images.Count - 1
-            lstLang.SubItems.Add(strAutor(1))
-            lstLang.SubItems.Add(strReadoutLanguageNat(1))
-            lstLang.SubItems.Add(strReadoutAutor(1))
-            lstLang.SubItems.Add(fiTemp.Name)
+                Dim lstLang As New ListViewItem
+                lstLang.Text = strLan
+                lstLang.ImageKey = imgFlags.Images.Count - 1
+                lstLang.SubItems.Add(strAutor(1))
+                lstLang.SubItems.Add(strReadoutLanguageNat(1))
+                lstLang.SubItems.Add(strReadoutAutor(1))
+                lstLang.SubItems.Add(fiTemp.Name)
 
-            lvLan.Items.Add(lstLang)
+                lvLan.Items.Add(lstLang)
 
-            oReader.Close()
+            Finally
+                oReader.Close()
+            End Try
         Next
 
         ' Any stored value other than 0 selects optToolbar1.
@@ -164,54 +169,58 @@ Public Class settings
         Dim LanFile As String = My.Application.Info.DirectoryPath & "\Language\" & strLan & ".lng"
 
         Dim sR As IO.StreamReader = New IO.StreamReader(LanFile)
-        Dim strTemp As String
-        Do Until sR.EndOfStream
-            strTemp = sR.ReadLine
-            If strTemp = "[Settings]" Then Exit Do
-        Loop
-        ' Tab order follows the designer's Controls.Add calls: 0 Language, 1 Plugins, 2 Addins, 3
-        ' User Interface.
-        Dim strSplit() As String
-        strSplit = sR.ReadLine.Split("=")
-        tabSettings.TabPages(0).Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        tabSettings.TabPages(1).Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        tabSettings.TabPages(2).Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        tabSettings.TabPages(3).Text = strSplit(1)
-        ' Five lines map to the five lvLan columns, left to right.
         Try
+            Dim strTemp As String
+            Do Until sR.EndOfStream
+                strTemp = sR.ReadLine
+                If strTemp = "[Settings]" Then Exit Do
+            Loop
+            ' Tab order follows the designer's Controls.Add calls: 0 Language, 1 Plugins, 2 Addins, 3
+            ' User Interface.
+            Dim strSplit() As String
             strSplit = sR.ReadLine.Split("=")
-            lvLan.Columns(0).Text = strSplit(1)
+            tabSettings.TabPages(0).Text = strSplit(1)
             strSplit = sR.ReadLine.Split("=")
-            lvLan.Columns(1).Text = strSplit(1)
+            tabSettings.TabPages(1).Text = strSplit(1)
             strSplit = sR.ReadLine.Split("=")
-            lvLan.Columns(2).Text = strSplit(1)
+            tabSettings.TabPages(2).Text = strSplit(1)
             strSplit = sR.ReadLine.Split("=")
-            lvLan.Columns(3).Text = strSplit(1)
-            strSplit = sR.ReadLine.Split("=")
-            lvLan.Columns(4).Text = strSplit(1)
+            tabSettings.TabPages(3).Text = strSplit(1)
+            ' Five lines map to the five lvLan columns, left to right.
+            Try
+                strSplit = sR.ReadLine.Split("=")
+                lvLan.Columns(0).Text = strSplit(1)
+                strSplit = sR.ReadLine.Split("=")
+                lvLan.Columns(1).Text = strSplit(1)
+                strSplit = sR.ReadLine.Split("=")
+                lvLan.Columns(2).Text = strSplit(1)
+                strSplit = sR.ReadLine.Split("=")
+                lvLan.Columns(3).Text = strSplit(1)
+                strSplit = sR.ReadLine.Split("=")
+                lvLan.Columns(4).Text = strSplit(1)
 
-        Catch ex As Exception
-            'Wenn Fehler
+            Catch ex As Exception
+                'Wenn Fehler
+            End Try
+            ' The GUI labels come last: the toolbar group, its two options, the frame group, its two
+            ' options, then the save button.
+            strSplit = sR.ReadLine.Split("=")
+            grpToolbar.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            optToolbar0.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            optToolbar1.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            grpFrameTypes.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            optSingleFrame.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            optTabbedFrame.Text = strSplit(1)
+            strSplit = sR.ReadLine.Split("=")
+            btnSave.Text = strSplit(1)
+        Finally
+            sR.Close()
         End Try
-        ' The GUI labels come last: the toolbar group, its two options, the frame group, its two
-        ' options, then the save button.
-        strSplit = sR.ReadLine.Split("=")
-        grpToolbar.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        optToolbar0.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        optToolbar1.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        grpFrameTypes.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        optSingleFrame.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        optTabbedFrame.Text = strSplit(1)
-        strSplit = sR.ReadLine.Split("=")
-        btnSave.Text = strSplit(1)
     End Sub
 End Class
 End Namespace
