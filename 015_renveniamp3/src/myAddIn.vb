@@ -276,7 +276,7 @@ Public Class myAddIn
             My.Settings.MP3_CBRQuality & " --cbr "
         End If
         If My.Settings.MP3_ABR Then
-            sTemp = sTemp & " --abr " & My.Settings.MP3_CBRBitrate & " "
+            sTemp = sTemp & " --abr " & My.Settings.MP3_ABRBitrate & " "
 
         End If
             Return sTemp
