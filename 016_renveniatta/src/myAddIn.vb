@@ -106,10 +106,18 @@ Public Class myAddIn
         ' Quotes are stripped from both paths so each stays a single quoted argument; an embedded
         ' quote would otherwise end the argument early and split the path.
         cmd = cmd & " -e """ & Replace(sFile, """", "") & """ -o """ & Replace(dFile, """", "") & """"
-        ' Style 0 hides the encoder window, and True blocks until the encoder process exits, so
-        ' the destination file is finished when this returns.
-        Shell(cmd, 0, True)
-        Return True
+        ' The encoder window is hidden, and WaitForExit blocks until the encoder process exits, so
+        ' the destination file is finished when this returns; a non-zero exit code means failure.
+        Dim p As New Process
+        p.StartInfo.FileName = My.Application.Info.DirectoryPath & "\Encoder\ttaenc.exe"
+        p.StartInfo.Arguments = Mid(cmd, InStr(cmd, """ ") + 2)
+        p.StartInfo.UseShellExecute = False
+        p.StartInfo.CreateNoWindow = True
+        p.Start()
+        p.WaitForExit()
+        Dim ok As Boolean = (p.ExitCode = 0)
+        p.Close()
+        Return ok
     End Function
 
     Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
