@@ -641,24 +641,15 @@ Public Class GenericTag
     ''' Takes self and save to the the information to disk.
     ''' </summary>
     Overridable Sub SaveToTag()
-        ' An empty filename is the one case that throws. A file that cannot be opened ends the
-        ' call quietly below. SaveToTag writes neither PlayCount, Popularimeter nor Pictures.
+        ' An empty filename throws here. A file that cannot be opened or saved throws to the
+        ' caller below. SaveToTag writes neither PlayCount, Popularimeter nor Pictures.
         If String.IsNullOrEmpty(_Filename) Then
             Throw New FieldAccessException("Filename is empty")
         End If
 
-        Dim f As TagLib.File
-        Try
-            ' Every exception from opening, including unsupported or corrupt files, ends the call
-            ' without writing and without telling the caller.
-            f = TagLib.File.Create(_Filename)
-        Catch ex As UnsupportedFormatException
-            Exit Sub
-        Catch ex As CorruptFileException
-            Exit Sub
-        Catch ex As Exception
-            Exit Sub
-        End Try
+        ' Every exception from opening, including unsupported or corrupt files, ends the call
+        ' without writing and is passed on to the caller.
+        Dim f As TagLib.File = TagLib.File.Create(_Filename)
 
         ' These assignments change the tag in memory only. Nothing reaches disk until f.Save
         ' below.
@@ -764,13 +755,9 @@ Public Class GenericTag
         TagLibHelper.SetTagText(f, "ZuneArtistID", _ZuneArtistID)
         TagLibHelper.SetTagText(f, "ZuneTitleID", _ZuneTitleID)
 
-        Try
-            ' A failed save is discarded, so after return the caller cannot tell whether the file
-            ' changed.
-            f.Save()
-        Catch ex As Exception
-            'do nothing
-        End Try
+        ' A failed save is passed on to the caller, so a normal return means the file was
+        ' written.
+        f.Save()
 
 
     End Sub
@@ -807,6 +794,7 @@ Public Class GenericTag
 #End Region
 End Class
 
+<Serializable()> _
 Public Class Popularimeter
 #Region "private fields"
     Private _PlayCount As ULong = 0
@@ -879,6 +867,7 @@ End Class
 ''' This class is used to store pictures which are
 '''     constructed from the common interface TagLib.IPicture
 ''' </summary>
+<Serializable()> _
 Public Class TagPicture
 
     Public Sub New()
@@ -963,6 +952,7 @@ End Class
 ''' <summary>
 ''' Values are fixed by the constructor; every property is read-only.
 ''' </summary>
+<Serializable()> _
 Public Class TagProperties
 
     Public Sub New(ByVal audioBitrate As Integer, _
