@@ -41,55 +41,60 @@ Public Class cPresets
         Return m_Presets
     End Function
     Public Sub WriteXMLToCFG()
-        ' Creating the writer first empties presets.cfg before presets.xml is opened.
-        Dim swtr As New IO.StreamWriter(My.Application.Info.DirectoryPath & "\Presets\presets.cfg")
+        ' The converted lines are collected in memory, and presets.cfg is replaced only once the
+        ' whole conversion has finished.
         Dim srdr = New IO.StreamReader(My.Application.Info.DirectoryPath & "\Presets\presets.xml")
-        Dim name As String
-        Dim label As String
-        Dim params As String
-        Dim extension As String
-        Dim category As String
+        Dim swtr As New IO.StringWriter
+        Try
+            Dim name As String
+            Dim label As String
+            Dim params As String
+            Dim extension As String
+            Dim category As String
 
-        ' The first two lines of the XML are skipped, so records start on the third.
-        name = srdr.ReadLine 'Ignore the first line
-        label = srdr.ReadLine
-        Do While Not srdr.EndOfStream
-            name = srdr.ReadLine
-            ' This comparison is untrimmed, so the closing line must have no indentation or
-            ' trailing spaces, or the loop runs on to the end of the stream.
-            If name = "</presets>" Then Exit Do
+            ' The first two lines of the XML are skipped, so records start on the third.
+            name = srdr.ReadLine 'Ignore the first line
             label = srdr.ReadLine
-            params = srdr.ReadLine
-            extension = srdr.ReadLine
-            category = srdr.ReadLine
-            ' Each record spans six lines, and the sixth is discarded.
-            srdr.ReadLine()
-            ' A line such as "  <fast>" becomes "fast".
-            name = name.Replace("<", "")
-            name = name.Replace(">", "")
-            name = name.Trim
-            label = label.Replace("<label>", "")
-            label = label.Replace("</label>", "")
-            label = label.Trim
-            params = params.Replace("<params>", "")
-            params = params.Replace("</params>", "")
-            params = params.Trim
-            extension = extension.Replace("<extension>", "")
-            extension = extension.Replace("</extension>", "")
-            extension = extension.Trim
-            category = category.Replace("<category>", "")
-            category = category.Replace("</category>", "")
-            category = category.Trim
-            ' Written in the same order ReadXML reads them back.
-            swtr.WriteLine(name)
-            swtr.WriteLine(label)
-            swtr.WriteLine(params)
-            swtr.WriteLine(extension)
-            swtr.WriteLine(category)
+            Do While Not srdr.EndOfStream
+                name = srdr.ReadLine
+                ' This comparison is untrimmed, so the closing line must have no indentation or
+                ' trailing spaces, or the loop runs on to the end of the stream.
+                If name = "</presets>" Then Exit Do
+                label = srdr.ReadLine
+                params = srdr.ReadLine
+                extension = srdr.ReadLine
+                category = srdr.ReadLine
+                ' Each record spans six lines, and the sixth is discarded.
+                srdr.ReadLine()
+                ' A line such as "  <fast>" becomes "fast".
+                name = name.Replace("<", "")
+                name = name.Replace(">", "")
+                name = name.Trim
+                label = label.Replace("<label>", "")
+                label = label.Replace("</label>", "")
+                label = label.Trim
+                params = params.Replace("<params>", "")
+                params = params.Replace("</params>", "")
+                params = params.Trim
+                extension = extension.Replace("<extension>", "")
+                extension = extension.Replace("</extension>", "")
+                extension = extension.Trim
+                category = category.Replace("<category>", "")
+                category = category.Replace("</category>", "")
+                category = category.Trim
+                ' Written in the same order ReadXML reads them back.
+                swtr.WriteLine(name)
+                swtr.WriteLine(label)
+                swtr.WriteLine(params)
+                swtr.WriteLine(extension)
+                swtr.WriteLine(category)
 
-        Loop
+            Loop
 
-        srdr.Close()
+        Finally
+            srdr.Close()
+        End Try
+        IO.File.WriteAllText(My.Application.Info.DirectoryPath & "\Presets\presets.cfg", swtr.ToString)
         swtr.Close()
     End Sub
 End Class
