@@ -48,13 +48,18 @@ Public Class config
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim minRate, maxRate, rate As Integer
+        If Not Integer.TryParse(cmbMinBitrate.Text, minRate) OrElse Not Integer.TryParse(cmbMaxBitrate.Text, maxRate) OrElse Not Integer.TryParse(cmbBitrate.Text, rate) Then
+            MessageBox.Show("Bitrates must be whole numbers.")
+            Return
+        End If
         My.Settings.VBR = optV.Checked
         My.Settings.Quality = optQ.Checked
         My.Settings.CBR = optC.Checked
-        ' CInt throws on non-numeric combo text, and then nothing is saved.
-        My.Settings.MinBitrate = CInt(cmbMinBitrate.Text)
-        My.Settings.MaxBitrate = CInt(cmbMaxBitrate.Text)
-        My.Settings.Bitrate = CInt(cmbBitrate.Text)
+        ' Non-numeric combo text keeps the dialog open above, so nothing is saved until it is corrected.
+        My.Settings.MinBitrate = minRate
+        My.Settings.MaxBitrate = maxRate
+        My.Settings.Bitrate = rate
         My.Settings.QualityBitrate = sldrQuality.Value
         My.Settings.Save()
         Me.Close()
