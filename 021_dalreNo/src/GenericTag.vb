@@ -536,8 +536,9 @@ Public Class GenericTag
 #End Region
 
 	''' <summary>
-	''' Writes every field into the file and saves it. Opening and saving errors are caught, so
-	''' the method can return without having written anything and without telling the caller.
+	''' Writes every field into the file and saves it. Opening errors are caught, so the method
+	''' can return without having written anything and without telling the caller. Saving errors
+	''' reach the caller.
 	''' </summary>
 	Public Overridable Sub SaveToTag()
 		' An empty or Nothing file name throws before any attempt to open the file.
@@ -660,11 +661,8 @@ Public Class GenericTag
 		TagLibHelper.SetTagText(f, "ZuneArtistID", _ZuneArtistID)
 		TagLibHelper.SetTagText(f, "ZuneTitleID", _ZuneTitleID)
 
-		' Save errors are caught and ignored.
-		Try
-			f.Save()
-		Catch e As Exception
-		End Try
+		' Save errors are passed on to the caller.
+		f.Save()
 	End Sub
 
 
