@@ -27,7 +27,7 @@ Public Class cDecoder
         Return Decode()
     End Function
     Public Function DecoderLPAC(ByVal strTempFile As String) As Boolean
-        ' Returns True whatever status the DLL reports.
+        ' Returns True only when the DLL call completes and reports success.
         On Error Resume Next
         ' The argument is always replaced by OutputFileName, so the caller's value is ignored. The
         ' other decoders do the same.
@@ -43,7 +43,7 @@ Public Class cDecoder
             Case lpacDecoderReturn.deFileOpenFailed
         End Select
 
-        Return True
+        Return Err.Number = 0 AndAlso stat = lpacDecoderReturn.deSuccessfull
     End Function
     Public Function DecoderSHN(ByVal strTempFile As String) As Boolean
 
@@ -115,8 +115,8 @@ Public Class cDecoder
 
     ''' <summary>
     ''' The decode path is chosen by the lower-cased input extension. BASS_Init must succeed first,
-    ''' even for formats that use an external decoder. Returns False only when init fails or no
-    ''' stream is created. An extension with no case leaves stream at 0 and also returns False.
+    ''' even for formats that use an external decoder. Returns False when init fails, no stream is
+    ''' created or the LPAC decoder fails. An extension with no case leaves stream at 0 and also returns False.
     ''' </summary>
     Public Function Decode() As Boolean
         Dim stream As Integer
@@ -129,6 +129,7 @@ Public Class cDecoder
 
         Dim flen = FI.Length
         Dim sampleRate As Integer = 44100
+        Dim BASS_Midi As Integer
 
         ' initialize default output device
         If Not Bass.BASS_Init(0, 44100, BASSInit.BASS_DEVICE_DEFAULT, IntPtr.Zero, Nothing) Then
@@ -140,36 +141,39 @@ Public Class cDecoder
             Case ".mp3", ".mp2", ".mp1", ".wav", ".aiff", ".ogg", ".aif"   'How To Open Audio File
                 stream = Bass.BASS_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".flac"
-                stream = Un4seen.Bass.AddOn.Flac.BassFlac.BASS_FLAC_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Flac.BassFlac.BASS_FLAC_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".mpc", ".mpp", ".mp+"
-                stream = Un4seen.Bass.AddOn.Mpc.BassMpc.BASS_MPC_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Mpc.BassMpc.BASS_MPC_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".wv"
-                stream = Un4seen.Bass.AddOn.Wv.BassWv.BASS_WV_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Wv.BassWv.BASS_WV_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".ape", ".apl"
-                stream = Un4seen.Bass.AddOn.Ape.BassApe.BASS_APE_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Ape.BassApe.BASS_APE_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".wma", ".wmv"
-                stream = Un4seen.Bass.AddOn.Wma.BassWma.BASS_WMA_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Wma.BassWma.BASS_WMA_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".ac3"
-                stream = Un4seen.Bass.AddOn.Ac3.BassAc3.BASS_AC3_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Ac3.BassAc3.BASS_AC3_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".ofr", ".ofs"
-                stream = Un4seen.Bass.AddOn.Ofr.BassOfr.BASS_OFR_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Ofr.BassOfr.BASS_OFR_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".tta"
-                stream = Un4seen.Bass.AddOn.Tta.BassTta.BASS_TTA_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Tta.BassTta.BASS_TTA_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".spx"
-                stream = Un4seen.Bass.AddOn.Spx.BassSpx.BASS_SPX_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE)
+                stream = Un4seen.Bass.AddOn.Spx.BassSpx.BASS_SPX_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE)
             Case ".mid", ".midi"
                 'http://www.un4seen.com/forum/?topic=4678.msg29260#msg29260
                 'midi support - using chorium.sf2
-                stream = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_STREAM_DECODE, 0)
+                stream = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_StreamCreateFile(InputFileName, 0, 0, BASSFlag.BASS_SAMPLE_FLOAT Or BASSFlag.BASS_STREAM_DECODE, 0)
                 ' The soundfont is opened by a relative name, so it is looked up from the current
                 ' working directory. It is attached after the stream exists: preset -1 maps all
                 ' presets, bank 0.
-                Dim BASS_Midi As Integer = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontInit("Chorium.SF2")
+                BASS_Midi = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontInit("Chorium.SF2")
                 Dim midifont() As Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT = {New Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT(BASS_Midi, -1, 0)}
                 Call Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_StreamSetFonts(stream, midifont, midifont.Length)
 
             Case ".pac"
-                DecoderLPAC(strOriginalFile)
+                If Not DecoderLPAC(strOriginalFile) Then
+                    Bass.BASS_Free()
+                    Return False
+                End If
                 GoTo FreeStream
             Case ".shn"
                 DecoderSHN(strOriginalFile)
@@ -193,6 +197,7 @@ Public Class cDecoder
         ' no case.
         If (stream = 0) Then
             Bass.BASS_StreamFree(stream)
+            If BASS_Midi <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(BASS_Midi)
             Bass.BASS_Free()
             Return False
         End If
@@ -218,6 +223,7 @@ Public Class cDecoder
 FreeStream:
         Try
             Bass.BASS_StreamFree(stream)
+            If BASS_Midi <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(BASS_Midi)
             Bass.BASS_Free()
         Catch eD As Exception
 

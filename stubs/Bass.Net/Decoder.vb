@@ -124,6 +124,12 @@ Namespace Un4seen.Bass.AddOn.Midi
             Return Fonts.Count
         End Function
 
+        Public Shared Function BASS_MIDI_FontFree(ByVal handle As Integer) As Boolean
+            If handle < 1 OrElse handle > Fonts.Count OrElse Fonts(handle - 1) Is Nothing Then Return False
+            Fonts(handle - 1) = Nothing
+            Return True
+        End Function
+
         Public Shared Function BASS_MIDI_StreamSetFonts(ByVal handle As Integer, ByVal fonts As BASS_MIDI_FONT(), ByVal count As Integer) As Boolean
             Return handle <> 0 AndAlso fonts.Take(count).All(Function(f) f.font <> 0)
         End Function
