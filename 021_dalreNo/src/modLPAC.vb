@@ -79,7 +79,7 @@ Module modLPAC
 		'RK_1_07_B1                          -> 6.117
 		'
 		On Error Resume Next
-		Dim lResult As Long
+		Dim lResult As Long = lpacEncoderReturn.enEncoderConstructionFailed
 		' Any version other than 6 is replaced by 6 before the native call.
 		If Version <> 6 Then Version = 6 ' only 3.98 is supported by the LPAC4 dlls  
 
@@ -92,7 +92,7 @@ Module modLPAC
 	''' </summary>
 	Public Function DecoderLPAC(ByVal strInputFile As String, ByVal strOutputFile As String) As Long
 		On Error Resume Next
-		Dim lResult As Long
+		Dim lResult As Long = lpacDecoderReturn.deDecoderConstructionFaild
 		lResult = DecodePacFile_dll(strInputFile, strOutputFile)
 		Return lResult
 	End Function
