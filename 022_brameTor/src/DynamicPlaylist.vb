@@ -276,14 +276,15 @@ Public Class DynamicPlaylist
 
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
 
-        Dim pc As New Process
-        Dim wFile As String
+        Using pc As New Process
+            Dim wFile As String
 
-        ' The help file is looked up beside the executable, not in the database folder.
-        wFile = My.Application.Info.DirectoryPath + "\help\dpls.chm"
+            ' The help file is looked up beside the executable, not in the database folder.
+            wFile = My.Application.Info.DirectoryPath + "\help\dpls.chm"
 
-        pc.StartInfo.FileName = wFile
-        pc.Start()
+            pc.StartInfo.FileName = wFile
+            pc.Start()
+        End Using
 
     End Sub
 End Class
