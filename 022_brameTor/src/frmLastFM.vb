@@ -23,8 +23,11 @@ Public Class frmLastFM
             Next
             txtSimilarArtist.Text = "Similar Artists : " & strSimilarArtists
 
-            Dim url As String = artistRequest.Metadata.artistPicUrl.ToString()
-            picArtist.Load(url)
+            Try
+                Dim url As String = artistRequest.Metadata.artistPicUrl.ToString()
+                picArtist.Load(url)
+            Catch exp As Exception
+            End Try
             txtArtistInfo.Text = artistRequest.Metadata.Wiki.ToString()
         Else
             txtSimilarArtist.Text = "Request failed: " & artistRequest.errorMessage
