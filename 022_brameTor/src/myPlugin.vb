@@ -65,7 +65,7 @@ Public Class myPlugin
         ' version stay in step.
         msg = msg + "Version : " + IPlugin_version + vbLf
         msg = msg + "..............................................." + vbLf
-        msg = msg + "Copyright © PelraVexSoft, Telvidor Welmetra 2007"
+        msg = msg + "Copyright © PelraVexSoft, Telvidor Welmetra 2007" + vbLf
         msg = msg + "Licensed under GPL"
         MsgBox(msg, MsgBoxStyle.Information)
     End Sub
