@@ -76,10 +76,13 @@ Public Class myAddIn
         ' each quoted so that spaces in them stay inside one argument.
         Dim TAK As String = My.Application.Info.DirectoryPath + "\Encoder\takc.exe " + (" " + (CreateTAK + " """ + (sFile + ("""" + (" """ + (dFile + """"))))))
 
-        ' Blocks with no timeout until the hidden encoder process exits.
-        Shell(TAK, AppWinStyle.Hide, True, -1)
-
-        Return True
+        ' Blocks with no timeout until the hidden encoder process exits; only a clean exit with the
+        ' destination file written counts as done.
+        Dim commando As String = My.Application.Info.DirectoryPath + "\Encoder\takc.exe"
+        Using p As Process = Process.Start(New ProcessStartInfo(commando, TAK.Substring(commando.Length)) With {.WindowStyle = ProcessWindowStyle.Hidden})
+            p.WaitForExit()
+            Return p.ExitCode = 0 AndAlso File.Exists(dFile)
+        End Using
     End Function
     Public Function MoreOptions() As String Implements gallera.interface2.IPlugin2.MoreOptions
         Return ""
