@@ -52,8 +52,8 @@ Public Class IAddin_Collection
 		Me.InnerList.Remove(iPluginObj)
 	End Sub
 
-	Public Function toArray() As gallera.interface2.IPlugin2
-		Return CType(CObj(Me.InnerList.ToArray), gallera.interface2.IPlugin2)
+	Public Function toArray() As gallera.interface2.IPlugin2()
+		Return CType(Me.InnerList.ToArray(GetType(gallera.interface2.IPlugin2)), gallera.interface2.IPlugin2())
 	End Function
 
 End Class

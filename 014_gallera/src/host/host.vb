@@ -114,8 +114,8 @@ Namespace host
             InnerList.Remove(iPluginObj)
         End Sub
 
-        Public Function toArray() As gallera.[interface].IPlugin
-            Return CType(CObj(InnerList.ToArray), gallera.[interface].IPlugin)
+        Public Function toArray() As gallera.[interface].IPlugin()
+            Return CType(InnerList.ToArray(GetType(gallera.[interface].IPlugin)), gallera.[interface].IPlugin())
         End Function
 
     End Class
@@ -156,8 +156,8 @@ Namespace host
             InnerList.Remove(iPluginObj)
         End Sub
 
-        Public Function toArray() As gallera.interface2.IPlugin2
-            Return CType(CObj(InnerList.ToArray), gallera.interface2.IPlugin2)
+        Public Function toArray() As gallera.interface2.IPlugin2()
+            Return CType(InnerList.ToArray(GetType(gallera.interface2.IPlugin2)), gallera.interface2.IPlugin2())
         End Function
 
     End Class
