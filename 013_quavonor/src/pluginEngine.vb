@@ -38,7 +38,7 @@ Public Class pluginEngine
             For Each myPluginFile In oDir.GetFiles("gx*.dll")
                 myAssemblyName = myPluginFile.FullName.ToString()
                 ' For example, "gxFoo.dll" gives the type name "gxFoo.myPlugin".
-                myAssemblyType = Replace(myPluginFile.Name.ToString(), ".dll", "") & ".myPlugin"
+                myAssemblyType = Replace(myPluginFile.Name.ToString(), ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
                 Try
                     Dim PluginObj As System.Runtime.Remoting.ObjectHandle = System.Activator.CreateInstanceFrom(myAssemblyName, myAssemblyType)
                     ' Throws if the type does not implement IPlugin, which is caught below.

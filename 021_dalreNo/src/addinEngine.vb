@@ -34,7 +34,7 @@ Public Class addinEngine
                 aLocation = aFile.FullName.ToString
                 ' For example, renveniaZip.dll gives the type name renveniaZip.myAddIn; each add-in
                 ' must define that class.
-                aType = Replace(aFile.Name.ToString, ".dll", "") & ".myAddIn"
+                aType = Replace(aFile.Name.ToString, ".dll", "", 1, -1, CompareMethod.Text) & ".myAddIn"
 
                 ' A failure here only skips this add-in and raises pluginNotAdded, so the scan
                 ' continues. This includes a type that does not implement IPlugin2.
