@@ -47,13 +47,18 @@ Public Class Config
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Dim cbrRate, vbrRate As Integer
+        If Not Integer.TryParse(cmbCBRBitrate.Text, cbrRate) OrElse Not Integer.TryParse(cmbVBRBitrate.Text, vbrRate) Then
+            MessageBox.Show("Bitrates must be whole numbers.")
+            Return
+        End If
         My.Settings.MP3_VBR = optVBR.Checked
         My.Settings.MP3_CBR = optCBR.Checked
         My.Settings.MP3_ABR = optABR.Checked
 
-        ' The boxes accept typed text, and CInt throws on non-numeric text.
-        My.Settings.MP3_CBRBitrate = CInt(cmbCBRBitrate.Text)
-        My.Settings.MP3_VBRBitrate = CInt(cmbVBRBitrate.Text)
+        ' The boxes accept typed text; non-numeric text keeps the dialog open above.
+        My.Settings.MP3_CBRBitrate = cbrRate
+        My.Settings.MP3_VBRBitrate = vbrRate
         My.Settings.MP3_VBRQuality = cmbVBRQuality.SelectedIndex
         My.Settings.MP3_CBRQuality = cmbCBRQuality.SelectedIndex
         My.Settings.MP3_ABRBitrate = sldrABRBitrate.Value
