@@ -45,8 +45,11 @@ Public Class frmLastFM
             lvAlbumInfo.Items.Add(strSimilarArtists)
             strSimilarArtists = "Playcount on last.fm : " & albumRequest.PlayCount.ToString
             lvAlbumInfo.Items.Add(strSimilarArtists)
-            Dim url As String = albumRequest.CoverMedium.ToString()
-            picAlbum.Load(url)
+            Try
+                Dim url As String = albumRequest.CoverMedium.ToString()
+                picAlbum.Load(url)
+            Catch exp As Exception
+            End Try
             strSimilarArtists = "MusicBrainz-ID : " & albumRequest.mbId.ToString
             lvAlbumInfo.Items.Add(strSimilarArtists)
             lnkURL.Tag = albumRequest.Url
