@@ -2,6 +2,7 @@
 ''' One play count and rating entry per user. GenericTag keeps a list of these. Rating is a Byte, so
 ''' it runs from 0 to 255.
 ''' </summary>
+<Serializable()> _
 Public Class Popularimeter
 
     Public Sub New()

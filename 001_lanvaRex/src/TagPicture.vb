@@ -2,6 +2,7 @@
 ''' One picture plus its description, MIME type and picture type. Image may be Nothing;
 ''' PictureListToArray skips such entries.
 ''' </summary>
+<Serializable()> _
 Public Class TagPicture
 
     Public Sub New()

@@ -2,6 +2,7 @@
 ''' Read-only media properties. Every value is set once in the constructor and never changed
 ''' afterwards.
 ''' </summary>
+<Serializable()> _
 Public Class TagProperties
 
     ''' <summary>

@@ -2,6 +2,7 @@
 ''' Play count, rating and user for one entry. Setting a value type to Nothing in VB gives 0, so
 ''' both numbers start at 0.
 ''' </summary>
+<Serializable()> _
 Public Class Popularimeter
 	Public Sub New()
 		MyBase.New()

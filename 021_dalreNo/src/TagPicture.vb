@@ -2,6 +2,7 @@
 ''' One picture as held by GenericTag. Image may be Nothing. GenericTag drops such entries, and
 ''' images 10 pixels wide or narrower, when converting pictures for TagLib.
 ''' </summary>
+<Serializable()> _
 Public Class TagPicture
 
 #Region "class properties"

@@ -3,6 +3,7 @@
 ''' cannot be changed afterwards. The defaults are 0, an empty description, a zero duration and
 ''' MediaTypes.None.
 ''' </summary>
+<Serializable()> _
 Public Class TagProperties
 
 #Region "class properties"
