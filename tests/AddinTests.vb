@@ -113,7 +113,7 @@ Public Class AddinTests
     Public Sub ProcessFileFailsOnAFileThatIsNotAudio()
         Dim text = Path.Combine(Dir, "text.wav")
         File.WriteAllText(text, "not audio")
-        For Each a In Addins().Values.Where(Function(x) x.dll <> "renvenia_als.dll" AndAlso x.dll <> "dorbera.dll" AndAlso x.dll <> "renvenia_tta.dll")
+        For Each a In Addins().Values
             Assert.False(Encode(a, text), a.dll)
         Next
     End Sub
@@ -146,6 +146,9 @@ Public Class AddinTests
                                                                                                                  End Sub, "--replay-gain")
         Configure(Of pelretec.config)(pelretec.My.MySettings.Default, "pelretec.dll", "oggenc2.exe", Sub(f)
                                                                                                          f.optC.Checked = True
+                                                                                                         f.cmbBitrate.Text = "fast"
+                                                                                                         Assert.Equal("", MessageBoxTitle(AddressOf f.btnOK.PerformClick))
+                                                                                                         Assert.True(f.Visible)
                                                                                                          f.cmbBitrate.Text = "256"
                                                                                                          f.btnOK.PerformClick()
                                                                                                      End Sub, "-b 256")

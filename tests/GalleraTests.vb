@@ -51,6 +51,12 @@ Public Class GalleraTests
                 Raise(s.lvLan, "OnDoubleClick", EventArgs.Empty)
                 Assert.Equal("File", f.mnuFile.Text)
             End Using
+            ' A file that ends early changes the texts it has; the others keep theirs.
+            File.WriteAllLines(Path.Combine(dir, "Testish.lng"), english.Replace("mnuFile=File", "mnuFile=Fichier").Split({vbCrLf, vbLf}, StringSplitOptions.None).Take(14))
+            f.LoadLan("Testish")
+            Assert.Equal("Fichier", f.mnuFile.Text)
+            Assert.Equal("Help", f.mnuHelp.Text)
+            f.LoadLan("English")
         Finally
             File.Delete(Path.Combine(dir, "Testish.lng"))
             File.Delete(Path.Combine(dir, "Testish.png"))
@@ -73,6 +79,14 @@ Public Class GalleraTests
         Assert.Equal(1, gallera.My.Settings.Toolbar)
         Assert.Equal(1, gallera.My.Settings.FrameType)
         Assert.Equal(ToolStripItemDisplayStyle.Image, f.mToolbar.Items("tbAbout").DisplayStyle)
+        ' In tabs, a plug-in opens beside one whose caption holds its own.
+        gxVideoTranscoder.My.MySettings.Default.ffmpegPath = "/usr/bin/ffmpeg"
+        Using host As New gallera.host.gxATB
+            host.Show()
+            host.mToolbar.Items("V-Transcoder").PerformClick()
+            host.mToolbar.Items("Transcoder").PerformClick()
+            Assert.Equal({"V-Transcoder", "Transcoder"}, host.tabFrame.TabPages.Cast(Of TabPage).Select(Function(t) t.Text))
+        End Using
         Using s As New gallera.host.settings
             s.Show()
             Assert.True(s.optToolbar1.Checked And s.optTabbedFrame.Checked)
