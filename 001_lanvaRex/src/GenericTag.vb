@@ -604,7 +604,7 @@ Public Class GenericTag
 
     ''' <summary>
     ''' An empty filename throws. If the file can't be opened, the method returns without writing
-    ''' anything and without telling the caller.
+    ''' anything and without telling the caller. A failed save reaches the caller.
     ''' </summary>
     Public Overridable Sub SaveToTag()
         If String.IsNullOrEmpty(_Filename) Then
@@ -725,12 +725,9 @@ Public Class GenericTag
         TagLibHelper.SetTagText(f, "ZuneArtistID", _ZuneArtistID)
         TagLibHelper.SetTagText(f, "ZuneTitleID", _ZuneTitleID)
 
-        ' The file is only changed by Save. An exception before this point leaves it untouched.
-        Try
-            f.Save()
-        Catch ex As Exception
-            'couldn't save... ignore
-        End Try
+        ' The file is only changed by Save, whose errors reach the caller. An exception before
+        ' this point leaves it untouched.
+        f.Save()
     End Sub
 
     ''' <summary>
