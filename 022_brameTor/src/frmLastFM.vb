@@ -23,8 +23,11 @@ Public Class frmLastFM
             Next
             txtSimilarArtist.Text = "Similar Artists : " & strSimilarArtists
 
-            Dim url As String = artistRequest.Metadata.artistPicUrl.ToString()
-            picArtist.Load(url)
+            Try
+                Dim url As String = artistRequest.Metadata.artistPicUrl.ToString()
+                picArtist.Load(url)
+            Catch exp As Exception
+            End Try
             txtArtistInfo.Text = artistRequest.Metadata.Wiki.ToString()
         Else
             txtSimilarArtist.Text = "Request failed: " & artistRequest.errorMessage
@@ -42,8 +45,11 @@ Public Class frmLastFM
             lvAlbumInfo.Items.Add(strSimilarArtists)
             strSimilarArtists = "Playcount on last.fm : " & albumRequest.PlayCount.ToString
             lvAlbumInfo.Items.Add(strSimilarArtists)
-            Dim url As String = albumRequest.CoverMedium.ToString()
-            picAlbum.Load(url)
+            Try
+                Dim url As String = albumRequest.CoverMedium.ToString()
+                picAlbum.Load(url)
+            Catch exp As Exception
+            End Try
             strSimilarArtists = "MusicBrainz-ID : " & albumRequest.mbId.ToString
             lvAlbumInfo.Items.Add(strSimilarArtists)
             lnkURL.Tag = albumRequest.Url

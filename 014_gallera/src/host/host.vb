@@ -46,12 +46,12 @@ Namespace host
                 For Each oCurrentFolder In oFolder.GetFiles("*.dll")
 
                     sRepository = oCurrentFolder.FullName.ToString
-                    sAssembly = Replace(oCurrentFolder.Name.ToString, ".dll", "") & ".myPlugin"
+                    sAssembly = Replace(oCurrentFolder.Name.ToString, ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
 
                     Try
                         ' The type name is built from the file name, so "foo.dll" must contain
                         ' a public type named "foo.myPlugin" that implements IPlugin. Replace
-                        ' is case-sensitive, so "foo.DLL" gives "foo.DLL.myPlugin".
+                        ' ignores case, so "foo.DLL" also gives "foo.myPlugin".
                         Dim oObjectHandle As System.Runtime.Remoting.ObjectHandle = Activator.CreateInstanceFrom(sRepository, sAssembly)
                         Dim piPlugin As gallera.[interface].IPlugin = CType(oObjectHandle.Unwrap, gallera.[interface].IPlugin)
 
@@ -114,8 +114,8 @@ Namespace host
             InnerList.Remove(iPluginObj)
         End Sub
 
-        Public Function toArray() As gallera.[interface].IPlugin
-            Return CType(CObj(InnerList.ToArray), gallera.[interface].IPlugin)
+        Public Function toArray() As gallera.[interface].IPlugin()
+            Return CType(InnerList.ToArray(GetType(gallera.[interface].IPlugin)), gallera.[interface].IPlugin())
         End Function
 
     End Class
@@ -156,8 +156,8 @@ Namespace host
             InnerList.Remove(iPluginObj)
         End Sub
 
-        Public Function toArray() As gallera.interface2.IPlugin2
-            Return CType(CObj(InnerList.ToArray), gallera.interface2.IPlugin2)
+        Public Function toArray() As gallera.interface2.IPlugin2()
+            Return CType(InnerList.ToArray(GetType(gallera.interface2.IPlugin2)), gallera.interface2.IPlugin2())
         End Function
 
     End Class
