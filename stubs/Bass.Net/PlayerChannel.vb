@@ -160,8 +160,12 @@ Namespace Un4seen.Bass
             Dim s = Stream(handle)
             If s Is Nothing OrElse pos < 0 OrElse pos > s.Length Then Return False
             s.PlayedFrom = (pos \ s.BlockAlign) * s.BlockAlign
-            If s.Clock IsNot Nothing Then s.Clock = Stopwatch.StartNew()
             s.Decode(s.PlayedFrom / s.BytesPerSecond)
+            If s.Clock IsNot Nothing Then
+                ' A seek takes no time: the clock goes on once the decoder gives its first frame.
+                s.Read(New Byte(s.BlockAlign - 1) {}, s.BlockAlign)
+                s.Clock = Stopwatch.StartNew()
+            End If
             Return True
         End Function
 
