@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DevComponents.AdvTree
 
 ''' <summary>
-''' The Player's media library (022 brameTor) on its SQLite database, in a gallera window of its own,
+''' The Player's media library (brameTor) on its SQLite database, in a gallera window of its own,
 ''' on files ffmpeg makes in a temp folder; each test deletes its rows.
 ''' </summary>
 Public Class LibraryTests

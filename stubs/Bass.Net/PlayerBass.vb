@@ -1,5 +1,5 @@
 ' Stand-in for Un4seen's Bass.Net (not to be had here): the device, channel, FX and plug-in members
-' only the Player (022 brameTor) calls. The stand-in has no sound device.
+' only the Player (brameTor) calls. The stand-in has no sound device.
 Imports System.IO
 
 Namespace Un4seen.Bass

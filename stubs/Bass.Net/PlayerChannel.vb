@@ -1,5 +1,5 @@
 ' Stand-in for Un4seen's Bass.Net (not to be had here): playing a channel, which only the Player
-' (022 brameTor) does. There is no sound device: a playing stream is silent, and its position runs
+' (brameTor) does. There is no sound device: a playing stream is silent, and its position runs
 ' on with the clock as if it were heard, up to its length. The data of the time played is decoded
 ' as it passes, goes through the channel's DSPs and effects, then volume and pan, and is kept as
 ' what was last heard (the channel's data, spectrum and levels).

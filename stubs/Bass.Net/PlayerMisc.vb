@@ -1,5 +1,5 @@
 ' Stand-in for Un4seen's Bass.Net (not to be had here): the DSPs, effects, spectrum and waveform
-' classes of Un4seen.Bass.Misc that only the Player (022 brameTor) uses. A DSP started on a channel
+' classes of Un4seen.Bass.Misc that only the Player (brameTor) uses. A DSP started on a channel
 ' works on the samples the channel plays (floats, -1..1, channels interleaved).
 Namespace Un4seen.Bass.Misc
 

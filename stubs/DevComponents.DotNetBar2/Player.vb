@@ -1,5 +1,5 @@
 ' Stand-in for DevComponents DotNetBar (not to be had here): the controls and events only the Player
-' (022 brameTor) uses.
+' (brameTor) uses.
 Namespace DevComponents.DotNetBar.Controls
 
     ''' <summary>A slider: a track bar with the slider's orientation and label.</summary>
