@@ -18,7 +18,7 @@ Public Class frmMain
     ''' Holds the dll file name of the plugin on show, so a repeat click on the same button can be
     ''' skipped.
     ''' </summary>
-    Dim currentForm As String
+    Dim currentDll As String
 
     Dim allowedSuffix() As String
     Dim allowedFormat() As String
@@ -46,7 +46,7 @@ Public Class frmMain
         frm.ResumeLayout(False)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Load Addins and Plugins
         Me.loadAddins()
         ' Must run before LoadAddInToBar, which builds one button per entry in lstPlugins. It also
@@ -274,22 +274,22 @@ Public Class frmMain
         Dim refLibrary As System.Reflection.Assembly
         Dim externeModule As System.Reflection.Module
         Dim externeFormName As String
-        Dim formFileName As String
+        Dim dllFileName As String
         Dim selFormName As String
         Dim strPath As String
         Dim typeRes As System.Type
 
         sndBtn = sender
         ' The Tag is the plugin index set in LoadAddInToBar, and it is read late bound.
-        formFileName = Me.GetPluginValue("dll", sndBtn.tag)
+        dllFileName = Me.GetPluginValue("dll", sndBtn.tag)
         selFormName = Me.GetPluginValue("Form", sndBtn.tag)
 
         'Test if selected Plugin is selected Plugin
-        If (currentForm = formFileName) Then Exit Sub
+        If (currentDll = dllFileName) Then Exit Sub
 
         ' Because of the check above, clicking the button of the plugin already on show does
         ' nothing.
-        currentForm = formFileName
+        currentDll = dllFileName
 
         ' On the first load externeForm is Nothing. The resulting exception is swallowed by the
         ' empty Catch.
@@ -299,11 +299,11 @@ Public Class frmMain
         End Try
 
         strPath = My.Application.Info.DirectoryPath
-        refLibrary = System.Reflection.Assembly.LoadFrom(strPath & "\" & formFileName)
-        externeModule = refLibrary.GetModule(formFileName)
+        refLibrary = System.Reflection.Assembly.LoadFrom(strPath & "\" & dllFileName)
+        externeModule = refLibrary.GetModule(dllFileName)
         ' The type name is the dll name without ".dll", then a dot, then the form name. For
         ' example, "Enc.dll" with "frmEnc" gives "Enc.frmEnc".
-        externeFormName = Replace(formFileName, ".dll", "")
+        externeFormName = Replace(dllFileName, ".dll", "")
         typeRes = externeModule.GetType(externeFormName & "." & selFormName)
 
         ' If the type is not found, GetType returns Nothing and CreateInstance throws
@@ -333,7 +333,7 @@ Public Class frmMain
     Private Sub rtbOther_ItemClick(ByVal sender As Object, ByVal e As EventArgs) Handles rtbOther.ItemClick
         Dim sndBtn As Object
 
-        ' The Tag strings come from Form1_Load and are matched with case sensitivity.
+        ' The Tag strings come from frmMain_Load and are matched with case sensitivity.
         sndBtn = sender.tag
         Select Case sndBtn
             Case "About"

@@ -11,13 +11,13 @@ Public Class gxATB
     Dim externeForm As Form
     Private WithEvents pPeeEngine As New pluginEngine
     Private WithEvents aPeeEngine As New addinEngine
-    Dim currentForm As String
+    Dim currentDll As String
     Private allowedSuffix() As String
     Private allowedFormat() As String
     Private lAskOnClose As Boolean = True
     Public openWindow As Integer = 0
     Private mTabCount As Integer = 0
-    Private oTab As String
+    Private strOpenTabs As String
 
     Structure mySetting
         Public Toolbar As Integer
@@ -38,7 +38,7 @@ Public Class gxATB
         Dim pFormName As String
         Dim pFormNameLong As String
         Dim pPath As String
-        Dim TestAssembly As Assembly
+        Dim pluginAssembly As Assembly
         Dim FormsModule As [Module]
         Dim pWindow As Type
         Dim pResp As Integer
@@ -54,10 +54,10 @@ Public Class gxATB
             pFormName = GetPluginValue("Form", sender.tag)
             ' The same dll is never loaded twice in a row. This check comes after the close
             ' question, so the user is asked even when nothing changes.
-            If currentForm = pDll Then
+            If currentDll = pDll Then
                 Exit Sub
             End If
-            currentForm = pDll
+            currentDll = pDll
             ' On the first call externeForm is Nothing, and the error is swallowed here.
             Try
                 externeForm.Close()
@@ -66,8 +66,8 @@ Public Class gxATB
 
             End Try
             pPath = My.Application.Info.DirectoryPath
-            TestAssembly = Assembly.LoadFrom(pPath & "/" & pDll)
-            FormsModule = TestAssembly.GetModule(pDll)
+            pluginAssembly = Assembly.LoadFrom(pPath & "/" & pDll)
+            FormsModule = pluginAssembly.GetModule(pDll)
 
             pFormNameLong = Replace(pDll, ".dll", "")
             ' The type name is the dll name without ".dll" plus the form name, so "gxMp3.dll" with
@@ -84,37 +84,37 @@ Public Class gxATB
             openWindow = openWindow + 1
         Else
             'Form is tab
-            If InStr(oTab, "|" & sender.ToString & "|") > 0 Then
+            If InStr(strOpenTabs, "|" & sender.ToString & "|") > 0 Then
                 Exit Sub
             End If
             pDll = GetPluginValue("dll", sender.tag)
             pFormName = GetPluginValue("Form", sender.tag)
-            Dim oFtab As New Form
-            If currentForm = pDll Then
+            Dim oPluginForm As New Form
+            If currentDll = pDll Then
                 Exit Sub
             End If
-            currentForm = pDll
+            currentDll = pDll
             pPath = My.Application.Info.DirectoryPath
-            TestAssembly = Assembly.LoadFrom(pPath & "/" & pDll)
-            FormsModule = TestAssembly.GetModule(pDll)
+            pluginAssembly = Assembly.LoadFrom(pPath & "/" & pDll)
+            FormsModule = pluginAssembly.GetModule(pDll)
 
             pFormNameLong = Replace(pDll, ".dll", "")
             pWindow = FormsModule.GetType(pFormNameLong & "." & pFormName)
-            oFtab = Activator.CreateInstance(pWindow)
-            With oFtab
+            oPluginForm = Activator.CreateInstance(pWindow)
+            With oPluginForm
                 .TopLevel = False
                 .Visible = True
             End With
             tabFrame.Visible = True
-            Dim oTested As New TabPage
+            Dim oTabPage As New TabPage
             ' ToString of a toolbar or menu item returns its Text, so the button text is also the
             ' tab caption.
-            oTested.Text = sender.ToString
-            oTested.Tag = sender.ToString
-            tabFrame.TabPages.Add(oTested)
-            tabFrame.TabPages.Item(tabFrame.TabCount() - 1).Controls.Add(oFtab)
-            oFtab.Dock = DockStyle.Fill
-            oTab = oTab & "|" & sender.ToString & "|"
+            oTabPage.Text = sender.ToString
+            oTabPage.Tag = sender.ToString
+            tabFrame.TabPages.Add(oTabPage)
+            tabFrame.TabPages.Item(tabFrame.TabCount() - 1).Controls.Add(oPluginForm)
+            oPluginForm.Dock = DockStyle.Fill
+            strOpenTabs = strOpenTabs & "|" & sender.ToString & "|"
 
         End If
 
@@ -373,7 +373,7 @@ Public Class gxATB
         ' Any failure (missing file, short file, line without "=") skips that step, and the rest
         ' of the texts keep their current values.
         On Error Resume Next
-        Dim allLines As String
+        Dim strLine As String
         Dim filename As String
         Dim linevalue() As String
         Dim iLine As Integer
@@ -383,53 +383,53 @@ Public Class gxATB
         ' The language file has nine header lines; the menu texts start at line ten and must
         ' follow the fixed order read below.
         For iLine = 1 To 9
-            allLines = reader.ReadLine()
+            strLine = reader.ReadLine()
         Next
-        allLines = reader.ReadLine
+        strLine = reader.ReadLine
         ' Only the part between the first and second "=" is used, so a text that itself contains
         ' "=" is cut at that sign.
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuFile.Text = linevalue(1)
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuFile.DropDownItems("mnuExit").Text = linevalue(1)
         'Functiom
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuFunction.Text = linevalue(1)
         'Extra
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuExtra.Text = linevalue(1)
         'Extra/Settings
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         ' mnuSettings and mnuAbout are added in gxATB_Load, so this must run after Load, which is
         ' why it is called from Shown.
         mnuExtra.DropDownItems("mnuSettings").Text = linevalue(1)
         '/Help
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuHelp.Text = linevalue(1)
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuHelp.DropDownItems("mnuOnlineHelp").Text = linevalue(1)
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mnuHelp.DropDownItems("mnuAbout").Text = linevalue(1)
         '/toolbar 1
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         ' Toolbar lines name the item by the key before "=", for example "tbSettings=Settings",
         ' and a key with no matching item changes nothing.
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         'toolbar 2
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         'toolbar 3
-        allLines = reader.ReadLine
-        linevalue = (allLines & "").Split(New Char(0) {"="})
+        strLine = reader.ReadLine
+        linevalue = (strLine & "").Split(New Char(0) {"="})
         mToolbar.Items(linevalue(0)).Text = linevalue(1)
         reader.Close()
 

@@ -78,9 +78,8 @@ Public Class settings
                 imgFlags.Images.Add(imgFlags.Images.Count, New Bitmap(imgFlag))
             End Using
 
-            Dim strReadoutAutor As Object = ""
-            Dim strReadoutLanguageNat As Object = ""
-            Dim strAutor As Object = ""
+            Dim strVersion As Object = ""
+            Dim strAuthor As Object = ""
             Dim strLanguageNat As Object = ""
 
             Dim oReader As IO.StreamReader = New IO.StreamReader(fiTemp.FullName)
@@ -88,22 +87,22 @@ Public Class settings
 
                 Dim sR As String = oReader.ReadLine
                 sR = oReader.ReadLine()
-                strReadoutLanguageNat = sR.Split("=")
+                strAuthor = sR.Split("=")
                 sR = oReader.ReadLine()
-                strReadoutAutor = sR.Split("=")
+                strVersion = sR.Split("=")
                 sR = oReader.ReadLine
                 sR = oReader.ReadLine
                 sR = oReader.ReadLine
                 sR = oReader.ReadLine
                 sR = oReader.ReadLine
-                strAutor = sR.Split("=")
+                strLanguageNat = sR.Split("=")
 
                 Dim lstLang As New ListViewItem
                 lstLang.Text = strLan
                 lstLang.ImageKey = imgFlags.Images.Count - 1
-                lstLang.SubItems.Add(strAutor(1))
-                lstLang.SubItems.Add(strReadoutLanguageNat(1))
-                lstLang.SubItems.Add(strReadoutAutor(1))
+                lstLang.SubItems.Add(strLanguageNat(1))
+                lstLang.SubItems.Add(strAuthor(1))
+                lstLang.SubItems.Add(strVersion(1))
                 lstLang.SubItems.Add(fiTemp.Name)
 
                 lvLan.Items.Add(lstLang)
