@@ -48,26 +48,26 @@ Public Class cDecoder
     Public Function DecoderSHN(ByVal strTempFile As String) As Boolean
 
         On Error GoTo 0
-        Dim b As String
-        b = My.Application.Info.DirectoryPath & "\Encoder\" & "Shortn32.exe -x "
+        Dim sPath As String
+        sPath = My.Application.Info.DirectoryPath & "\Encoder\" & "Shortn32.exe -x "
         strTempFile = OutputFileName
-        Dim decoder As String
-        decoder = b & """" & InputFileName & """" & " " & """" & strTempFile & """"
+        Dim sDecoderCommandLine As String
+        sDecoderCommandLine = sPath & """" & InputFileName & """" & " " & """" & strTempFile & """"
         ' Wait True with timeout -1 blocks until the decoder process exits, so the WAV is complete
         ' when this returns.
-        Call Shell(decoder, AppWinStyle.Hide, True, -1)
+        Call Shell(sDecoderCommandLine, AppWinStyle.Hide, True, -1)
         Return True
 
     End Function
     Public Function DecoderOFR(ByVal strTempFile As String) As Boolean
         On Error GoTo 0
-        Dim b As String
-        b = My.Application.Info.DirectoryPath & "\Encoder\" & "ofr.exe --decode --silent "
+        Dim sPath As String
+        sPath = My.Application.Info.DirectoryPath & "\Encoder\" & "ofr.exe --decode --silent "
         strTempFile = OutputFileName
 
-        Dim decoder As String
-        decoder = b & """" & InputFileName & """" & " " & "--output" & " " & """" & strTempFile & """"
-        Call Shell(decoder, AppWinStyle.Hide, True, -1)
+        Dim sDecoderCommandLine As String
+        sDecoderCommandLine = sPath & """" & InputFileName & """" & " " & "--output" & " " & """" & strTempFile & """"
+        Call Shell(sDecoderCommandLine, AppWinStyle.Hide, True, -1)
         Return True
 
     End Function
@@ -129,7 +129,7 @@ Public Class cDecoder
 
         Dim flen = FI.Length
         Dim sampleRate As Integer = 44100
-        Dim BASS_Midi As Integer
+        Dim midiFontHandle As Integer
 
         ' initialize default output device
         If Not Bass.BASS_Init(0, 44100, BASSInit.BASS_DEVICE_DEFAULT, IntPtr.Zero, Nothing) Then
@@ -165,8 +165,8 @@ Public Class cDecoder
                 ' The soundfont is opened by a relative name, so it is looked up from the current
                 ' working directory. It is attached after the stream exists: preset -1 maps all
                 ' presets, bank 0.
-                BASS_Midi = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontInit("Chorium.SF2")
-                Dim midifont() As Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT = {New Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT(BASS_Midi, -1, 0)}
+                midiFontHandle = Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontInit("Chorium.SF2")
+                Dim midifont() As Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT = {New Un4seen.Bass.AddOn.Midi.BASS_MIDI_FONT(midiFontHandle, -1, 0)}
                 Call Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_StreamSetFonts(stream, midifont, midifont.Length)
 
             Case ".pac"
@@ -197,7 +197,7 @@ Public Class cDecoder
         ' no case.
         If (stream = 0) Then
             Bass.BASS_StreamFree(stream)
-            If BASS_Midi <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(BASS_Midi)
+            If midiFontHandle <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(midiFontHandle)
             Bass.BASS_Free()
             Return False
         End If
@@ -223,7 +223,7 @@ Public Class cDecoder
 FreeStream:
         Try
             Bass.BASS_StreamFree(stream)
-            If BASS_Midi <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(BASS_Midi)
+            If midiFontHandle <> 0 Then Un4seen.Bass.AddOn.Midi.BassMidi.BASS_MIDI_FontFree(midiFontHandle)
             Bass.BASS_Free()
         Catch eD As Exception
 

@@ -73,7 +73,7 @@ Public Class cTagger
 
                     'Write tags the Lib way
                     Dim lstartist As New List(Of String)
-                    Dim lsttitel As New List(Of String)
+                    Dim lstGenre As New List(Of String)
 
 
 
@@ -90,11 +90,11 @@ Public Class cTagger
                     ' One artist fills both album artists and performers. The genre list holds a
                     ' single entry.
                     lstartist.Add(mArtist)
-                    lsttitel.Add(mGenre)
+                    lstGenre.Add(mGenre)
 
 
                     objGTAg.AlbumArtists = lstartist
-                    objGTAg.Genres = lsttitel
+                    objGTAg.Genres = lstGenre
                     objGTAg.Performers = lstartist
                     objGTAg.TrackCount = mTrackCount
 

@@ -63,16 +63,16 @@ Public Class myAddIn
     ''' reads sFile and dFile directly.
     ''' </summary>
     Public Function processFile() As Boolean Implements gallera.interface2.IPlugin2.processFile
-        Dim program As String
-        Dim commando As String = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe"
+        Dim commandLine As String
+        Dim encoderPath As String = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe"
         ' The trailing space separates the executable path from the options that follow.
-        program = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe "
+        commandLine = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe "
         ' Argument order is options, then source, then destination. Each path is wrapped in quotes
         ' so that spaces in it stay in one argument.
-        program = program & CreateALSRules() & " " & """" & sFile & """" & " " & """" & dFile & """"
+        commandLine = commandLine & CreateALSRules() & " " & """" & sFile & """" & " " & """" & dFile & """"
         ' The call blocks until the encoder exits and the destination file is
         ' finished before processFile returns.
-        Dim info As New ProcessStartInfo(commando, program.Substring(commando.Length))
+        Dim info As New ProcessStartInfo(encoderPath, commandLine.Substring(encoderPath.Length))
         info.WindowStyle = ProcessWindowStyle.Hidden
         Using p As Process = Process.Start(info)
             p.WaitForExit()
