@@ -3270,8 +3270,8 @@ Partial Public Class Player
         Dim i As Integer
         Dim strRead As String
         Dim strLanPath As String = ""
-        Dim mText As String = ""
-        Dim mValue As String = ""
+        Dim controlName As String = ""
+        Dim controlText As String = ""
         Dim strValue() As String
 
         ' The path comes from My.Settings.Language, not from strLan, so callers set the setting
@@ -3300,13 +3300,13 @@ Partial Public Class Player
             ' Only the text between the first and second "=" is used. "btnPlay=Play=Go" sets
             ' "Play".
             strValue = strRead.Split("="c)
-            mText = strValue(0)
-            mValue = strValue(1)
+            controlName = strValue(0)
+            controlText = strValue(1)
 
             Try
                 ' An entry whose control or item fails is skipped, so the rest of the file still
                 ' applies.
-                Call ScanControls(Me, mText, mValue)
+                Call ScanControls(Me, controlName, controlText)
 
             Catch ex As Exception
             End Try
@@ -4439,7 +4439,7 @@ Partial Public Class Player
 
 #Region "Player Process"
     Sub StartPlay(Optional myIndex As Integer = 0)
-        Dim currTrack As Integer
+        Dim trackPlayCount As Integer
 
 
         oStream = False
@@ -4458,16 +4458,16 @@ Partial Public Class Player
                 ' if manual change
                 FileInfoString = lView.SelectedNode.Tag
                 currPlayTrack = lView.Nodes(myIndex).Index
-                ' Cells(6) is the play count column, so currTrack holds the count, not a position.
+                ' Cells(6) is the play count column.
                 ' For example, "3" is read here and 4 is written back below.
-                currTrack = lView.Nodes(myIndex).Cells(6).Text
+                trackPlayCount = lView.Nodes(myIndex).Cells(6).Text
 
             Else
                 If lView.SelectedNodes.Count > 0 Then
                     If lView.SelectedNodes(0).Text <> "" Then
                         FileInfoString = lView.SelectedNode.Tag
                         currPlayTrack = lView.SelectedNodes(0).Index
-                        currTrack = lView.SelectedNodes(0).Cells(6).Text
+                        trackPlayCount = lView.SelectedNodes(0).Cells(6).Text
                     End If
                 End If
             End If
@@ -4500,10 +4500,10 @@ Partial Public Class Player
                 Me.sldrSeek.Enabled = False
 
             ElseIf InStr(FileInfoString, "//:iTunes") Then
-                Call action(6)
+                Call action(_stop)
                 ' The list track number is 1-based, and action 7 receives it minus one.
-                Call action(7, CLng(Me.lView.SelectedNodes(0).Cells(1).Text) - 1)
-                Call action(0)
+                Call action(_song, CLng(Me.lView.SelectedNodes(0).Cells(1).Text) - 1)
+                Call action(_pause)
                 Me.txtIDArtist.Text = Me.lView.SelectedNodes(0).Cells(2).Text
                 Me.txtIDTitle.Text = Me.lView.SelectedNodes(0).Cells(3).Text
                 Me.txtIDAlbum.Text = Me.lView.SelectedNodes(0).Cells(4).Text
@@ -4668,13 +4668,13 @@ Partial Public Class Player
             End If
 
             Try
-                lView.Nodes(currPlayTrack).Cells(6).Text = currTrack + 1
+                lView.Nodes(currPlayTrack).Cells(6).Text = trackPlayCount + 1
             Catch ex As Exception
 
             End Try
 
             Try
-                RefreshTrackInfos(currTrack + 1, fi)
+                RefreshTrackInfos(trackPlayCount + 1, fi)
             Catch ex As Exception
 
             End Try
@@ -9721,21 +9721,21 @@ Partial Public Class Player
         If Not connected Then Return
 
         Select Case ac
-            Case 0
+            Case _pause
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("p$"))
-            Case 1
+            Case _back
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("b$"))
-            Case 2
+            Case _rew
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("r$"))
-            Case 3
+            Case _ffw
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("f$"))
-            Case 4
+            Case _next
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("n$"))
-            Case 6
+            Case _stop
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("s$"))
-            Case 9
+            Case _Lib
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("l$"))
-            Case 10
+            Case _resume
                 sock.Send(System.Text.Encoding.UTF8.GetBytes("e$"))
         End Select
 
@@ -9744,11 +9744,11 @@ Partial Public Class Player
     Private Sub action(ByVal ac As Integer, ByVal arg As Integer)
         If Not connected Then Return
         Select Case ac
-            Case 5
+            Case _vol
                 sock.Send(System.Text.Encoding.UTF8.GetBytes(String.Format("v{0}$", arg)))
-            Case 7
+            Case _song
                 sock.Send(System.Text.Encoding.UTF8.GetBytes(String.Format("P{0}$", arg)))
-            Case 8
+            Case _playlist
                 sock.Send(System.Text.Encoding.UTF8.GetBytes(String.Format("@{0}$", arg)))
         End Select
     End Sub
@@ -9926,9 +9926,9 @@ Partial Public Class Player
                 ' Index 0 is the "Library" entry added first in updatelists, so it uses its own
                 ' command. Other indexes are sent shifted by one.
                 Case 0
-                    action(9)
+                    action(_Lib)
                 Case Else
-                    action(8, mVal + 1)
+                    action(_playlist, mVal + 1)
             End Select
             ' RunWorkerAsync throws if the worker is already busy, so a refresh is only started
             ' when it is idle.
@@ -9944,35 +9944,35 @@ Partial Public Class Player
     Private Sub __selectSong(ByVal mVal As Long)
         ' Short.Parse throws OverflowException for values outside -32768..32767, for example
         ' 40000, and nothing is sent.
-        action(7, Short.Parse(CStr(mVal)))
+        action(_song, Short.Parse(CStr(mVal)))
     End Sub
 
     Private Sub __changeVol(ByVal mValue As Integer)
-        action(5, mValue)
+        action(_vol, mValue)
     End Sub
 
     Private Sub __Back()
-        action(1)
+        action(_back)
     End Sub
 
     Private Sub __Rew()
-        action(2)
+        action(_rew)
     End Sub
 
     Private Sub __Pause()
-        action(0)
+        action(_pause)
     End Sub
 
     Private Sub __FFW()
-        action(3)
+        action(_ffw)
     End Sub
 
     Private Sub __Next()
-        action(4)
+        action(_next)
     End Sub
 
     Private Sub __Stop()
-        action(6)
+        action(_stop)
     End Sub
 
 #End Region

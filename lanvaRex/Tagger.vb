@@ -3557,7 +3557,7 @@ Partial Public Class Tagger
 
     'Update the tags with last.fm infos
     Private Sub btnTagScrobbler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTagScrobbler.Click
-        Dim albumList As LastFmLib.WebRequests.AlbumMetaDataRequest
+        Dim albumRequest As LastFmLib.WebRequests.AlbumMetaDataRequest
         Dim searchStringArtist As String = ""
         Dim searchStringAlbum As String = ""
 
@@ -3578,13 +3578,13 @@ Partial Public Class Tagger
             Exit Sub
         End If
 
-        albumList = New LastFmLib.WebRequests.AlbumMetaDataRequest(searchStringArtist, searchStringAlbum)
-        albumList.Start()
+        albumRequest = New LastFmLib.WebRequests.AlbumMetaDataRequest(searchStringArtist, searchStringAlbum)
+        albumRequest.Start()
 
         ' The loop below maps web track N to local list node N-1, so both lists must hold the same
         ' number of entries. For example, track 1 goes to the first file in the list and track 12
         ' to the twelfth.
-        If albumList.Tracks.Count <> CType(Me.treeFile.Nodes, Collections.CollectionBase).Count Then
+        If albumRequest.Tracks.Count <> Me.treeFile.Nodes.Count Then
             MsgBox("Count of local and web tracks are different.", MsgBoxStyle.Critical, "Error")
             Exit Sub
         End If
@@ -3596,7 +3596,7 @@ Partial Public Class Tagger
 
         Me.Cursor = Cursors.WaitCursor
 
-        For Each s As LastFmLib.TypeClasses.TrackInfo In albumList.Tracks
+        For Each s As LastFmLib.TypeClasses.TrackInfo In albumRequest.Tracks
             artistsList = New List(Of String)
 
             fi = New FileInfo(Me.treeFile.Nodes(s.TrackNumber - 1).Tag)
@@ -3787,10 +3787,10 @@ Partial Public Class Tagger
             End If
         Next
         ' Now show any files
-        CType(Me.treeFile.Nodes, Collections.CollectionBase).Clear()
+        Me.treeFile.Nodes.Clear()
         ' Selected nodes are cleared together with the nodes, so no selection refers to a removed
         ' file.
-        CType(Me.treeFile.SelectedNodes, Collections.CollectionBase).Clear()
+        Me.treeFile.SelectedNodes.Clear()
         files = directoryInfo.GetFiles()
         Me.treeFile.BeginUpdate()
         For Each f As IO.FileInfo In files
