@@ -31,10 +31,10 @@ Public Class addinEngine
         Try
 
             For Each aFile In aFolder.GetFiles("renvenia*.dll").Concat(aFolder.GetFiles("dorbera.dll")).Concat(aFolder.GetFiles("pelretec.dll"))
-                aLocation = aFile.FullName.ToString
+                aLocation = aFile.FullName
                 ' For example, renveniaZip.dll gives the type name renveniaZip.myAddIn; each add-in
                 ' must define that class.
-                aType = Replace(aFile.Name.ToString, ".dll", "", 1, -1, CompareMethod.Text) & ".myAddIn"
+                aType = Replace(aFile.Name, ".dll", "", 1, -1, CompareMethod.Text) & ".myAddIn"
 
                 ' A failure here only skips this add-in and raises pluginNotAdded, so the scan
                 ' continues. This includes a type that does not implement IPlugin2.

@@ -36,9 +36,9 @@ Public Class pluginEngine
         Dim oDir As IO.DirectoryInfo = New DirectoryInfo(My.Application.Info.DirectoryPath)
         Try
             For Each myPluginFile In oDir.GetFiles("gx*.dll")
-                myAssemblyName = myPluginFile.FullName.ToString()
+                myAssemblyName = myPluginFile.FullName
                 ' For example, "gxFoo.dll" gives the type name "gxFoo.myPlugin".
-                myAssemblyType = Replace(myPluginFile.Name.ToString(), ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
+                myAssemblyType = Replace(myPluginFile.Name, ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
                 Try
                     Dim PluginObj As System.Runtime.Remoting.ObjectHandle = System.Activator.CreateInstanceFrom(myAssemblyName, myAssemblyType)
                     ' Throws if the type does not implement IPlugin, which is caught below.

@@ -135,10 +135,10 @@ Public Class myAddIn
     End Sub
 
     Public Sub About() Implements IPlugin2.About
-        Dim strAbout As String = "PelraVex Transcoder v5 Flac Addin" & Chr(10)
-        strAbout += Chr(10)
-        strAbout += "Copyright © MelsaRio 2007" & Chr(10)
-        strAbout += "All rights reserved" & Chr(10)
+        Dim strAbout As String = "PelraVex Transcoder v5 Flac Addin" & vbLf
+        strAbout += vbLf
+        strAbout += "Copyright © MelsaRio 2007" & vbLf
+        strAbout += "All rights reserved" & vbLf
         MsgBox(strAbout, MsgBoxStyle.Information, "About")
     End Sub
 

@@ -97,7 +97,7 @@ Public Class myAddIn
 
 
         Dim myBassStream As Integer, myEncoderLame As EncoderLAME, myEncBuffer As Byte(), myEncLength As Integer
-        If Not Bass.BASS_Init(0, 44100, 0, IntPtr.Zero, Nothing) Then
+        If Not Bass.BASS_Init(0, 44100, BASSInit.BASS_DEFAULT, IntPtr.Zero, Nothing) Then
             Return False
         End If
         ' A decode-only stream is never played; its data is only produced by BASS_ChannelGetData,

@@ -26,11 +26,11 @@ Public Class config
                 ' Flags 0 asks the encoder for its constant bitrates; the frequency text is
                 ' converted to a number here, so text that isn't numeric throws and leaves the
                 ' list empty.
-                For Each r In BassWma.BASS_WMA_EncodeGetRates(cmbWMAFrequency.Text, 2, 0)
+                For Each r In BassWma.BASS_WMA_EncodeGetRates(cmbWMAFrequency.Text, 2, BASSWMAEncode.BASS_WMA_ENCODE_DEFAULT)
                     cmbCBR_Bitrates.Items.Add(r)
                 Next
             Else
-                For Each r In BassWma.BASS_WMA_EncodeGetRates(cmbWMAFrequency.Text, 1, 0)
+                For Each r In BassWma.BASS_WMA_EncodeGetRates(cmbWMAFrequency.Text, 1, BASSWMAEncode.BASS_WMA_ENCODE_DEFAULT)
                     cmbCBR_Bitrates.Items.Add(r)
                 Next
             End If

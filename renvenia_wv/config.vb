@@ -9,7 +9,7 @@ Public Class config
             ' The designer limits the slider to 24..9600, and setting Value outside that range
             ' throws ArgumentOutOfRangeException. A stored WVKbps outside it therefore stops the
             ' form from loading.
-            sldrWVHybridCompression.Value = CInt(.WVKbps)
+            sldrWVHybridCompression.Value = .WVKbps
             chkWVNoiseShapingOverride.Checked = .WVNoiseShapingOverride
             chkWVCalculateAveragePeak.Checked = .WVCalculatePeak
             chkWVCreateCorrectionFile.Checked = .WVCreateCorrectionFile

@@ -45,8 +45,8 @@ Namespace host
             Try
                 For Each oCurrentFolder In oFolder.GetFiles("*.dll")
 
-                    sRepository = oCurrentFolder.FullName.ToString
-                    sAssembly = Replace(oCurrentFolder.Name.ToString, ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
+                    sRepository = oCurrentFolder.FullName
+                    sAssembly = Replace(oCurrentFolder.Name, ".dll", "", 1, -1, CompareMethod.Text) & ".myPlugin"
 
                     Try
                         ' The type name is built from the file name, so "foo.dll" must contain
