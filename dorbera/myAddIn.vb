@@ -74,11 +74,11 @@ Public Class myAddIn
         ' Settings are read on every call, so dialog changes apply to the next file. With defaults
         ' this gives takc.exe, then -e -p2 -overwrite -wm0, then the source and destination paths,
         ' each quoted so that spaces in them stay inside one argument.
-        Dim commandLine As String = My.Application.Info.DirectoryPath + "\Encoder\takc.exe " + (" " + (CreateTAK + " """ + (sFile + ("""" + (" """ + (dFile + """"))))))
+        Dim encoderPath As String = My.Application.Info.DirectoryPath + "\Encoder\takc.exe"
+        Dim commandLine As String = encoderPath + " " + (" " + (CreateTAK + " """ + (sFile + ("""" + (" """ + (dFile + """"))))))
 
         ' Blocks with no timeout until the hidden encoder process exits; only a clean exit with the
         ' destination file written counts as done.
-        Dim encoderPath As String = My.Application.Info.DirectoryPath + "\Encoder\takc.exe"
         Using p As Process = Process.Start(New ProcessStartInfo(encoderPath, commandLine.Substring(encoderPath.Length)) With {.WindowStyle = ProcessWindowStyle.Hidden})
             p.WaitForExit()
             Return p.ExitCode = 0 AndAlso File.Exists(dFile)

@@ -66,7 +66,7 @@ Public Class myAddIn
         Dim commandLine As String
         Dim encoderPath As String = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe"
         ' The trailing space separates the executable path from the options that follow.
-        commandLine = My.Application.Info.DirectoryPath & "\Encoder\mp4als.exe "
+        commandLine = encoderPath & " "
         ' Argument order is options, then source, then destination. Each path is wrapped in quotes
         ' so that spaces in it stay in one argument.
         commandLine = commandLine & CreateALSRules() & " " & """" & sFile & """" & " " & """" & dFile & """"
