@@ -25,6 +25,9 @@ Public Class PlaybackTests
         host.mToolbar.Items("Player").PerformClick()
         p = host.winFrame.Controls.OfType(Of brameTor.Player).Single
         p.trackerVolume.Value = 100
+        ' The display at 10 ticks a second, not 20: each tick ends in a full garbage collection,
+        ' and on a slow machine ticks every 50 ms leave the test's own clicks and reads no time.
+        CType(GetType(brameTor.Player).GetField("_updateTimer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(p), Timer).Interval = 100
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
