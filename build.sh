@@ -18,9 +18,9 @@ cp common/fonts.conf /etc/fonts/conf.d/35-pelravex-windows-fonts.conf
 dotnet build PelraVex.slnx -nologo -v q
 # The tests keep their settings and stores in a folder of their own, as on a new machine.
 state=$(mktemp -d)
-# The playing tests run in a process of their own: the Player forces a full garbage collection on
-# each display tick, and that takes longer the more the other tests have left in memory.
-for tests in "FullyQualifiedName!~PlaybackTests" "FullyQualifiedName~PlaybackTests"; do
+# The tests that play in the Player run a class a process: the Player forces a full garbage
+# collection on each display tick, and that takes longer the more the other tests left in memory.
+for tests in "FullyQualifiedName!~PlaybackTests&FullyQualifiedName!~LastFmTests" "FullyQualifiedName~PlaybackTests" "FullyQualifiedName~LastFmTests"; do
     XDG_DATA_HOME=$state/data XDG_CONFIG_HOME=$state/config MONO_IOMAP=all \
         xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/Tests.vbproj --no-build -nologo --filter "$tests"
 done
