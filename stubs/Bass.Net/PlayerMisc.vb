@@ -434,13 +434,17 @@ Namespace Un4seen.Bass.Misc
 
         ''' <summary>Decodes the file (in the background on a thread of its own); proc follows every CallbackFrequency frames and the end, on the control's thread.</summary>
         Public Function RenderStart(ByVal background As Boolean, ByVal flags As BASSFlag) As Boolean
+            If background Then
+                ' The file is opened on the rendering thread as well, so the call returns at once.
+                Call New Threading.Thread(Sub()
+                                              Dim opened = BassStream.Open(FileName, flags And Not BASSFlag.BASS_SAMPLE_FLOAT)
+                                              If opened IsNot Nothing Then Render(opened)
+                                          End Sub) With {.IsBackground = True}.Start()
+                Return IO.File.Exists(FileName)
+            End If
             Dim s = BassStream.Open(FileName, flags And Not BASSFlag.BASS_SAMPLE_FLOAT)
             If s Is Nothing Then Return False
-            If background Then
-                Call New Threading.Thread(Sub() Render(s)) With {.IsBackground = True}.Start()
-            Else
-                Render(s)
-            End If
+            Render(s)
             Return True
         End Function
 
