@@ -27,6 +27,7 @@ Partial Public Class Tagger
     Friend WithEvents optWS3 As System.Windows.Forms.RadioButton
     Friend WithEvents optWS2 As System.Windows.Forms.RadioButton
     Friend WithEvents optWS1 As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlWebservice As System.Windows.Forms.Panel
     Friend WithEvents btnApply As DevComponents.DotNetBar.ButtonX
 
     Private CopyTag As copyT
@@ -209,6 +210,7 @@ Partial Public Class Tagger
         Me.optWS3 = New System.Windows.Forms.RadioButton
         Me.optWS2 = New System.Windows.Forms.RadioButton
         Me.optWS1 = New System.Windows.Forms.RadioButton
+        Me.pnlWebservice = New System.Windows.Forms.Panel
         Me.optCover4 = New System.Windows.Forms.RadioButton
         Me.optCover3 = New System.Windows.Forms.RadioButton
         Me.optCover2 = New System.Windows.Forms.RadioButton
@@ -1656,16 +1658,11 @@ Partial Public Class Tagger
         Me.GroupPanel2.BackColor = System.Drawing.Color.Transparent
         Me.GroupPanel2.CanvasColor = System.Drawing.SystemColors.Control
         Me.GroupPanel2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
-        Me.GroupPanel2.Controls.Add(Me.optWS6)
-        Me.GroupPanel2.Controls.Add(Me.optWS5)
-        Me.GroupPanel2.Controls.Add(Me.optWS4)
-        Me.GroupPanel2.Controls.Add(Me.optWS3)
-        Me.GroupPanel2.Controls.Add(Me.optWS2)
-        Me.GroupPanel2.Controls.Add(Me.optWS1)
         Me.GroupPanel2.Controls.Add(Me.optCover4)
         Me.GroupPanel2.Controls.Add(Me.optCover3)
         Me.GroupPanel2.Controls.Add(Me.optCover2)
         Me.GroupPanel2.Controls.Add(Me.optCover1)
+        Me.GroupPanel2.Controls.Add(Me.pnlWebservice)
         Me.GroupPanel2.Location = New System.Drawing.Point(3, 102)
         Me.GroupPanel2.Name = "GroupPanel2"
         Me.GroupPanel2.Size = New System.Drawing.Size(831, 116)
@@ -1689,10 +1686,23 @@ Partial Public Class Tagger
         Me.GroupPanel2.TabIndex = 1
         Me.GroupPanel2.Text = "Cover Search"
         '
+        'pnlWebservice
+        '
+        Me.pnlWebservice.Controls.Add(Me.optWS6)
+        Me.pnlWebservice.Controls.Add(Me.optWS5)
+        Me.pnlWebservice.Controls.Add(Me.optWS4)
+        Me.pnlWebservice.Controls.Add(Me.optWS3)
+        Me.pnlWebservice.Controls.Add(Me.optWS2)
+        Me.pnlWebservice.Controls.Add(Me.optWS1)
+        Me.pnlWebservice.Location = New System.Drawing.Point(266, 9)
+        Me.pnlWebservice.Name = "pnlWebservice"
+        Me.pnlWebservice.Size = New System.Drawing.Size(230, 70)
+        Me.pnlWebservice.TabIndex = 12
+        '
         'optWS6
         '
         Me.optWS6.AutoSize = True
-        Me.optWS6.Location = New System.Drawing.Point(371, 58)
+        Me.optWS6.Location = New System.Drawing.Point(105, 49)
         Me.optWS6.Name = "optWS6"
         Me.optWS6.Size = New System.Drawing.Size(94, 17)
         Me.optWS6.TabIndex = 17
@@ -1702,7 +1712,7 @@ Partial Public Class Tagger
         'optWS5
         '
         Me.optWS5.AutoSize = True
-        Me.optWS5.Location = New System.Drawing.Point(371, 35)
+        Me.optWS5.Location = New System.Drawing.Point(105, 26)
         Me.optWS5.Name = "optWS5"
         Me.optWS5.Size = New System.Drawing.Size(116, 17)
         Me.optWS5.TabIndex = 16
@@ -1712,7 +1722,7 @@ Partial Public Class Tagger
         'optWS4
         '
         Me.optWS4.AutoSize = True
-        Me.optWS4.Location = New System.Drawing.Point(371, 12)
+        Me.optWS4.Location = New System.Drawing.Point(105, 3)
         Me.optWS4.Name = "optWS4"
         Me.optWS4.Size = New System.Drawing.Size(55, 17)
         Me.optWS4.TabIndex = 15
@@ -1722,7 +1732,7 @@ Partial Public Class Tagger
         'optWS3
         '
         Me.optWS3.AutoSize = True
-        Me.optWS3.Location = New System.Drawing.Point(269, 58)
+        Me.optWS3.Location = New System.Drawing.Point(3, 49)
         Me.optWS3.Name = "optWS3"
         Me.optWS3.Size = New System.Drawing.Size(59, 17)
         Me.optWS3.TabIndex = 14
@@ -1733,7 +1743,7 @@ Partial Public Class Tagger
         '
         Me.optWS2.AutoSize = True
         Me.optWS2.Checked = True
-        Me.optWS2.Location = New System.Drawing.Point(269, 35)
+        Me.optWS2.Location = New System.Drawing.Point(3, 26)
         Me.optWS2.Name = "optWS2"
         Me.optWS2.Size = New System.Drawing.Size(70, 17)
         Me.optWS2.TabIndex = 13
@@ -1744,7 +1754,7 @@ Partial Public Class Tagger
         'optWS1
         '
         Me.optWS1.AutoSize = True
-        Me.optWS1.Location = New System.Drawing.Point(269, 12)
+        Me.optWS1.Location = New System.Drawing.Point(3, 3)
         Me.optWS1.Name = "optWS1"
         Me.optWS1.Size = New System.Drawing.Size(64, 17)
         Me.optWS1.TabIndex = 12

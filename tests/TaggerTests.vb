@@ -277,7 +277,7 @@ Public Class TaggerTests
         t.Close()
         settings.Reload()
         t = Open()
-        Assert.True(t.optWS6.Checked And t.optLastFMImage3.Checked And t.chkDeleteAfter.Checked And t.chkLoadCD.Checked)
+        Assert.True(t.optWS6.Checked And t.optCover3.Checked And t.optLastFMImage3.Checked And t.chkDeleteAfter.Checked And t.chkLoadCD.Checked)
         Assert.Equal(3, settings.CoverSearch)
         t.TabControl1.SelectedTabIndex = 1
         t.optWS1.Checked = True
