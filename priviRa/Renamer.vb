@@ -530,18 +530,17 @@ Partial Public Class Renamer
     End Sub
 
     ''' <summary>
-    ''' Each rule is stored as its before text followed by its after text, with no delimiter. For
-    ''' example, "_" to " " and "&amp;" to "+" give "_ &amp;+". loadReplace reads the string back as
-    ''' one-character pairs, so the format holds only while every before and after text is exactly
-    ''' one character.
+    ''' Each rule is stored as its before text and its after text, each followed by "|", a
+    ''' character both add dialogs refuse. For example, "_" to "(Space)" and "&amp;" to "+" give
+    ''' "_|(Space)|&amp;|+|". loadReplace reads the string back in pairs.
     ''' </summary>
     Public Sub saveReplace()
         Dim node As Node
         Dim strReplace As String = ""
 
         For Each node In lvReplace.Nodes
-            strReplace &= node.Text
-            strReplace &= node.Cells(1).Text
+            strReplace &= node.Text & "|"
+            strReplace &= node.Cells(1).Text & "|"
         Next
 
         My.Settings.TagToFilenameReplace = strReplace
@@ -549,8 +548,8 @@ Partial Public Class Renamer
         strReplace = ""
 
         For Each node In lvReplace2.Nodes
-            strReplace &= node.Text
-            strReplace &= node.Cells(1).Text
+            strReplace &= node.Text & "|"
+            strReplace &= node.Cells(1).Text & "|"
         Next
 
         My.Settings.FilenameToTag_Replace = strReplace
@@ -565,12 +564,14 @@ Partial Public Class Renamer
 
         strReplace = My.Settings.TagToFilenameReplace
 
-        ' Step 2 walks the pairs written by saveReplace; an odd trailing character yields a rule
-        ' with an empty replacement.
-        For i = 1 To Len(strReplace) Step 2
+        ' Step 2 walks the pairs written by saveReplace; the text after the last "|" is empty.
+        ' The defaults, and rules saved before the "|", are one-character pairs.
+        If InStr(strReplace, "|") = 0 Then strReplace = String.Concat(strReplace.Select(Function(c) c & "|"))
+        Dim parts() As String = Split(strReplace, "|")
+        For i = 0 To UBound(parts) - 1 Step 2
             Dim node As New Node
-            strBef = Mid(strReplace, CInt(i), 1)
-            strAfter = Mid(strReplace, CInt(i + 1), 1)
+            strBef = parts(i)
+            strAfter = parts(i + 1)
             node.Text = strBef
             node.Tag = strBef
             node.Cells.Add(New Cell(strAfter))
@@ -581,11 +582,13 @@ Partial Public Class Renamer
         strAfter = ""
 
         strReplace = My.Settings.FilenameToTag_Replace
+        If InStr(strReplace, "|") = 0 Then strReplace = String.Concat(strReplace.Select(Function(c) c & "|"))
+        parts = Split(strReplace, "|")
 
-        For i = 1 To Len(strReplace) Step 2
+        For i = 0 To UBound(parts) - 1 Step 2
             Dim node As New Node
-            strBef = Mid(strReplace, CInt(i), 1)
-            strAfter = Mid(strReplace, CInt(i + 1), 1)
+            strBef = parts(i)
+            strAfter = parts(i + 1)
             node.Text = strBef
             node.Tag = strBef
             node.Cells.Add(New Cell(strAfter))
@@ -706,7 +709,7 @@ Partial Public Class Renamer
             directories = directoryInfo.GetDirectories()
             For Each d In directories
 
-                Dim x As Double = CStr(d.Attributes) & CStr(2)
+                Dim x As Double = CInt(d.Attributes) And 2
 
                 If Not x = 2 Then
 

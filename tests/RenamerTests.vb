@@ -118,6 +118,8 @@ Public Class RenamerTests
         tag.Comment = "c"
         tag.SaveToTag()
         File.WriteAllText(Path.Combine(dir, "notes.txt"), "")
+        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        Directory.CreateDirectory(Path.Combine(dir, ".hidden"))
         Dim f = OpenInHost()
         f.cmbTrackFormat.SelectedIndex = 2
         f.optOnlyUp.Checked = True
@@ -130,6 +132,9 @@ Public Class RenamerTests
             node.Expand()
             node = node.Nodes.Cast(Of Node).First(Function(n) n.Text = part)
         Next
+        ' Hidden folders are left out.
+        node.Expand()
+        Assert.Equal({"sub"}, node.Nodes.Cast(Of Node).Select(Function(n) n.Text))
         f.sysTree.SelectedNode = node
         Click(f.sysTree)
 
@@ -194,11 +199,14 @@ Public Class RenamerTests
     <Fact>
     Public Sub ReplaceRulesAndSettingsSurviveARestart()
         Dim f = Open()
+        ' The default rules, stored as one-character pairs.
+        Assert.Equal({"$-"}, Rules(f.lvReplace))
         f.lvReplace.Nodes.Clear()
         f.lvReplace2.Nodes.Clear()
         AddRule(f.lvReplace, "a", "b")
         AddRule(f.lvReplace2, "x", "y")
         ClickAnswering(f.btnAdd, "_", " ")
+        ClickAnswering(f.btnAdd, "-", "(Empty)")
         ClickAnswering(f.btnAdd2, " ", "_")
         f.lvReplace.SelectedNode = f.lvReplace.Nodes(0)
         Click(f.btnRemove)
@@ -213,7 +221,7 @@ Public Class RenamerTests
 
         priviRa.My.MySettings.Default.Reload()
         Dim g = Open()
-        Assert.Equal({"_ "}, Rules(g.lvReplace))
+        Assert.Equal({"_ ", "-(Empty)"}, Rules(g.lvReplace))
         Assert.Equal({" _"}, Rules(g.lvReplace2))
         Assert.True(g.optUp.Checked)
         Assert.True(g.optOnlyLow.Checked)
