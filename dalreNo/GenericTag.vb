@@ -536,9 +536,8 @@ Public Class GenericTag
 #End Region
 
 	''' <summary>
-	''' Writes every field into the file and saves it. Opening errors are caught, so the method
-	''' can return without having written anything and without telling the caller. Saving errors
-	''' reach the caller.
+	''' Writes the fields into the file and saves it. An unsupported or corrupt file is left
+	''' as it is; other opening errors and saving errors reach the caller.
 	''' </summary>
 	Public Overridable Sub SaveToTag()
 		' An empty or Nothing file name throws before any attempt to open the file.
@@ -548,8 +547,8 @@ Public Class GenericTag
 
 		Dim f As TagLib.File
 
-		' Any failure to open the file, whatever its type, ends the method with the file
-		' untouched.
+		' An unsupported or corrupt file ends the method with the file untouched; any other
+		' failure to open it, such as a missing or locked file, reaches the caller.
 		Try
 			f = TagLib.File.Create(_Filename)
 		Catch e As TagLib.UnsupportedFormatException
@@ -557,7 +556,7 @@ Public Class GenericTag
 		Catch e2 As TagLib.CorruptFileException
 			Exit Sub
 		Catch e3 As Exception
-			Exit Sub
+			Throw
 		End Try
 
 		' The standard fields are written through the generic tag, whatever tag types the file
@@ -580,6 +579,7 @@ Public Class GenericTag
 		f.Tag.TrackCount = _TrackCount
 		' Written as "True" or "False".
 		f.Tag.Year = _Year
+		f.Tag.Pictures = PictureListToArray()
 
 		'' set compilation
 		TagLibHelper.SetTagText(f, "TCMP", _isCompilation.ToString())
@@ -601,6 +601,7 @@ Public Class GenericTag
 			TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz DiscID", _MusicBrainzDiscID)
 			TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz TRM Id", _MusicBrainzTrmID)
 			TagLibHelper.SetId3V2UserFrameText(f, "MusicIP PUID", _MusicIPPuid)
+			TagLibHelper.SetId3V2Popularimeter(f, _Popularimeter)
 		ElseIf IsTag(f, TagLib.TagTypes.Ape) Then
 			'' ape
 			TagLibHelper.SetApeFrameText(f, "Subtitle", _SubTitle)

@@ -98,11 +98,11 @@ Public Class cTagger
                     objGTAg.Performers = lstartist
                     objGTAg.TrackCount = mTrackCount
 
-                    ' A failed save is swallowed, and the method still returns True.
+                    ' A failed save returns False.
                     Try
                         objGTAg.SaveToTag()
                     Catch ex As Exception
-
+                        Return False
                     End Try
                     Return True
                 Case Else

@@ -613,8 +613,8 @@ Public Class GenericTag
 
         Dim f As TagLib.File
 
-        ' Every exception from opening is caught, not just unsupported or corrupt files, so
-        ' nothing from this step reaches the caller.
+        ' An unsupported or corrupt file is left as it is; any other failure to open it, such as
+        ' a missing or locked file, reaches the caller.
         Try
             f = TagLib.File.Create(_Filename)
         Catch ex As TagLib.UnsupportedFormatException
@@ -622,7 +622,7 @@ Public Class GenericTag
         Catch ex As TagLib.CorruptFileException
             Return
         Catch ex As Exception
-            Return
+            Throw
         End Try
 
         'normal tags

@@ -642,7 +642,7 @@ Public Class GenericTag
     ''' </summary>
     Overridable Sub SaveToTag()
         ' An empty filename throws here. A file that cannot be opened or saved throws to the
-        ' caller below. SaveToTag writes neither PlayCount, Popularimeter nor Pictures.
+        ' caller below. SaveToTag does not write PlayCount.
         If String.IsNullOrEmpty(_Filename) Then
             Throw New FieldAccessException("Filename is empty")
         End If
@@ -676,6 +676,7 @@ Public Class GenericTag
         f.Tag.Track = CUInt(_Track)
         f.Tag.TrackCount = CUInt(_TrackCount)
         f.Tag.Year = CUInt(_Year)
+        f.Tag.Pictures = PictureListToArray()
 
         'compilaiton flag
         TagLibHelper.SetTagText(f, "TCMP", Me._isCompilation.ToString)
@@ -697,6 +698,7 @@ Public Class GenericTag
             TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz DiscID", _MusicBrainzDiscID)
             TagLibHelper.SetId3V2UserFrameText(f, "MusicBrainz TRM Id", _MusicBrainzTrmID)
             TagLibHelper.SetId3V2UserFrameText(f, "MusicIP PUID", _MusicIPPuid)
+            TagLibHelper.SetId3V2Popularimeter(f, _Popularimeter)
             'Ape
         ElseIf Me.IsTag(f, TagTypes.Ape) = True Then
             TagLibHelper.SetApeFrameText(f, "Subtitle", _SubTitle)

@@ -89,7 +89,7 @@ Public Class TagTests
     End Sub
 
     <Fact>
-    Public Sub ReadFromTagOfNoMediaFileGivesEmptyTag()
+    Public Sub NoMediaFileReadsAsEmptyTagAndIsLeftAsItIsOnSaveAMissingFileThrows()
         For Each name In {"notes.txt", "noise.mp3"}
             Dim file = Path.Combine(dir, name)
             IO.File.WriteAllText(file, "no media here")
@@ -99,7 +99,10 @@ Public Class TagTests
             Assert.Equal("", t.Title)
             Assert.Empty(t.Performers)
             Assert.Null(t.Properties)
+            t.SaveToTag()
+            Assert.Equal("no media here", IO.File.ReadAllText(file))
         Next
+        Assert.ThrowsAny(Of IOException)(Sub() Call New GenericTag(Path.Combine(dir, "gone.mp3")).SaveToTag())
     End Sub
 
     <Fact>

@@ -126,6 +126,9 @@ Public Class TranscoderTests
             Dim result = Probe(t.mFile)
             Assert.Equal({"T", "A"}, {result("title"), result("album_artist")})
         Next
+        ' A file that is gone by the time its tags are written.
+        Dim gone As New dalreNo.cTagger With {.mFile = Path.Combine(dir, "gone.mp3")}
+        Assert.False(gone.writeTag())
     End Sub
 
 End Class
