@@ -456,21 +456,13 @@ Partial Public Class Renamer
         Dim strShould As String = ""
         Dim strNewShould As String = ""
 
-        Dim strChar As String = ""
-
         ' Rules run in list order, so a later rule sees the output of an earlier one. Tag holds
         ' the character to find and cell 1 holds its replacement.
         For Each node In lvReplace2.Nodes
             strShould = CStr(node.Tag)
             strNewShould = node.Cells(1).Text
 
-            For i As Long = 1 To Len(strFilename)
-                strChar = Mid(strFilename, CInt(i), 1)
-
-                If strChar = strShould Then
-                    strFilename = Mid(strFilename, 1, CInt(i - 1)) & strNewShould & Mid(strFilename, CInt(i + 1), Len(strFilename) - 1)
-                End If
-            Next
+            strFilename = Replace(strFilename, strShould, strNewShould)
         Next
         Return strFilename
     End Function

@@ -148,6 +148,10 @@ Public Class RenamerTests
         f.cmbTrackFormat.SelectedIndex = 0
         f.txtSettings2.Text = "%n %t"
         Assert.Equal(Path.Combine(dir, "7_song__one.mp3"), f.txtNewFilename.Text)
+        ' A rule that drops its character.
+        AddRule(f.lvReplace2, "_", "")
+        f.txtSettings2.Text = "%t %n"
+        Assert.Equal(Path.Combine(dir, "songone7.mp3"), f.txtNewFilename.Text)
     End Sub
 
     <Fact>
