@@ -40,8 +40,7 @@ Public Class cTagger
                 mArtist = objGTAg.FirstPerformer
                 mAlbum = objGTAg.Album
                 mTrack = objGTAg.Track
-                ' TrackCount is filled only on this path; the AudioGenie path leaves the previous
-                ' value.
+                ' TrackCount is read only on this path; the AudioGenie path sets it to 0.
                 mTrackCount = objGTAg.TrackCount
                 mGenre = objGTAg.FirstGenre
                 mComment = objGTAg.Comment
@@ -59,6 +58,7 @@ Public Class cTagger
                 mYear = AG2.AUDIOYear
                 mGenre = AG2.AUDIOGenre
                 mComment = AG2.AUDIOComment
+                mTrackCount = 0
                 Return True
         End Select
     End Function
