@@ -127,16 +127,16 @@ Public Class TranscoderTests
             Assert.Equal({"T", "A"}, {result("title"), result("album_artist")})
         Next
         ' A file that is gone by the time its tags are written.
-        Dim gone As New dalreNo.cTagger With {.mFile = Path.Combine(dir, "gone.mp3")}
-        Assert.False(gone.writeTag())
+        Dim tagger As New dalreNo.cTagger With {.mFile = Path.Combine(dir, "gone.mp3")}
+        Assert.False(tagger.writeTag())
         ' The Transcoder reads every file of a batch with one tagger; a file read through
         ' AudioGenie has no track count of its own.
-        gone.mFile = Make("c.flac", "-metadata TRACKTOTAL=12")
-        gone.readTag()
-        Assert.Equal(12, gone.mTrackCount)
-        gone.mFile = Make("c.ac3")
-        gone.readTag()
-        Assert.Equal(0, gone.mTrackCount)
+        tagger.mFile = Make("c.flac", "-metadata TRACKTOTAL=12")
+        tagger.readTag()
+        Assert.Equal(12, tagger.mTrackCount)
+        tagger.mFile = Make("c.ac3")
+        tagger.readTag()
+        Assert.Equal(0, tagger.mTrackCount)
     End Sub
 
 End Class
